@@ -1,0 +1,61 @@
+Partial Class frmDeviceBCU460
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GrpBxCounter1 As myGroupbox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents TxtBxCodierschalter As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents TxtBxNetworkname As System.Windows.Forms.TextBox
+    Friend WithEvents GrpBxParaIODiv As myGroupbox
+    Friend WithEvents GrpBxParaIOContact As myGroupbox
+    Friend WithEvents GrpBxParaIOInput As myGroupbox
+    Friend WithEvents CbBxParaIOI061_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI072_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI071_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI070_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI073_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI074_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI069_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI068_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI067_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI066_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI065_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI064_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI063_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI062_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents lblParaIOI074b As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOI073b As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOI072b As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOI071b As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOI070b As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOI069b As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOI068b As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOI067b As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOI066b As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOI065b As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOI064b As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOI063b As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOI062b As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOI061b As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOContact4 As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOContact3 As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOContact2 As System.Windows.Forms.Label
+    Friend WithEvents lblParaIOContact1 As System.Windows.Forms.Label
+    Friend WithEvents CbBxParaIOI053_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI052_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI051_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI050_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents lblParaIOContact5 As System.Windows.Forms.Label
+    Friend WithEvents CbBxParaIOI054_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents lblI040b As System.Windows.Forms.Label
+    Friend WithEvents lblI020b As System.Windows.Forms.Label
+    Friend WithEvents lblI004b As System.Windows.Forms.Label
+    Friend WithEvents CbBxParaIOI040_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI020_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxParaIOI004 As System.Windows.Forms.ComboBox
+
+    Friend WithEvents TbPgPara_Feature As System.Windows.Forms.TabPage
+    Friend WithEvents lblF004b As System.Windows.Forms.Label
+    Friend WithEvents lblF003b As System.Windows.Forms.Label
+    Friend WithEvents lblF002b As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,65 @@
+Partial Class frmDeviceBCU460
+    Inherits System.Windows.Forms.Form
+    Implements PrideToInterfaces.iSetLanguage
+
+    Friend WithEvents TxtBxA028 As System.Windows.Forms.TextBox
+    Friend WithEvents lblA028b As System.Windows.Forms.Label
+    Friend WithEvents LblA036 As System.Windows.Forms.Label
+    Friend WithEvents TxtBxA036 As System.Windows.Forms.TextBox
+    Friend WithEvents lblA036b As System.Windows.Forms.Label
+    Friend WithEvents TbPgTC As System.Windows.Forms.TabPage
+    Friend WithEvents CbbxA052 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblA059 As System.Windows.Forms.Label
+    Friend WithEvents lblA056 As System.Windows.Forms.Label
+    Friend WithEvents lblA052 As System.Windows.Forms.Label
+    Friend WithEvents lblA051 As System.Windows.Forms.Label
+    Friend WithEvents CbbxA051 As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtBxA059 As System.Windows.Forms.TextBox
+    Friend WithEvents lblA051b As System.Windows.Forms.Label
+    Friend WithEvents lblA059b As System.Windows.Forms.Label
+    Friend WithEvents CbbxA052_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtBxA056 As System.Windows.Forms.TextBox
+    Friend WithEvents lblA052b As System.Windows.Forms.Label
+    Friend WithEvents lblA056b As System.Windows.Forms.Label
+    Friend WithEvents TbPgCommon As System.Windows.Forms.TabPage
+    Friend WithEvents CbBxA101 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxA102 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxA103 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblA101 As System.Windows.Forms.Label
+    Friend WithEvents lblA101b As System.Windows.Forms.Label
+    Friend WithEvents CbBxA101_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents lblA102 As System.Windows.Forms.Label
+    Friend WithEvents lblA102b As System.Windows.Forms.Label
+    Friend WithEvents CbBxA102_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents lblA103 As System.Windows.Forms.Label
+    Friend WithEvents lblA103b As System.Windows.Forms.Label
+    Friend WithEvents CbBxA103_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxA086 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxA085 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxA087 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxA088 As System.Windows.Forms.ComboBox
+    Friend WithEvents CbBxA089 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblA086 As System.Windows.Forms.Label
+    Friend WithEvents cbbxA086_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents lblA086b As System.Windows.Forms.Label
+    Friend WithEvents LblA085 As System.Windows.Forms.Label
+    Friend WithEvents CbBxA085_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents lblA085b As System.Windows.Forms.Label
+    Friend WithEvents lblA089 As System.Windows.Forms.Label
+    Friend WithEvents lblA088 As System.Windows.Forms.Label
+    Friend WithEvents lblA087 As System.Windows.Forms.Label
+    Friend WithEvents CbBxA087_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents lblA087b As System.Windows.Forms.Label
+    Friend WithEvents CbBxA088_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents lblA088b As System.Windows.Forms.Label
+    Friend WithEvents CbBxA089_dyn As System.Windows.Forms.ComboBox
+    Friend WithEvents lblA089b As System.Windows.Forms.Label
+    Friend WithEvents LblA067 As System.Windows.Forms.Label
+    Friend WithEvents lblA067b As System.Windows.Forms.Label
+    Friend WithEvents CbbxA067 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblA161 As System.Windows.Forms.Label
+    Friend WithEvents txtBxA161 As System.Windows.Forms.TextBox
+    Friend WithEvents lblA161b As System.Windows.Forms.Label
+    Friend WithEvents lblA162 As System.Windows.Forms.Label
+    Friend WithEvents txtBxA162 As System.Windows.Forms.TextBox
+End Class

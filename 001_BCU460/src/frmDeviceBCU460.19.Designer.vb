@@ -1,0 +1,4 @@
+Partial Class frmDeviceBCU460
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmDeviceBCU500
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtBxErrorRaw7 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxErrorRaw8 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxErrorRaw9 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxErrorRaw10 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxErrorRaw1 As System.Windows.Forms.TextBox
+    Friend WithEvents LblAktuell As System.Windows.Forms.Label
+    Friend WithEvents TxtBxHistAktBetriebstd As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxErrorHour2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxErrorHour3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxErrorHour4 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxErrorHour5 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxErrorHour6 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxErrorHour7 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxErrorHour8 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxErrorHour9 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxErrorHour10 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxErrorHour1 As System.Windows.Forms.TextBox
+    Friend WithEvents LblBetriebsstd As System.Windows.Forms.Label
+    Friend WithEvents TxtBxError10 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxError9 As System.Windows.Forms.TextBox
+    Friend WithEvents LblError10 As System.Windows.Forms.Label
+    Friend WithEvents LblError9 As System.Windows.Forms.Label
+    Friend WithEvents TxtBxError8 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxError7 As System.Windows.Forms.TextBox
+    Friend WithEvents LblError8 As System.Windows.Forms.Label
+    Friend WithEvents LblError7 As System.Windows.Forms.Label
+    Friend WithEvents TxtBxError6 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxError5 As System.Windows.Forms.TextBox
+    Friend WithEvents LblError6 As System.Windows.Forms.Label
+    Friend WithEvents LblError5 As System.Windows.Forms.Label
+    Friend WithEvents TxtBxError4 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxError3 As System.Windows.Forms.TextBox
+    Friend WithEvents LblError4 As System.Windows.Forms.Label
+    Friend WithEvents LblError3 As System.Windows.Forms.Label
+    Friend WithEvents TxtBxError2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtBxError1 As System.Windows.Forms.TextBox
+    Friend WithEvents LblError2 As System.Windows.Forms.Label
+    Friend WithEvents LblError1 As System.Windows.Forms.Label
+    Friend WithEvents LblErrorMessage As System.Windows.Forms.Label
+    Friend WithEvents TbPgPowerModul As System.Windows.Forms.TabPage
+    Friend WithEvents GrpBxPowerModul As System.Windows.Forms.GroupBox
+    Friend WithEvents BtnReadPowerStat As System.Windows.Forms.Button
+    Friend WithEvents ProgBarParas As System.Windows.Forms.ProgressBar
+    Friend WithEvents PanelErrors1 As Panel
+    Friend WithEvents PanelUserErrors1 As Panel
+    Friend WithEvents GrpBxProcess As GroupBox
+    Friend WithEvents cbBxBetriebsStatus As ComboBox
+    Friend WithEvents LblGeraeteStatus As Label
+    Friend WithEvents LblBetriebsStatus As Label
+    Friend WithEvents GrpBxInputs As GroupBox
+    Friend WithEvents GrpBxOutputs As GroupBox
+End Class

@@ -1,0 +1,6 @@
+Imports PrideToInterfaces
+Partial Public Class frmDeviceBCU560
+    Inherits System.Windows.Forms.Form
+
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmDeviceUVC
+    Inherits System.Windows.Forms.Form
+
+End Class
