@@ -189,8 +189,8 @@ Public Interface iFrameworkCallback
 End Interface
 Public Interface iSetLanguage
     ''' <summary>
-    ''' English is used when no language is passed.
+    ''' German is used when no language is passed.
     ''' </summary>
-    Sub SetLanguage(Optional lang As clsDLLMLSupport.eLanguage = clsDLLMLSupport.eLanguage.en)
+    Sub SetLanguage(Optional lang As clsDLLMLSupport.eLanguage = clsDLLMLSupport.eLanguage.Deutsch)
 
 End Interface

@@ -147,6 +147,7 @@ Partial Public Class Types
         DONGLE_USER_ID_CHANGED = 10
         CHANGE_COSTUM_LOGIN = 11
         WS_ORDER_PATH = 12
+        ERROR_RECEIVED = 13
     End Enum
 
     ''' <summary>
@@ -239,6 +240,13 @@ Partial Public Class Types
         EKSD_Service = 7
         DeveloperRole = 8
         AdminRole = 9
+    End Enum
+
+    ''' <summary>
+    ''' Command codes as the device acknowledges them: the request code with bit 7 set.
+    ''' </summary>
+    Public Enum e_Command As Integer
+        SetProgrammingMode = &H81
     End Enum
 
     Public Enum e_control_type As Integer
