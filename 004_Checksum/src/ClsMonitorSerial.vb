@@ -71,7 +71,7 @@ Public Class ClsMonitorSerial
     ''' <summary>
     ''' The device argument is not used. The one serializer of this port is returned.
     ''' </summary>
-    Public ReadOnly Property Serializer(device As clsIdentifikation) As clsSerializer
+    Default Public ReadOnly Property Serializer(device As clsIdentifikation) As clsSerializer Implements iConnectionMonitor.Serializer
         Get
             Return Me.myDataInterface.CommInterface
         End Get
@@ -143,7 +143,7 @@ Public Class ClsMonitorSerial
     ''' Idle service reply. The service is started again on every reply unless the monitor is
     ''' stopped, which keeps the polling loop running.
     ''' </summary>
-    Public Sub GetIdleServiceResult(ByVal Result As e_ErrorType, Progmode As Boolean, AccessLevel As Byte, Testmode As Byte, Timeout As Byte) Implements iDataInterface.GetIdleServiceResult
+    Public Sub GetIdleServiceResult(ByVal Result As e_ErrorType, Progmode As Boolean, AccessLevel As Byte, Testmode As Byte, Timeout As Byte) Implements iCallbackDataInterface.GetIdleServiceResult
         Select Case Me.MonitorState
             Case eMonitorState.MONITOR_STOP
             Case Else
@@ -188,7 +188,7 @@ Public Class ClsMonitorSerial
     ''' An ident result is accepted only while identifying or already found, so a reply after
     ''' StopMonitor is dropped. A failed ident returns to SEARCHING.
     ''' </summary>
-    Public Sub IdentResult(ByVal Result As e_ErrorType, ByVal IdentData As clsIdentifikation) Implements iDataInterface.IdentResult
+    Public Sub IdentResult(ByVal Result As e_ErrorType, ByVal IdentData As clsIdentifikation) Implements iCallbackDataInterface.IdentResult
         If Result = e_ErrorType.True Then
             'anderes Gerät angeschlossen?
             Select Case Me.MonitorState
@@ -267,7 +267,7 @@ Public Class ClsMonitorSerial
     ''' Reply to the challenge response. Success enables programming mode. Failure puts the edited
     ''' name and parameters back from their _copy fields.
     ''' </summary>
-    Public Sub ConfirmModeResult(Result As Types.e_ErrorType, Data As Byte) Implements iDataInterface.ConfirmModeResult
+    Public Sub ConfirmModeResult(Result As Types.e_ErrorType, Data As Byte) Implements iCallbackDataInterface.ConfirmModeResult
         If Me.ChangeNetworkParasState = eChangeNetworkParasState.ChangeNetworkParas_PIN Then
             If Result = e_ErrorType.True Then
                 Me.myDataInterface.SetProgrammingMode(Me, True)
@@ -294,16 +294,16 @@ Public Class ClsMonitorSerial
         End If
     End Sub
 
-    Sub DirectWrite_ID_Result(ByVal Result As e_ErrorType, ByVal ID As UInt16, ByRef Data() As clsDirectDataContent) Implements iDataInterface.DirectWrite_ID_Result
+    Sub DirectWrite_ID_Result(ByVal Result As e_ErrorType, ByVal ID As UInt16, ByRef Data() As clsDirectDataContent) Implements iCallbackDataInterface.DirectWrite_ID_Result
     End Sub
 
-    Public Sub DirectWriteResult(Result As e_ErrorType) Implements iDataInterface.DirectWriteResult
+    Public Sub DirectWriteResult(Result As e_ErrorType) Implements iCallbackDataInterface.DirectWriteResult
     End Sub
 
-    Public Sub GetModeResult(Result As Types.e_ErrorType, Progmode As Boolean, AccessLevel As Byte, Testmode As Byte, Timeout As Byte) Implements iDataInterface.GetModeResult
+    Public Sub GetModeResult(Result As Types.e_ErrorType, Progmode As Boolean, AccessLevel As Byte, Testmode As Byte, Timeout As Byte) Implements iCallbackDataInterface.GetModeResult
     End Sub
 
-    Public Sub ReadInfoNumbers_ID_Result(Result As e_ErrorType, ID As UInt16, ByRef Contents() As clsInfoNumberContent) Implements iDataInterface.ReadInfoNumbers_ID_Result
+    Public Sub ReadInfoNumbers_ID_Result(Result As e_ErrorType, ID As UInt16, ByRef Contents() As clsInfoNumberContent) Implements iCallbackDataInterface.ReadInfoNumbers_ID_Result
     End Sub
 
     ''' <summary>
@@ -311,7 +311,7 @@ Public Class ClsMonitorSerial
     ''' ChangeSerialDevTarget, so if both were active the device-name branch would take this reply.
     ''' Without ShortAck, the edited values are restored from their _copy fields.
     ''' </summary>
-    Public Sub RequestModeResult(Result As Types.e_ErrorType, ShortAck As Boolean, RandomValue As UInt16) Implements iDataInterface.RequestModeResult
+    Public Sub RequestModeResult(Result As Types.e_ErrorType, ShortAck As Boolean, RandomValue As UInt16) Implements iCallbackDataInterface.RequestModeResult
         If Me.ChangeSerialDevState = eChangeSerialDevState.ChangeSerialDev_PIN Then
             If ShortAck Then
                 Me.myDataInterface.SetProgrammingMode(Me, True)
@@ -369,7 +369,7 @@ Public Class ClsMonitorSerial
     Public Sub RX(Result As Types.e_ErrorType, Data() As Byte) Implements iCallbackDataInterface.RX
     End Sub
 
-    Public Sub ServiceRequestResponseResult(Result As Types.e_ErrorType, TelType As Byte, Cmd As UInt16, Para1 As Byte, Para2 As Byte, Data1 As Byte, Data2 As Byte, Data3 As Byte) Implements iDataInterface.ServiceRequestResponseResult
+    Public Sub ServiceRequestResponseResult(Result As Types.e_ErrorType, TelType As Byte, Cmd As UInt16, Para1 As Byte, Para2 As Byte, Data1 As Byte, Data2 As Byte, Data3 As Byte) Implements iCallbackDataInterface.ServiceRequestResponseResult
         ' &HA0 asks for name data and is answered with WriteK10_1. &HA1 reports progress. Cmd 1
         ' belongs to the network name, Cmd 5 to the device name.
         If TelType = &HA0 Or TelType = &HA1 Then
@@ -510,7 +510,7 @@ Public Class ClsMonitorSerial
             End If
         End If
     End Sub
-    Sub ReadK9_1_ResponseResult(ByVal Result As e_ErrorType, ByVal ID As UInt16, offset As UInt16, ByVal Data() As Byte) Implements iDataInterface.ReadK9_1_ResponseResult
+    Sub ReadK9_1_ResponseResult(ByVal Result As e_ErrorType, ByVal ID As UInt16, offset As UInt16, ByVal Data() As Byte) Implements iCallbackDataInterface.ReadK9_1_ResponseResult
 
        
     End Sub
@@ -518,7 +518,7 @@ Public Class ClsMonitorSerial
     ''' Data = &amp;H81 means the device accepted the programming-mode change. Every other value
     ''' ends the running flow.
     ''' </summary>
-    Public Sub SetProgrammingModeResult(Result As Types.e_ErrorType, Data As Byte) Implements iDataInterface.SetProgrammingModeResult
+    Public Sub SetProgrammingModeResult(Result As Types.e_ErrorType, Data As Byte) Implements iCallbackDataInterface.SetProgrammingModeResult
         If Me.ChangeSerialDevState = eChangeSerialDevState.ChangeSerialDev_PROGMODE_ON Then
             If Data = &H81 Then
                 ' The state is set before sending, since the name replies are matched by
@@ -674,7 +674,7 @@ Public Class ClsMonitorSerial
 
     End Sub
 
-    Public Sub WriteInfoNumbers_ID_Result(Result As e_ErrorType, ID As UInt16, ByRef Contents() As clsInfoNumberContent) Implements iDataInterface.WriteInfoNumbers_ID_Result
+    Public Sub WriteInfoNumbers_ID_Result(Result As e_ErrorType, ID As UInt16, ByRef Contents() As clsInfoNumberContent) Implements iCallbackDataInterface.WriteInfoNumbers_ID_Result
         If Me.ChangeNetworkParasState = eChangeNetworkParasState.ChangeNetworkParas_ADR Then
             If Result = e_ErrorType.True Then
                 If ID = Me.ID_NetParas Then

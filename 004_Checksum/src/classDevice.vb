@@ -358,7 +358,8 @@ Public Class classDevice
                 bWrongPin = True
                 Exit Sub
             Else 'transmit PIN
-                myDataInterface.RequestMode(Me, Need_Accesslevel, 0, 0) 'Setz PIN
+                AnzSetPin += 1
+                myDataInterface.RequestMode(Me, Need_Accesslevel, 0, DevicePin) 'Setz PIN
                 ' Below level 20 the chain waits here. RequestModeResult and ConfirmModeResult
                 ' continue it and then ask for GetMode again.
                 If Need_Accesslevel < ID_K5_Paras_CRC Then
@@ -483,7 +484,7 @@ Public Class classDevice
             End If
         End If
 
-        If TelType = &H90 Then 'K9 -> Idle
+        If TelType = &H90 And Data1 > 0 Then 'K9 -> Idle
             ' Para1 and Para2 form one 16-bit value. Para1=1 and Para2=2 give 258.
             myDataInterface.ReadK9_1(Me, Cmd, 0, Data1, Para1 * &H100 + Para2)
         End If

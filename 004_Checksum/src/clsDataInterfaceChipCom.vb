@@ -677,10 +677,10 @@ Public Class clsDataInterfaceChipCom
     End Function
 
     ''' <summary>
-    ''' Same as WriteK10_1 for raw bytes, but not part of iDataInterface. The caller's array
+    ''' Same as WriteK10_1 for raw bytes. The caller's array
     ''' itself is stored in MerkerK10.TextBytes, so later changes by the caller show through it.
     ''' </summary>
-    Public Function WriteK10_1_bytes(client As iCallbackDataInterface, ID As UInt16, Offset As UInt16, nn As UInt16, orgText As Byte(), nMax As UInt16) As Types.e_ErrorType
+    Public Function WriteK10_1_bytes(client As iCallbackDataInterface, ID As UInt16, Offset As UInt16, nn As UInt16, orgText As Byte(), nMax As UInt16) As Types.e_ErrorType Implements iDataInterface.WriteK10_1_bytes
         Dim lenstr() As Byte
         Dim result As Types.e_ErrorType
         Dim rest As UInt16
@@ -1596,6 +1596,22 @@ Public Class clsDataInterfaceChipCom
                 ServiceResult = myCommInterface.ServiceRequest(Me, daten, 0, IdentData7)
                 Return
 
+            End If
+
+            ' The coding switch address (0x1079), then the network parameters under IdentData8.
+            If (ID = IdentData7) Then
+                If (RXDaten.Length = 6) Then
+                    lWert = RXDaten(4) + 256 * RXDaten(3)  'IdentAdrKonfS
+                    If (lWert <> &H8000) Then Identifikation.CodierschalterAdr = lWert
+                End If
+
+                ReDim Para(1)
+                ReDim daten(5)
+                Para(0) = &H106E
+                Para(1) = &H106F
+                build_K5_telegramm(Para, daten)
+                ServiceResult = myCommInterface.ServiceRequest(Me, daten, 0, IdentData8)
+                Return
             End If
 
             ' IdentData8 replies are told apart by the first number in the sent telegram

@@ -164,8 +164,8 @@ Public Class frmParameters : Implements iConnectionMonitorEvent, iSetLanguage
                 If DataRW(RWParas) Then
                     If ChangeAccepted = False Then
                         ' Rejecting writes the stored checksum plus 3. Example: old bytes 0x34 and
-                        ' 0x12 give 0x1234 + 3 = 4663. A sum above 65535 does not fit in WriteCRC.
-                        WriteCRC = myDevice.K5fsOldParas(0) + (256 * myDevice.K5fsOldParas(1)) + 3
+                        ' 0x12 give 0x1234 + 3 = 4663. A sum above 65535 wraps round to 0.
+                        WriteCRC = (myDevice.K5fsOldParas(0) + (256 * myDevice.K5fsOldParas(1)) + 3) And &HFFFF
                     Else
                         WriteCRC = myDevice.K5fsNewParas(0) + (256 * myDevice.K5fsNewParas(1))
 
@@ -181,11 +181,12 @@ Public Class frmParameters : Implements iConnectionMonitorEvent, iSetLanguage
                 'InterfaceParameters
                 If DataRW(RWInterfaceParas) Then
                     If ChangeAccepted = False Then
-                        WriteCRC = myDevice.K5OldInterface(0) + 256 * myDevice.K5OldInterface(1) + 3
+                        WriteCRC = (myDevice.K5OldInterface(0) + 256 * myDevice.K5OldInterface(1) + 3) And &HFFFF
                     Else
                         WriteCRC = myDevice.K5NewInterface(0) + 256 * myDevice.K5NewInterface(1)
                         WriteCRC = 65535 - WriteCRC
                     End If
+                    TimerK5.Enabled = False
                     myDevice.UpdateCRC(1, WriteCRC)
                 End If
 
@@ -250,7 +251,7 @@ Public Class frmParameters : Implements iConnectionMonitorEvent, iSetLanguage
                     lb = New Label
                     lb.AutoSize = True
                     Select Case InfoNr
-                        Case &H1427 '5143
+                        Case &H1417 '5143
                             k5paraold1.Text = GetFFDTValues(val)
                             lb.Text = GetCounterText(InfoNr)
                             lb.Top = k5paraold1.Top
@@ -261,7 +262,7 @@ Public Class frmParameters : Implements iConnectionMonitorEvent, iSetLanguage
                             End If
                             GrpBxCompare.Controls.Add(lb)
 
-                        Case &HC16 ' 3110
+                        Case &HC26 ' 3110
                             k5paraold2.Text = val
                             lb.Text = GetCounterText(InfoNr)
                             lb.Top = k5paraold2.Top
@@ -301,7 +302,7 @@ Public Class frmParameters : Implements iConnectionMonitorEvent, iSetLanguage
                                 DataRW(RWInterfaceParas) = True
                             End If
                             GrpBxCompare.Controls.Add(lb)
-                        Case &H1428 '5144
+                        Case &H1418 '5144
                             k5paraold4.Text = GetRelayContactValues(val)
                             lb.Text = GetCounterText(InfoNr)
                             lb.Top = k5paraold4.Top
@@ -329,13 +330,13 @@ Public Class frmParameters : Implements iConnectionMonitorEvent, iSetLanguage
                     lb = New Label
                     lb.AutoSize = True
                     Select Case InfoNr
-                        Case &H1427 '5143
+                        Case &H1417 '5143
                             k5paranew1.Text = GetFFDTValues(val)
                             lb.Text = GetCounterText(InfoNr)
                             lb.Top = k5paranew1.Top
                             lb.Left = GrpBxCompare.Left + 10
                             GrpBxCompare.Controls.Add(lb)
-                        Case &HC16 ' 3110
+                        Case &HC26 ' 3110
                             k5paranew2.Text = val
                             lb.Text = GetCounterText(InfoNr)
                             lb.Top = k5paranew2.Top
@@ -365,7 +366,7 @@ Public Class frmParameters : Implements iConnectionMonitorEvent, iSetLanguage
                             lb.Top = k5paranew3.Top
                             lb.Left = GrpBxCompare.Left + 10
                             GrpBxCompare.Controls.Add(lb)
-                        Case &H1428 '5144
+                        Case &H1418 '5144
                             k5paranew4.Text = GetRelayContactValues(val)
                             lb.Text = GetCounterText(InfoNr)
                             lb.Top = k5paranew4.Top
@@ -493,6 +494,20 @@ Public Class frmParameters : Implements iConnectionMonitorEvent, iSetLanguage
     End Function
     Private Sub StartMonitorIfOnline()
         Monitor.StartMonitor()
+    End Sub
+
+    ''' <summary>
+    ''' Makes the serial monitor, which reports to this form, the program's monitor and starts it.
+    ''' </summary>
+    Private Sub SetComInterface()
+        Dim serialMonitor As New ClsMonitorSerial
+        serialMonitor.Framework = Me
+        Monitor = serialMonitor
+        INI("ComInterface") = "Serial"
+        StartMonitorIfOnline()
+    End Sub
+
+    Private Sub OnlineTimer_Tick(sender As Object, e As EventArgs)
     End Sub
     Public Sub MonitorDeviceLost(identification As CalreBex.clsIdentifikation) _
        Implements iConnectionMonitorEvent.MonitorDeviceLost

@@ -8,6 +8,10 @@ Public Interface iConnectionMonitor
     Function GetOnlineDevices() As clsIdentifikation()
 
     ReadOnly Property COMStr As String
+    ''' <summary>
+    ''' The serializer of the port the device is reached through.
+    ''' </summary>
+    Default ReadOnly Property Serializer(device As clsIdentifikation) As clsSerializer
     Function InterfaceType() As iCommunication.e_Connector
 
 End Interface

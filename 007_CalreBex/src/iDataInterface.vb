@@ -106,4 +106,9 @@ Public Interface iDataInterface
 
     'protocols
     Function GetInterfaceType() As Int32
+
+    ' Largest number of items one telegram carries
+    Property MaxReadInfonumbers As Integer
+    Property MaxWriteInfonumbers As Integer
+    Property MaxReadDirectData As Integer
 End Interface

@@ -1,0 +1,105 @@
+Imports Checksum
+
+''' <summary>
+''' The rules the jobs rest on, through clsDataInterfaceChipCom and clsSerializer as the program
+''' joins them, with a serial line whose device answers by a function.
+''' </summary>
+Public Class TelegramTests
+
+    ''' <summary>
+    ''' A serial line: records each telegram sent and answers it with Answer's bytes.
+    ''' </summary>
+    Class FakeLine
+        Implements iCommunication
+        Public ReadOnly Sent As New List(Of Byte())
+        Public Answer As Func(Of Byte(), Byte())
+
+        Public Function TX(client As iCallbackCommunication, daten() As Byte) As e_ErrorType Implements iCommunication.TX
+            SyncLock Sent
+                Sent.Add(daten)
+            End SyncLock
+            client.RX(Answer(daten), e_ErrorType.Response)
+            Return e_ErrorType.Response
+        End Function
+
+        Public Function Count(type As Byte) As Integer
+            SyncLock Sent
+                Return Sent.Where(Function(t) t(1) = type).Count
+            End SyncLock
+        End Function
+
+        Public Function InterfaceType() As iCommunication.e_Connector Implements iCommunication.InterfaceType
+            Return iCommunication.e_Connector.SERIAL
+        End Function
+        Public Sub Close() Implements iCommunication.Close
+        End Sub
+        Public Function Open() As e_ErrorType Implements iCommunication.Open
+            Return e_ErrorType.True
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' Records the results the data interface reports.
+    ''' </summary>
+    Class Recorder
+        Inherits clsBaseDevice
+        Public ReadOnly Results As New List(Of String)
+        Sub Add(s As String)
+            SyncLock Results
+                Results.Add(s)
+            End SyncLock
+        End Sub
+        Public Overrides Sub GetModeResult(Result As e_ErrorType, Progmode As Boolean, AccessLevel As Byte, Testmode As Byte, Timeout As Byte)
+            Add("mode " & CInt(Result) & " " & Progmode & " " & AccessLevel)
+        End Sub
+        Public Overrides Sub RequestModeResult(Result As e_ErrorType, ShortAck As Boolean, RandomValue As UShort)
+            Add("request " & CInt(Result) & " " & ShortAck & " " & RandomValue)
+        End Sub
+        Public Overrides Sub ReadInfoNumbers_ID_Result(Result As e_ErrorType, ID As UShort, ByRef Contents() As clsInfoNumberContent)
+            Add("read " & CInt(Result) & " " & String.Join(",", Contents.Select(Function(c) c.InfoNumber & "=" & c.Content)))
+        End Sub
+    End Class
+
+    Shared Function Link(line As FakeLine, ByRef serializer As clsSerializer) As clsDataInterfaceChipCom
+        Dim di As New clsDataInterfaceChipCom
+        serializer = New clsSerializer With {.CommInterface = line}
+        di.CommInterface = serializer
+        serializer.AddClient(di)
+        Return di
+    End Function
+
+    ''' <summary>
+    ''' The first result of request(data interface, recorder) when the device answers with answer.
+    ''' </summary>
+    Shared Function Reply(request As Func(Of clsDataInterfaceChipCom, Recorder, e_ErrorType), answer() As Byte) As String
+        Dim line As New FakeLine With {.Answer = Function(t) answer}
+        Dim serializer As clsSerializer = Nothing
+        Dim rec As New Recorder
+        request(Link(line, serializer), rec)
+        Rig.WaitFor(Function() rec.Results.Count > 0, 5000)
+        Return rec.Results.FirstOrDefault
+    End Function
+
+    <Fact>
+    Sub Telegrams_CarryLengthAndCrc8_RepliesAreCheckedByBoth()
+        Dim line As New FakeLine With {.Answer = Function(t) New Byte() {5, 1, 7, 0, &H3C, &H1E}}
+        Dim serializer As clsSerializer = Nothing
+        Dim rec As New Recorder
+        Link(line, serializer).GetMode(rec)
+        Assert.True(Rig.WaitFor(Function() rec.Results.Count > 0, 5000))
+        Assert.Equal(New Byte() {2, &H11, &HBC}, line.Sent(0))
+        Assert.Equal("mode 1 True 7", rec.Results(0))
+        ' a wrong CRC, and a reply shorter than its length byte says
+        Assert.Equal("mode 4 False 0", Reply(Function(d, r) d.GetMode(r), {5, 1, 7, 0, &H3C, &H1F}))
+        Assert.Equal("mode 4 False 0", Reply(Function(d, r) d.GetMode(r), {5, 1, 7, &HD5}))
+    End Sub
+
+    <Fact>
+    Sub RefusedReply_IsNoShortAck_ErrorReply_GivesNoValue()
+        Assert.Equal("request 1 False 0", Reply(Function(d, r) d.RequestMode(r, 7, 0, 1234), {&H82}))
+        ' an error reply (last byte 255 - CRC) keeps Response and reads &H8000 for each number
+        Dim list() As clsInfoNumberContent = {New clsInfoNumberContent With {.InfoNumber = 3153}}
+        Assert.Equal("read 1 3153=32768", Reply(Function(d, r) d.ReadInfoNumbers_ID(r, 20, list), {3, 0, 0, &HFF - &H3A}))
+    End Sub
+
+End Class
