@@ -12,7 +12,7 @@ Partial Public Class frmDeviceFCU500
         check_P13(ParamCombo72, "P72")
         check_P13(ParamCombo73, "P73")
     End Sub
-    Private Sub CbbxP13_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CbbxP13.SelectedIndexChanged
+    Private Sub CbbxP13_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ParamCombo13.SelectedIndexChanged
         P13_changed()
     End Sub
     Private Sub VisibleParas(bVisible As Boolean)
@@ -145,7 +145,7 @@ Partial Public Class frmDeviceFCU500
         i = 3810    'Betriebszustände Slave 1
         iList(0) = New clsInfoNumberContent
         iList(0).Content = &H8000
-        iList(0).Result = e_ErrorType.MODBUS_NO_ERROR
+        iList(0).Result = e_ErrorType.SUCCESS
         iList(0).InfoNumber = i
         myDevice.myDataInterface.ReadInfoNumbers_ID(myDevice, 50, iList)
     End Sub
@@ -439,7 +439,7 @@ Partial Public Class frmDeviceFCU500
         Dim unit_for_Thermo$ = "K"
         ' P23 and P26 get K, or °F when the display unit is Fahrenheit. P24 and P25 get the
         ' display unit.
-        If myDevice.TempAnz.Unit = PrideToInterfaces.Types.e_TemperatureType.TEMP_F Then
+        If myDevice.TempAnz.Unit = PrideToInterfaces.Types.e_Temp_Unit.Fahrenheit Then
             unit_for_Thermo = "°F"
         End If
 

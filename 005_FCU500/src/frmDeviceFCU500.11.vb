@@ -63,9 +63,9 @@ Partial Public Class frmDeviceFCU500
         myDevice.Parametercontent.Add(Me.Lbl30.Text + " " + Me.LblP30.Text + ": " + Me.TxtBxP30.Text)
         myDevice.Parametercontent.Add(Me.Lbl31.Text + " " + Me.LblP31.Text + ": " + Me.CbbxP31.Text)
         sPre = ""
-        ' P40 to P47 get the "*" prefix when the window title contains "FO". P34 to P32 after them
+        ' P40 to P47 get the "*" prefix when the window title contains "F0". P34 to P32 after them
         ' never get it.
-        If Me.Text.Contains("FO") Then
+        If Me.Text.Contains("F0") Then
             sPre = "*"
         End If
         myDevice.Parametercontent.Add(sPre + Me.Lbl40.Text + " " + Me.LblP40.Text + ": " + Me.CbbxP40.Text)

@@ -44,60 +44,60 @@ Partial Public Class frmDeviceFCU500
 
                 ' Each dot is a 14.5 px circle at the position and in the color that GetLeftPos,
                 ' GetTopPos and GetColor return for the signal key.
-                BmpG.FillEllipse(GetColor("K1Data.EingangStart"), GetLeftPos("K1Data.EingangStart"), GetTopPos("K1Data.EingangStart"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.EingangVentilieren"), GetLeftPos("K1Data.EingangVentilieren"), GetTopPos("K1Data.EingangVentilieren"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.EingangReset"), GetLeftPos("K1Data.EingangReset"), GetTopPos("K1Data.EingangReset"), 14.5, 14.5)
+                BmpG.FillEllipse(GetColor("K1Data.EingangStart"), GetLeftPos("K1Data.EingangStart"), GetTopPos("K1Data.EingangStart"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.EingangVentilieren"), GetLeftPos("K1Data.EingangVentilieren"), GetTopPos("K1Data.EingangVentilieren"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.EingangReset"), GetLeftPos("K1Data.EingangReset"), GetTopPos("K1Data.EingangReset"), 14.5F, 14.5F)
 
                 ' The bus signals have no position of their own; each is drawn 28 px right of its
                 ' wired input, in the same row.
-                BmpG.FillEllipse(GetColor("K1Data.BusStart"), GetLeftPos("K1Data.EingangStart") + 28, GetTopPos("K1Data.EingangStart"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.BusVentilieren"), GetLeftPos("K1Data.EingangVentilieren") + 28, GetTopPos("K1Data.EingangVentilieren"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.BusReset"), GetLeftPos("K1Data.EingangReset") + 28, GetTopPos("K1Data.EingangReset"), 14.5, 14.5)
+                BmpG.FillEllipse(GetColor("K1Data.BusStart"), GetLeftPos("K1Data.EingangStart") + 28, GetTopPos("K1Data.EingangStart"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.BusVentilieren"), GetLeftPos("K1Data.EingangVentilieren") + 28, GetTopPos("K1Data.EingangVentilieren"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.BusReset"), GetLeftPos("K1Data.EingangReset") + 28, GetTopPos("K1Data.EingangReset"), 14.5F, 14.5F)
 
                 If FirmwareVersion >= 3 Then
                     ' Firmware 3 and later add the bus flap dots 22 and 43 px below the reset row,
                     ' and a bus dot in the flame-signal row.
-                    BmpG.FillEllipse(GetColor("K1Data.BusKlappeAUF"), GetLeftPos("K1Data.EingangStart") + 28, GetTopPos("K1Data.EingangReset") + 22, 14.5, 14.5)
-                    BmpG.FillEllipse(GetColor("K1Data.BusKlappeZU"), GetLeftPos("K1Data.EingangStart") + 28, GetTopPos("K1Data.EingangReset") + 43, 14.5, 14.5)
-                    BmpG.FillEllipse(GetColor("K1Data.K1Data.BusSPS"), GetLeftPos("K1Data.EingangStart") + 28, GetTopPos("K1Data.EingangRMFlammensignal"), 14.5, 14.5)
+                    BmpG.FillEllipse(GetColor("K1Data.BusKlappeAUF"), GetLeftPos("K1Data.EingangStart") + 28, GetTopPos("K1Data.EingangReset") + 22, 14.5F, 14.5F)
+                    BmpG.FillEllipse(GetColor("K1Data.BusKlappeZU"), GetLeftPos("K1Data.EingangStart") + 28, GetTopPos("K1Data.EingangReset") + 43, 14.5F, 14.5F)
+                    BmpG.FillEllipse(GetColor("K1Data.BusSPS"), GetLeftPos("K1Data.EingangStart") + 28, GetTopPos("K1Data.EingangRMFlammensignal"), 14.5F, 14.5F)
                 End If
 
-                BmpG.FillEllipse(GetColor("K1Data.EingangRMFlammensignal"), GetLeftPos("K1Data.EingangRMFlammensignal"), GetTopPos("K1Data.EingangRMFlammensignal"), 14.5, 14.5)
+                BmpG.FillEllipse(GetColor("K1Data.EingangRMFlammensignal"), GetLeftPos("K1Data.EingangRMFlammensignal"), GetTopPos("K1Data.EingangRMFlammensignal"), 14.5F, 14.5F)
 
-                BmpG.FillEllipse(GetColor("K1Data.EingangRMGeblaese"), GetLeftPos("K1Data.EingangRMGeblaese"), GetTopPos("K1Data.EingangRMGeblaese"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.EingangTC"), GetLeftPos("K1Data.EingangTC"), GetTopPos("K1Data.EingangTC"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.EingangNothalt"), GetLeftPos("K1Data.EingangNothalt"), GetTopPos("K1Data.EingangNothalt"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.EingangGasMin"), GetLeftPos("K1Data.EingangGasMin"), GetTopPos("K1Data.EingangGasMin"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.EingangGasMax"), GetLeftPos("K1Data.EingangGasMax"), GetTopPos("K1Data.EingangGasMax"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.EingangLuftMin"), GetLeftPos("K1Data.EingangLuftMin"), GetTopPos("K1Data.EingangLuftMin"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.EingangPurge"), GetLeftPos("K1Data.EingangPurge"), GetTopPos("K1Data.EingangPurge"), 14.5, 14.5)
+                BmpG.FillEllipse(GetColor("K1Data.EingangRMGeblaese"), GetLeftPos("K1Data.EingangRMGeblaese"), GetTopPos("K1Data.EingangRMGeblaese"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.EingangTC"), GetLeftPos("K1Data.EingangTC"), GetTopPos("K1Data.EingangTC"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.EingangNothalt"), GetLeftPos("K1Data.EingangNothalt"), GetTopPos("K1Data.EingangNothalt"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.EingangGasMin"), GetLeftPos("K1Data.EingangGasMin"), GetTopPos("K1Data.EingangGasMin"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.EingangGasMax"), GetLeftPos("K1Data.EingangGasMax"), GetTopPos("K1Data.EingangGasMax"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.EingangLuftMin"), GetLeftPos("K1Data.EingangLuftMin"), GetTopPos("K1Data.EingangLuftMin"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.EingangPurge"), GetLeftPos("K1Data.EingangPurge"), GetTopPos("K1Data.EingangPurge"), 14.5F, 14.5F)
 
-                BmpG.FillEllipse(GetColor("K1Data.EingangRMKlappe"), GetLeftPos("K1Data.EingangRMKlappe"), GetTopPos("K1Data.EingangRMKlappe"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.EingangKlemme51"), GetLeftPos("K1Data.EingangKlemme51"), GetTopPos("K1Data.EingangKlemme51"), 14.5, 14.5)
+                BmpG.FillEllipse(GetColor("K1Data.EingangRMKlappe"), GetLeftPos("K1Data.EingangRMKlappe"), GetTopPos("K1Data.EingangRMKlappe"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.EingangKlemme51"), GetLeftPos("K1Data.EingangKlemme51"), GetTopPos("K1Data.EingangKlemme51"), 14.5F, 14.5F)
 
-                BmpG.FillEllipse(GetColor("K1Data.EingangKlemme65"), GetLeftPos("K1Data.EingangKlemme65"), GetTopPos("K1Data.EingangKlemme65"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.EingangKlemme66"), GetLeftPos("K1Data.EingangKlemme66"), GetTopPos("K1Data.EingangKlemme66"), 14.5, 14.5)
+                BmpG.FillEllipse(GetColor("K1Data.EingangKlemme65"), GetLeftPos("K1Data.EingangKlemme65"), GetTopPos("K1Data.EingangKlemme65"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.EingangKlemme66"), GetLeftPos("K1Data.EingangKlemme66"), GetTopPos("K1Data.EingangKlemme66"), 14.5F, 14.5F)
 
-                BmpG.FillEllipse(GetColor("K1Data.EingangBetriebsbereit"), GetLeftPos("K1Data.EingangBetriebsbereit"), GetTopPos("K1Data.EingangBetriebsbereit"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.EingangKlemme68"), GetLeftPos("K1Data.EingangKlemme68"), GetTopPos("K1Data.EingangKlemme68"), 14.5, 14.5)
+                BmpG.FillEllipse(GetColor("K1Data.EingangBetriebsbereit"), GetLeftPos("K1Data.EingangBetriebsbereit"), GetTopPos("K1Data.EingangBetriebsbereit"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.EingangKlemme68"), GetLeftPos("K1Data.EingangKlemme68"), GetTopPos("K1Data.EingangKlemme68"), 14.5F, 14.5F)
 
-                BmpG.FillEllipse(GetColor("K1Data.EingangSTB"), GetLeftPos("K1Data.EingangSTB"), GetTopPos("K1Data.EingangSTB"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.EingangSTW"), GetLeftPos("K1Data.EingangSTW"), GetTopPos("K1Data.EingangSTW"), 14.5, 14.5)
+                BmpG.FillEllipse(GetColor("K1Data.EingangSTB"), GetLeftPos("K1Data.EingangSTB"), GetTopPos("K1Data.EingangSTB"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.EingangSTW"), GetLeftPos("K1Data.EingangSTW"), GetTopPos("K1Data.EingangSTW"), 14.5F, 14.5F)
 
-                BmpG.FillEllipse(GetColor("K1Data.AusgangBetrieb"), GetLeftPos("K1Data.AusgangBetrieb"), GetTopPos("K1Data.AusgangBetrieb"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.AusgangStoerung"), GetLeftPos("K1Data.AusgangStoerung"), GetTopPos("K1Data.AusgangStoerung"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.AusgangPurge"), GetLeftPos("K1Data.AusgangPurge"), GetTopPos("K1Data.AusgangPurge"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.AusgangSicherheitskette"), GetLeftPos("K1Data.AusgangSicherheitskette"), GetTopPos("K1Data.AusgangSicherheitskette"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.AusgangHTBetrieb"), GetLeftPos("K1Data.AusgangHTBetrieb"), GetTopPos("K1Data.AusgangHTBetrieb"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.AusgangLDS"), GetLeftPos("K1Data.AusgangLDS"), GetTopPos("K1Data.AusgangLDS"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.AusgangV1"), GetLeftPos("K1Data.AusgangV1"), GetTopPos("K1Data.AusgangV1"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.AusgangV2"), GetLeftPos("K1Data.AusgangV2"), GetTopPos("K1Data.AusgangV2"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.AusgangV3"), GetLeftPos("K1Data.AusgangV3"), GetTopPos("K1Data.AusgangV3"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.AusgangReglerfreigabe"), GetLeftPos("K1Data.AusgangReglerfreigabe"), GetTopPos("K1Data.AusgangReglerfreigabe"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.AusgangKlappeAuf"), GetLeftPos("K1Data.AusgangKlappeAuf"), GetTopPos("K1Data.AusgangKlappeAuf"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.AusgangKlappeZu"), GetLeftPos("K1Data.AusgangKlappeZu"), GetTopPos("K1Data.AusgangKlappeZu"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.AusgangKlappeZuend"), GetLeftPos("K1Data.AusgangKlappeZuend"), GetTopPos("K1Data.AusgangKlappeZuend"), 14.5, 14.5)
-                BmpG.FillEllipse(GetColor("K1Data.AusgangGeblaese"), GetLeftPos("K1Data.AusgangGeblaese"), GetTopPos("K1Data.AusgangGeblaese"), 14.5, 14.5)
+                BmpG.FillEllipse(GetColor("K1Data.AusgangBetrieb"), GetLeftPos("K1Data.AusgangBetrieb"), GetTopPos("K1Data.AusgangBetrieb"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.AusgangStoerung"), GetLeftPos("K1Data.AusgangStoerung"), GetTopPos("K1Data.AusgangStoerung"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.AusgangPurge"), GetLeftPos("K1Data.AusgangPurge"), GetTopPos("K1Data.AusgangPurge"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.AusgangSicherheitskette"), GetLeftPos("K1Data.AusgangSicherheitskette"), GetTopPos("K1Data.AusgangSicherheitskette"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.AusgangHTBetrieb"), GetLeftPos("K1Data.AusgangHTBetrieb"), GetTopPos("K1Data.AusgangHTBetrieb"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.AusgangLDS"), GetLeftPos("K1Data.AusgangLDS"), GetTopPos("K1Data.AusgangLDS"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.AusgangV1"), GetLeftPos("K1Data.AusgangV1"), GetTopPos("K1Data.AusgangV1"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.AusgangV2"), GetLeftPos("K1Data.AusgangV2"), GetTopPos("K1Data.AusgangV2"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.AusgangV3"), GetLeftPos("K1Data.AusgangV3"), GetTopPos("K1Data.AusgangV3"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.AusgangReglerfreigabe"), GetLeftPos("K1Data.AusgangReglerfreigabe"), GetTopPos("K1Data.AusgangReglerfreigabe"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.AusgangKlappeAuf"), GetLeftPos("K1Data.AusgangKlappeAuf"), GetTopPos("K1Data.AusgangKlappeAuf"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.AusgangKlappeZu"), GetLeftPos("K1Data.AusgangKlappeZu"), GetTopPos("K1Data.AusgangKlappeZu"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.AusgangKlappeZuend"), GetLeftPos("K1Data.AusgangKlappeZuend"), GetTopPos("K1Data.AusgangKlappeZuend"), 14.5F, 14.5F)
+                BmpG.FillEllipse(GetColor("K1Data.AusgangGeblaese"), GetLeftPos("K1Data.AusgangGeblaese"), GetTopPos("K1Data.AusgangGeblaese"), 14.5F, 14.5F)
 
                 PictureBox2.Image = Bmp
             End If
@@ -119,6 +119,17 @@ Partial Public Class frmDeviceFCU500
             ' stay ahead of them.
             Dim tmptxt As String = GetCbbxText(CbBxHBStep, myDevice.K1Data.StepHB)
             tmptxt = GetCbbxText(CbBxHBModus, myDevice.K1Data.ModusHB)
+
+            ' Controller release: once set it holds while the burner is in operation, at maximum or
+            ' minimum load or in the matching manual steps; it is set from operation or while the
+            ' flap is driven in adjust mode.
+            If bRegfreigabe Then
+                bRegfreigabe = (cbBxBetriebsStatus.SelectedIndex = 11 Or cbBxBetriebsStatus.SelectedIndex = 5 Or cbBxBetriebsStatus.SelectedIndex = 15 Or CbBxHBStep.SelectedIndex = 17 Or CbBxHBStep.SelectedIndex = 18 Or CbBxHBStep.SelectedIndex = 20 Or CbBxHBStep.SelectedIndex = 21) Or ((CbBxKlappeJust.SelectedIndex = 3) And (BtnHBBack.Tag = 1))
+            Else
+                bRegfreigabe = (cbBxBetriebsStatus.SelectedIndex = 11) Or ((CbBxKlappeJust.SelectedIndex = 3) And (BtnHBBack.Tag = 1))
+            End If
+            bRegfreigabeButtons = cbBxBetriebsStatus.SelectedIndex = 11 Or cbBxBetriebsStatus.SelectedIndex = 5 Or cbBxBetriebsStatus.SelectedIndex = 15 Or cbBxBetriebsStatus.SelectedIndex = 17 Or cbBxBetriebsStatus.SelectedIndex = 18
+            ChkBxFreigabeButtons.Checked = bRegfreigabeButtons
 
             ' Passing the combo's own SelectedIndex returns its current text; with no selection
             ' (-1) the result is "".
@@ -183,7 +194,7 @@ Partial Public Class frmDeviceFCU500
                 Dim list(0) As clsInfoNumberContent
                 list(0) = New clsInfoNumberContent
                 list(0).Content = 0 + &H8000
-                list(0).Result = e_ErrorType.eOK
+                list(0).Result = e_ErrorType.SUCCESS
                 list(0).InfoNumber = 3810          'minimal geändert weil Branderstating nicht mehr möglich in abs, dort wird Brenner 0 hart auf Wert von 1 umgestellt
                 myDevice.myDataInterface.ReadInfoNumbers_ID(myDevice, 50, list)           'Versand Queue 50 sonst HB verloren
             End If

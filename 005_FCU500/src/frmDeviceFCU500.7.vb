@@ -339,11 +339,11 @@ Partial Public Class frmDeviceFCU500
 
                         If (PardiDlg.Match > 0) Then
                             ' Progmode is confirmed only when the value entered in the dialog
-                            ' equals the device's CodierschalterAdr. That address is then passed
-                            ' as a Byte with the result.
+                            ' equals the device's CodierschalterAdr, and the device then goes on
+                            ' as on a programming mode acknowledge (&H81).
                             If (myDevice.Identification.CodierschalterAdr = CType(PardiDlg.Password, UInt16)) Then
                                 myDevice.StateParaRW = clsDeviceFCU500.eStatePara.Ethernet_OK
-                                myDevice.SetProgrammingModeResult(PrideToInterfaces.Types.e_ErrorType.e_NoError, CType(myDevice.Identification.CodierschalterAdr, Byte))
+                                myDevice.SetProgrammingModeResult(PrideToInterfaces.Types.e_ErrorType.SUCCESS, &H81)
                             Else
                                 CancelSearch = True
                             End If
@@ -459,7 +459,7 @@ Partial Public Class frmDeviceFCU500
                         If (PardiDlg.Match > 0) Then
                             If (myDevice.Identification.CodierschalterAdr = CType(PardiDlg.Password, UInt16)) Then
                                 myDevice.StatePINRW = clsDeviceFCU500.eStatePara.Ethernet_OK
-                                myDevice.SetProgrammingModeResult(PrideToInterfaces.Types.e_ErrorType.e_NoError, CType(myDevice.Identification.CodierschalterAdr, Byte))
+                                myDevice.SetProgrammingModeResult(PrideToInterfaces.Types.e_ErrorType.SUCCESS, &H81)
                             Else
                                 CancelSearch = True
                             End If

@@ -546,15 +546,15 @@ Partial Public Class frmDeviceFCU500
 
 #Region "TC Parameter"
     Private Sub TCParameter_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TCParameter.SelectedIndexChanged
-        ' Tabs 0 to 4 share one parameter read, and tab 5 has its own. Each aDataRead flag lets
-        ' its read run only once.
-        If TCParameter.SelectedIndex < 5 Then
+        ' The parameter tabs before Extras share one parameter read, and Extras has its own. Each
+        ' aDataRead flag lets its read run only once.
+        If TCParameter.SelectedIndex < TCParameter.TabPages.IndexOf(TbPgExtras) Then
             If Not aDataRead(0) Then
                 BtnParasRead_Click(Me, eventArgs)
                 aDataRead(0) = True
             End If
         End If
-        If TCParameter.SelectedIndex = 5 Then
+        If TCParameter.SelectedTab Is TbPgExtras Then
             If Not aDataRead(1) Then
                 BtnReadKdName_Click(Me, eventArgs)
                 aDataRead(1) = True

@@ -6,6 +6,10 @@ Public Class frmPasswordDlg
     ''' </summary>
     Private vMatch As Integer
     Public bDevice_ID As Boolean = False
+    ''' <summary>
+    ''' Firmware string of the device the dialog asks for; set by the caller.
+    ''' </summary>
+    Public Version As String
     Private iPW As Integer
 
     Public ReadOnly Property Match() As Integer

@@ -38,6 +38,7 @@ Partial Public Class Types
         PN_OPT = 7
         EIP_OPT = 8
         MB_OPT = 9
+        SimulationData = 10
     End Enum
 
     Public Enum e_ComType As Integer
@@ -55,6 +56,11 @@ Partial Public Class Types
         PsydoZone = 4
         Burner = 5
         SensorActor = 6
+        II_Level = 7
+        System500 = 8
+        Simulation_Data = 9
+        NorCAN_8 = 10
+        LESS_UniversalVehicleCommunication = 11
     End Enum
 
     ''' <summary>
@@ -172,6 +178,7 @@ Partial Public Class Types
         F006_CHANGE = 5
         WS_CHANGE = 6
         F002B_CHANGE = 7
+        standard = 8
     End Enum
 
     Public Enum e_ProcessDataType As Integer
