@@ -1,12 +1,35 @@
-Imports PrideToInterfaces.Types, PrideToInterfaces.iDeviceTool
+Imports PrideToInterfaces.Types
 Imports PrideToInterfaces
 Public Class clsDeviceTool : Inherits PrideToInterfaces.clsBaseDeviceTool
     Implements PrideToInterfaces.iCallbackDataInterface
 
-    Dim vDeviceToolInfo As clsDeviceToolInfo
-    Public Overrides Function Info() As clsDeviceToolInfo
+    Dim vDeviceToolInfo As iDeviceTool.clsDeviceToolInfo
+    Public Overrides Function Info() As iDeviceTool.clsDeviceToolInfo
         Return vDeviceToolInfo
     End Function
+
+    ''' <summary>
+    ''' Registers the ten variants: 0 to 4 on "510" hardware, 5 to 9 the same on "520", in the
+    ''' order GetNewDevice and GetNewDeviceByIdent number them.
+    ''' </summary>
+    Public Sub New()
+        vDeviceToolInfo.Name = "FDU500"
+        vDeviceToolInfo.Family = "System500"
+        vDeviceToolInfo.DeviceTool = Me
+        ReDim vDeviceToolInfo.Variants(9)
+        For ii As Integer = 0 To vDeviceToolInfo.Variants.Length - 1
+            Dim hw As String = If(ii < 5, "FDU510", "FDU520")
+            vDeviceToolInfo.Variants(ii).Name = hw
+            vDeviceToolInfo.Variants(ii).Description = hw & " " & (ii Mod 5).ToString
+            vDeviceToolInfo.Variants(ii).Picture = My.Resources.FDU
+            vDeviceToolInfo.Variants(ii).SupportedComInterface = Types.e_ComInterfaces.OPT
+            vDeviceToolInfo.Variants(ii).CommStructure = New Types.e_CommStructure() {Types.e_CommStructure.II_Level}
+            vDeviceToolInfo.Variants(ii).key = "NC_System500_" & hw & "_" & (ii Mod 5).ToString
+            vDeviceToolInfo.Variants(ii).DeviceTool = Me
+            vDeviceToolInfo.Variants(ii).PluggedCommStructure = Types.e_CommStructure.System500
+            vDeviceToolInfo.Variants(ii).VariantNumber = ii
+        Next
+    End Sub
     ''' <summary>
     ''' Wraps the window so its events can be passed on to the host. myFramework must be set before
     ''' the window raises any event.
@@ -127,37 +150,37 @@ Public Class clsDeviceTool : Inherits PrideToInterfaces.clsBaseDeviceTool
     ''' <summary>
     ''' The callback interface methods below accept results and deliberately do nothing with them.
     ''' </summary>
-    Public Sub ConfirmModeResult(Result As e_ErrorType, Data As Byte)
+    Public Sub ConfirmModeResult(Result As e_ErrorType, Data As Byte) Implements iCallbackDataInterface.ConfirmModeResult
     End Sub
 
-    Public Sub DataExchangeResult(Result As e_ErrorType, Data() As Byte)
+    Public Sub DataExchangeResult(Result As e_ErrorType, Data() As Byte) Implements iCallbackDataInterface.DataExchangeResult
     End Sub
 
-    Public Sub DirectReadResult(Result As e_ErrorType, Data() As Byte)
+    Public Sub DirectReadResult(Result As e_ErrorType, Data() As Byte) Implements iCallbackDataInterface.DirectReadResult
     End Sub
 
-    Public Sub DirectRead_ID_Result(Result As e_ErrorType, ID As UInt16, ByRef Data() As clsDirectDataContent)
+    Public Sub DirectRead_ID_Result(Result As e_ErrorType, ID As UInt16, ByRef Data() As clsDirectDataContent) Implements iCallbackDataInterface.DirectRead_ID_Result
     End Sub
 
-    Public Sub DirectWriteResult(Result As e_ErrorType)
+    Public Sub DirectWriteResult(Result As e_ErrorType) Implements iCallbackDataInterface.DirectWriteResult
     End Sub
 
-    Public Sub DirectWrite_ID_Result(Result As e_ErrorType, ID As UInt16, ByRef Data() As clsDirectDataContent)
+    Public Sub DirectWrite_ID_Result(Result As e_ErrorType, ID As UInt16, ByRef Data() As clsDirectDataContent) Implements iCallbackDataInterface.DirectWrite_ID_Result
     End Sub
 
-    Public Sub GetModeResult(Result As e_ErrorType, Progmode As Boolean, AccessLevel As Byte, Testmode As Byte, Timeout As Byte)
+    Public Sub GetModeResult(Result As e_ErrorType, Progmode As Boolean, AccessLevel As Byte, Testmode As Byte, Timeout As Byte) Implements iCallbackDataInterface.GetModeResult
     End Sub
 
-    Public Sub ReadInfoNumbersResult(Result As e_ErrorType, ByRef Contents() As clsInfoNumberContent)
+    Public Sub ReadInfoNumbersResult(Result As e_ErrorType, ByRef Contents() As clsInfoNumberContent) Implements iCallbackDataInterface.ReadInfoNumbersResult
     End Sub
 
-    Public Sub ReadInfoNumbers_ID_Result(Result As e_ErrorType, ID As UInt16, ByRef Contents() As clsInfoNumberContent)
+    Public Sub ReadInfoNumbers_ID_Result(Result As e_ErrorType, ID As UInt16, ByRef Contents() As clsInfoNumberContent) Implements iCallbackDataInterface.ReadInfoNumbers_ID_Result
     End Sub
 
-    Public Sub RequestModeResult(Result As e_ErrorType, ShortAck As Boolean, RandomValue As UShort)
+    Public Sub RequestModeResult(Result As e_ErrorType, ShortAck As Boolean, RandomValue As UShort) Implements iCallbackDataInterface.RequestModeResult
     End Sub
 
-    Public Sub ServiceRequestResult(Result As e_ErrorType, Data1 As Byte, Data2 As Byte)
+    Public Sub ServiceRequestResult(Result As e_ErrorType, Data1 As Byte, Data2 As Byte) Implements iCallbackDataInterface.ServiceRequestResult
     End Sub
     Sub ReadK9_1_ResponseResult(Result As e_ErrorType, ID As UInt16, offset As UInt16, Data As Byte()) Implements iCallbackDataInterface.ReadK9_1_ResponseResult
 
@@ -165,13 +188,13 @@ Public Class clsDeviceTool : Inherits PrideToInterfaces.clsBaseDeviceTool
     Sub ServiceRequestResponseResult(Result As e_ErrorType, TelType As Byte, Cmd As UInt16, Para1 As Byte, Para2 As Byte, Data1 As Byte, Data2 As Byte, Data3 As Byte) Implements iCallbackDataInterface.ServiceRequestResponseResult
 
     End Sub
-    Public Sub SetProgrammingModeResult(Result As e_ErrorType, Data As Byte)
+    Public Sub SetProgrammingModeResult(Result As e_ErrorType, Data As Byte) Implements iCallbackDataInterface.SetProgrammingModeResult
     End Sub
 
-    Public Sub WriteInfoNumbersResult(Result As e_ErrorType, ByRef Contents() As clsInfoNumberContent)
+    Public Sub WriteInfoNumbersResult(Result As e_ErrorType, ByRef Contents() As clsInfoNumberContent) Implements iCallbackDataInterface.WriteInfoNumbersResult
     End Sub
 
-    Public Sub WriteInfoNumbers_ID_Result(Result As e_ErrorType, ID As UInt16, ByRef Contents() As clsInfoNumberContent)
+    Public Sub WriteInfoNumbers_ID_Result(Result As e_ErrorType, ID As UInt16, ByRef Contents() As clsInfoNumberContent) Implements iCallbackDataInterface.WriteInfoNumbers_ID_Result
     End Sub
     Public Sub RX(Result As e_ErrorType, Data() As Byte) Implements iCallbackDataInterface.RX
     End Sub
@@ -187,7 +210,7 @@ Public Class clsDeviceTool : Inherits PrideToInterfaces.clsBaseDeviceTool
     ''' "51" and 5–9 for "52", matching the variant numbers in GetNewDevice. Example: Geraetetyp 2
     ''' on hardware "520" gives index 7.
     ''' </summary>
-    Public Overrides Function GetNewDeviceByIdent(IdentData As clsIdentifikation, ByRef variantInfo As s_Variant) As iDevice
+    Public Overrides Function GetNewDeviceByIdent(IdentData As clsIdentifikation, ByRef variantInfo As iDeviceTool.s_Variant) As iDevice
         Dim newdevice As New clsDeviceFDU500
 
         Dim variantNo As Integer

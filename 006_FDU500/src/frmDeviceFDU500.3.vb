@@ -130,15 +130,15 @@ Partial Public Class frmDeviceFDU500
 
     Private Sub ReceiveMyMessage(ByVal sender As Object, ByVal e As PrideToInterfaces.Types.messageEventArgs)
         Select Case e.wMessage
-            Case PrideToInterfaces.Types.DEVICE_MESSAGE.UPDATE_DEVICE_LANGUAGE
+            Case PrideToInterfaces.Types.e_MessageId.NAME_CHANGED
                 SetFrmText()
-            Case PrideToInterfaces.Types.DEVICE_MESSAGE.USER_LOGIN
+            Case PrideToInterfaces.Types.e_MessageId.LOGIN_CHANGED
                 ' Buttons are updated before Key_Type and Key_UserID are stored from the message.
                 Disable_enable_buttons()
                 myDevice.Key_Type = e.lParam
                 myDevice.Key_UserID = CUShort(e.wParam)
                 Exit Select
-            Case PrideToInterfaces.Types.DEVICE_MESSAGE.USER_LOGOUT
+            Case PrideToInterfaces.Types.e_MessageId.OFFLINE_ONLINE_STATUS
                 Disable_enable_buttons()
                 If (myDevice.Identification.BeOnline) Then
                     ' After logout the hardware parameters are read once, unless they were read
@@ -150,7 +150,7 @@ Partial Public Class frmDeviceFDU500
                         If (TC.SelectedIndex = 0 Or TC.SelectedIndex = 1) Then
                             ResetProcessvalues()
                             myDevice.LogData.K1Data(0) = 1
-                            myDevice.SendMessage2Device(0, clsPCANusb.CMD_CODE.K1, myDevice.K1Typ, myDevice.K1Version)
+                            myDevice.SendMessage2Device(0, Types.e_MessageId.START_K1, myDevice.K1Typ, myDevice.K1Version)
                             TimerProzesswerte.Enabled = True
                             iCountTimeout = 0
                         End If
@@ -158,8 +158,8 @@ Partial Public Class frmDeviceFDU500
                 Else
                     Debug.Print("Off line")
                 End If
-            Case PrideToInterfaces.Types.DEVICE_MESSAGE.ERROR_RECEIVED
-            Case PrideToInterfaces.Types.DEVICE_MESSAGE.SHOW_UNITS
+            Case PrideToInterfaces.Types.e_MessageId.ERROR_RECEIVED
+            Case PrideToInterfaces.Types.e_MessageId.TEMPERATURE_DISPLAY_CHANGED
                 changeLabel(pnlUserMaxValue)
                 changeLabel(pnlMaxValue)
                 changeLabel(grpBxPrStatus2)
@@ -288,7 +288,7 @@ Partial Public Class frmDeviceFDU500
         BtnResetUserStat.Enabled = (online And Not DataRW(RW.READUSERSTATISTIK)) And Not DataRW(RW.RESETUSERCOUNTER)
         BtnReadStat.Enabled = (online And Not DataRW(RW.READSTATISTIK)) And Not DataRW(RW.RESETCOUNTER)
         btnResetStat.Visible = myDevice.CurrentUserRole = 8
-        btnResetStat.Enabled = (online And Not DataRW(RW.READSTATISTIK)) And Not DataRW(RW.RESETUSERCOUNTER)
+        btnResetStat.Enabled = (online And Not DataRW(RW.READSTATISTIK)) And Not DataRW(RW.RESETCOUNTER)
         BtnSaveStat.Visible = Not (myDevice.CurrentUserRole = 8)
         BtnSaveStat.Visible = True
         TxtBxHWPara1.Enabled = myDevice.CurrentUserRole >= 7
@@ -302,7 +302,7 @@ Partial Public Class frmDeviceFDU500
             If (TC.SelectedIndex = 0 Or TC.SelectedIndex = 1) And Not (TimerK5.Enabled) Then
                 myDevice.LogData.K1Data(0) = 1
                 ResetProcessvalues()
-                myDevice.SendMessage2Device(0, clsPCANusb.CMD_CODE.K1, myDevice.K1Typ, myDevice.K1Version)
+                myDevice.SendMessage2Device(0, Types.e_MessageId.START_K1, myDevice.K1Typ, myDevice.K1Version)
                 TimerProzesswerte.Enabled = True
                 iCountTimeout = 0
             End If
@@ -360,7 +360,7 @@ Partial Public Class frmDeviceFDU500
         ' Resetting statistics is offered only to role 8. History reset, hardware parameter
         ' editing and the device tab need role 7 or higher.
         btnResetStat.Visible = myDevice.CurrentUserRole = 8
-        btnResetStat.Enabled = (online And Not DataRW(RW.READSTATISTIK)) And Not DataRW(RW.RESETUSERCOUNTER)
+        btnResetStat.Enabled = (online And Not DataRW(RW.READSTATISTIK)) And Not DataRW(RW.RESETCOUNTER)
         BtnSaveStat.Visible = Not (myDevice.CurrentUserRole = 8)
         BtnSaveStat.Visible = True
         TxtBxHWPara1.Enabled = myDevice.CurrentUserRole >= 7
@@ -391,7 +391,7 @@ Partial Public Class frmDeviceFDU500
             If (TC.SelectedIndex = 0 Or TC.SelectedIndex = 1) And Not (TimerK5.Enabled) Then
                 myDevice.LogData.K1Data(0) = 1
                 ResetProcessvalues()
-                myDevice.SendMessage2Device(0, clsPCANusb.CMD_CODE.K1, myDevice.K1Typ, myDevice.K1Version)
+                myDevice.SendMessage2Device(0, Types.e_MessageId.START_K1, myDevice.K1Typ, myDevice.K1Version)
                 TimerK5.Enabled = True
                 TimerProzesswerte.Enabled = True
                 iCountTimeout = 0

@@ -59,7 +59,7 @@ Partial Public Class frmDeviceFDU500
 
         If IsNothing(myDevice.K5TestBenchParas) Then
             myDevice.K5TestBenchParas = New clsDeviceFDU500.clsListInfonumbers
-            myDevice.Init_ListInfonumbers(myDevice.K5TestBenchParas, 9, clsDeviceFDU500.Listtag.TestBenchParas)
+            myDevice.Init_ListInfonumbers(myDevice.K5TestBenchParas, 10, clsDeviceFDU500.Listtag.TestBenchParas)
         End If
 
 
@@ -73,12 +73,12 @@ Partial Public Class frmDeviceFDU500
             End If
         End If
 
-        myDevice.setInfoNrData(e_ParameterArea.Parameter, myDevice.K5Paras)
-        myDevice.setInfoNrData(e_ParameterArea.Diagnose, myDevice.K5NfsParas)
-        myDevice.setInfoNrData(e_ParameterArea.Communication, myDevice.K5InterfaceParas)
-        myDevice.setInfoNrData(e_ParameterArea.TestBench, myDevice.K5TestBenchParas)
+        myDevice.setInfoNrData(e_ParameterArea.APPLICATION_PARAMETER, myDevice.K5Paras)
+        myDevice.setInfoNrData(e_ParameterArea.NFS_PARAMETER, myDevice.K5NfsParas)
+        myDevice.setInfoNrData(e_ParameterArea.INTERFACE_PARAMETER, myDevice.K5InterfaceParas)
+        myDevice.setInfoNrData(e_ParameterArea.TESTBENCH_PARAMETER, myDevice.K5TestBenchParas)
         If Not myDevice.Identification.FWString.Contains("2000105114") Then
-            myDevice.setInfoNrData(e_ParameterArea.Features, myDevice.K5FeatureParas)
+            myDevice.setInfoNrData(e_ParameterArea.FEATURE_PARAMETER, myDevice.K5FeatureParas)
         End If
 
         If IsNothing(myDevice.RalravioStatEdit) Then
@@ -159,7 +159,7 @@ Partial Public Class frmDeviceFDU500
         myDevice.K5History.InitViewItem(1, 3459, clsDeviceFDU500.clsListInfonumbers.GUIElem.CheckBox, 1, 0, 0, 65535, 5, 0, 0)
 
         If IsNothing(myDevice.K5KundenName) Then
-            myDevice.Init_ListInfonumbers(myDevice.K5KundenName, 10, clsDeviceFDU500.Listtag.KdName)
+            myDevice.Init_ListInfonumbers(myDevice.K5KundenName, 11, clsDeviceFDU500.Listtag.KdName)
         End If
 
         ' Slots 0 to 10 inclusive, eleven entries, map to infonumbers 3886 to 3896.
@@ -278,13 +278,11 @@ Partial Public Class frmDeviceFDU500
             Next
         End If
 
-        ' This loop runs last, so whatever was assigned above, every entry ends up True except
-        ' index 2, which ends up False.
+        ' Every entry but index 2 (the hardware parameters) ends up True; index 2 keeps what was
+        ' assigned above.
         For i As Integer = 0 To aDataRead.Length - 1
             If i <> 2 Then
                 aDataRead(i) = True
-            Else
-                aDataRead(i) = False 'Hallsensorwert
             End If
         Next
 
@@ -323,7 +321,7 @@ Partial Public Class frmDeviceFDU500
         Me.Height = 600
 
     End Sub
-    Private Sub TbPgUserStat__Resize(sender As Object, e As System.EventArgs)
+    Private Sub TbPgUserStat__Resize(sender As Object, e As System.EventArgs) Handles TbPgUserStat_.Resize
         Dim iPanelHeight As UInt16
 
         ' The scroll bars are configured while AutoScroll is off, and AutoScroll is turned back on
@@ -404,7 +402,7 @@ Partial Public Class frmDeviceFDU500
 
         End Try
     End Sub
-    Private Sub TbPgStat_ges_Resize(sender As Object, e As System.EventArgs)
+    Private Sub TbPgStat_ges_Resize(sender As Object, e As System.EventArgs) Handles TbPgStat_ges.Resize
         ' These four values are computed before any check, unlike the user-statistics layout. If
         ' the tab is lower than 5 * PanelOffset plus the button height, the quotient is negative,
         ' does not fit UInt16 and raises OverflowException outside the Try below.

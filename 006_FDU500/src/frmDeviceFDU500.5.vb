@@ -428,10 +428,10 @@ Partial Public Class frmDeviceFDU500
                         ' The flag is set before Start. Later ticks in status 12 therefore skip
                         ' the launch, and nothing in this method clears the flag again.
                         myDevice.isProcessStarted = True
-                        checksumProcess.StartInfo.FileName = "checksum.exe"
+                        checksumProcess.StartInfo.FileName = IO.Path.Combine(My.Application.Info.DirectoryPath, "checksum.exe")
                         ' The tool receives one argument in the form "<language>,<firmware
-                        ' string>".
-                        checksumProcess.StartInfo.Arguments = Trans.CurrentLanguage.ToString() & "," & myDevice.Identification.FWString.ToString()
+                        ' string>"; it knows the language "de" and takes anything else as English.
+                        checksumProcess.StartInfo.Arguments = If(Trans.CurrentLanguage = clsDLLMLSupport.eLanguage.Deutsch, "de", "en") & "," & myDevice.Identification.FWString.ToString()
 
                         Dim err As Boolean = checksumProcess.Start()
                         checksumProcess.WaitForExit()

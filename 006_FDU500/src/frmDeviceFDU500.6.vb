@@ -262,11 +262,11 @@ Partial Public Class frmDeviceFDU500
                 End If
                 If myDevice.UserOutputCounterEdit.ItemAvail(iInfo) Then
                 Else
+                    myDevice.UserOutputCounterEdit.AddItem(iInfo, GetOutputCounterText(iInfo))
                     setProgbar(ProgressBarUserStat, 1)
                     pnlUserOutputCounter.AutoScrollPosition = New System.Drawing.Point()
                     ArrangeEdits(myDevice.UserOutputCounterEdit, pnlUserOutputCounter)
                     ProgressBarUserStat.Visible = False
-                    myDevice.UserOutputCounterEdit.AddItem(iInfo, GetOutputCounterText(iInfo))
 
                 End If
             End If

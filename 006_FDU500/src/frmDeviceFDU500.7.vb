@@ -94,6 +94,7 @@ Partial Public Class frmDeviceFDU500
                     TxtBxNewPIN.Text = ""
                     TxtBxNewPIN2.Text = ""
                     DataRW(6) = False
+                    TimerServices.Enabled = True
                 End If
 
                 If (myDevice.StatePINRW = clsDeviceFDU500.eStatePara.Abort) Then
@@ -126,7 +127,7 @@ Partial Public Class frmDeviceFDU500
                             ' an exception at this point.
                             If myDevice.Identification.CodierschalterAdr = CUShort(dlg.Password) Then
                                 myDevice.StatePINRW = clsDeviceFDU500.eStatePara.Ethernet_OK
-                                myDevice.SetProgrammingModeResult(Types.e_ErrorType.Ok, Types.e_Command.SetProgrammingMode)
+                                myDevice.SetProgrammingModeResult(Types.e_ErrorType.SUCCESS, Types.e_Command.SetProgrammingMode)
                             Else
                                 ethWmgr = True
                             End If
@@ -413,7 +414,7 @@ Partial Public Class frmDeviceFDU500
                     If dlg.Match > 0 Then
                         If myDevice.Identification.CodierschalterAdr = CUShort(dlg.Password) Then
                             myDevice.StateParaRW = clsDeviceFDU500.eStatePara.Ethernet_OK
-                            myDevice.SetProgrammingModeResult(Types.e_ErrorType.Ok, Types.e_Command.SetProgrammingMode)
+                            myDevice.SetProgrammingModeResult(Types.e_ErrorType.SUCCESS, Types.e_Command.SetProgrammingMode)
                         Else
                             ethWmgr = True
                         End If
@@ -472,7 +473,7 @@ Partial Public Class frmDeviceFDU500
                     If dlg.Match > 0 Then
                         If myDevice.Identification.CodierschalterAdr = CUShort(dlg.Password) Then
                             myDevice.StateParaInterfaceRW = clsDeviceFDU500.eStatePara.Ethernet_OK
-                            myDevice.SetProgrammingModeResult(Types.e_ErrorType.Ok, Types.e_Command.SetProgrammingMode)
+                            myDevice.SetProgrammingModeResult(Types.e_ErrorType.SUCCESS, Types.e_Command.SetProgrammingMode)
                         Else
                             ethWmgr = True
                         End If
@@ -531,7 +532,7 @@ Partial Public Class frmDeviceFDU500
                     If dlg.Match > 0 Then
                         If myDevice.Identification.CodierschalterAdr = CUShort(dlg.Password) Then
                             myDevice.StateParaNfsRW = clsDeviceFDU500.eStatePara.Ethernet_OK
-                            myDevice.SetProgrammingModeResult(Types.e_ErrorType.Ok, Types.e_Command.SetProgrammingMode)
+                            myDevice.SetProgrammingModeResult(Types.e_ErrorType.SUCCESS, Types.e_Command.SetProgrammingMode)
                         Else
                             ethWmgr = True
                         End If
@@ -548,62 +549,6 @@ Partial Public Class frmDeviceFDU500
                 End If
                 TimerK5.Enabled = True
             End If
-        End If
-
-        ' PIN states are consumed here without clearing the PIN boxes or showing the abort
-        ' message. TimerK5_Tick does both only when this method did not run first.
-        If (DataRW(6) = True) Then
-            If (myDevice.StatePINRW = clsDeviceFDU500.eStatePara.ReadingReady) Then
-                myDevice.StatePINRW = clsDeviceFDU500.eStatePara.None
-                DataRW(6) = False
-            End If
-
-            If (myDevice.StatePINRW = clsDeviceFDU500.eStatePara.WritingReady) Then
-                myDevice.StatePINRW = clsDeviceFDU500.eStatePara.None
-                DataRW(6) = False
-                TimerServices.Enabled = True
-            End If
-
-            If (myDevice.StatePINRW = clsDeviceFDU500.eStatePara.Abort) Then
-                myDevice.StatePINRW = clsDeviceFDU500.eStatePara.None
-                DataRW(6) = False
-            End If
-
-            If (myDevice.StatePINRW = clsDeviceFDU500.eStatePara.EthernetRequest) Then
-                TimerK5.Enabled = False
-                Dim ethWmgr As Boolean = False
-                If MessageBox.Show("Selected Device is in Progmode?", "", MessageBoxButtons.YesNo) = DialogResult.Yes Then
-                    Dim dlg = New frmPasswordDlg
-                    Call changePWD(dlg)
-                    dlg.Version = myDevice.Identification.FWString
-                    dlg.bDevice_ID = True
-                    dlg.tbPassword.PasswordChar = vbNullChar
-                    dlg.tbPassword.UseSystemPasswordChar = False
-                    dlg.ShowDialog()
-                    dlg.bDevice_ID = False
-                    dlg.tbPassword.UseSystemPasswordChar = True
-                    dlg.tbPassword.PasswordChar = "*"c
-                    If dlg.Match > 0 Then
-                        If myDevice.Identification.CodierschalterAdr = CUShort(dlg.Password) Then
-                            myDevice.StatePINRW = clsDeviceFDU500.eStatePara.Ethernet_OK
-                            myDevice.SetProgrammingModeResult(Types.e_ErrorType.Ok, Types.e_Command.SetProgrammingMode)
-                        Else
-                            ethWmgr = True
-                        End If
-                    Else
-                        ethWmgr = True
-                    End If
-                Else
-                    ethWmgr = True
-                End If
-                If ethWmgr Then
-                    myDevice.myDataInterface.SetProgrammingMode(myDevice, False)
-                    myDevice.StatePINRW = clsDeviceFDU500.eStatePara.Abort
-                    myDevice.MessageStatePINRW = "Abort!"   ' Fehler beim Lesen 
-                End If
-                TimerK5.Enabled = True
-            End If
-
         End If
 
         If DataRW(18) Then
@@ -649,7 +594,7 @@ Partial Public Class frmDeviceFDU500
                     If dlg.Match > 0 Then
                         If myDevice.Identification.CodierschalterAdr = CUShort(dlg.Password) Then
                             myDevice.StateParaTestbenchRW = clsDeviceFDU500.eStatePara.Ethernet_OK
-                            myDevice.SetProgrammingModeResult(Types.e_ErrorType.Ok, Types.e_Command.SetProgrammingMode)
+                            myDevice.SetProgrammingModeResult(Types.e_ErrorType.SUCCESS, Types.e_Command.SetProgrammingMode)
                         Else
                             ethWmgr = True
                         End If
@@ -705,7 +650,7 @@ Partial Public Class frmDeviceFDU500
                     If dlg.Match > 0 Then
                         If myDevice.Identification.CodierschalterAdr = CUShort(dlg.Password) Then
                             myDevice.StateParaFeatureRW = clsDeviceFDU500.eStatePara.Ethernet_OK
-                            myDevice.SetProgrammingModeResult(Types.e_ErrorType.Ok, Types.e_Command.SetProgrammingMode)
+                            myDevice.SetProgrammingModeResult(Types.e_ErrorType.SUCCESS, Types.e_Command.SetProgrammingMode)
                         Else
                             ethWmgr = True
                         End If

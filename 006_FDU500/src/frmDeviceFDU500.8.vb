@@ -6,7 +6,7 @@ Imports PrideToInterfaces.Funktions
 Imports PrideToInterfaces.Types
 Imports PrideToInterfaces.classAuswertung
 Imports PrideToInterfaces.clsIdentification
-Imports FDU500.modBCU500
+Imports FDU500.modFCU500
 
 Partial Public Class frmDeviceFDU500
     Inherits System.Windows.Forms.Form
@@ -250,7 +250,7 @@ Partial Public Class frmDeviceFDU500
 
     ''' <summary>ReadKdname from Device
     ''' </summary>
-    Private Sub BtnReadKdName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReadKdName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReadKdName.Click
         ' DataRW(1) marks a customer name transfer in progress, and a click during one is ignored.
         ' The flag and the timer are set only if the device object accepted the read start.
         If DataRW(1) Then Return
@@ -263,7 +263,7 @@ Partial Public Class frmDeviceFDU500
 
     ''' <summary>Write Company Data to Device
     ''' </summary>
-    Private Sub BtnWriteKdName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnWriteKdName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnWriteKdName.Click
         If DataRW(1) Then Return
         ' Comparing with the name the device object holds avoids a password prompt and a write
         ' when nothing changed.

@@ -1,6 +1,6 @@
 Imports PrideToInterfaces
 Imports PrideToInterfaces.Types
-Imports FDU500.modBCU500
+Imports FDU500.modFCU500
 Imports System.IO
 
 
@@ -135,7 +135,7 @@ Partial Public Class frmDeviceFDU500
     End Sub
 
 
-    Private Sub TxtBx_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TxtBx_TextChanged(sender As Object, e As EventArgs) Handles txtBxA001.TextChanged, TxtBxD001.TextChanged, TxtBxD002.TextChanged, TxtBxD003.TextChanged, TxtBxD004.TextChanged, TxtBxD005.TextChanged, TxtBxD006.TextChanged, TxtBxD007.TextChanged, TxtBxD008.TextChanged, TxtBxD009.TextChanged, TxtBxD010.TextChanged
         ' Any edit resets a coloured text back to black. Members are late-bound on sender, so
         ' every control wired here needs a ForeColor property.
         If CType(sender.ForeColor, Color) <> Color.Black Then sender.ForeColor = Color.Black
@@ -390,7 +390,7 @@ Partial Public Class frmDeviceFDU500
         myDevice.Parametercontent.Add("")
         myDevice.Parametercontent.Add(TbPgPara_interface.Text)
         myDevice.Parametercontent.Add(lblI004.Text & " " & lblI004b.Text & ": " & CbBxParaIOI004.Text)
-        myDevice.Parametercontent.Add(LblI058.Text & " " & LblI058.Text & ": " & cbbxI058.Text)
+        myDevice.Parametercontent.Add(LblI058.Text & " " & lblI090b.Text & ": " & cbbxI058.Text)
 
         If myDevice.Identification.FWString.Contains("2000105114") = False Then
             myDevice.Parametercontent.Add("")
@@ -577,7 +577,7 @@ Partial Public Class frmDeviceFDU500
 
     End Sub
 
-    Private Sub ProcessValues_Resize(sender As Object, e As EventArgs)
+    Private Sub ProcessValues_Resize(sender As Object, e As EventArgs) Handles ProcessValues.Resize
         ' With a text box height of 20 and PanelOffset 15, the height is 5 * 20 + 30 - 30 = 100.
         grpBxPrStatus2.Height = 5 * TxtBxBetriebsStatus.Height + 2 * PanelOffset - 30
         ' Each status group takes half the tab width less margins. A tab 800 wide gives 800 / 2 -
@@ -664,7 +664,7 @@ Partial Public Class frmDeviceFDU500
         checkInterfacePara()
     End Sub
 
-    Private Sub btnWritePassphrase_Click(sender As Object, e As EventArgs)
+    Private Sub btnWritePassphrase_Click(sender As Object, e As EventArgs) Handles btnWritePassphrase.Click
         myDevice.Need_ProgMode_ON = True
         ' The required access level depends on the CbBxHWPara8 selection.
         If CbBxHWPara8.SelectedIndex = 4 Then
@@ -686,7 +686,7 @@ Partial Public Class frmDeviceFDU500
         End If
     End Sub
 
-    Private Sub txtBxWritePassphrase_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtBxWritePassphrase_TextChanged(sender As Object, e As EventArgs) Handles txtBxPassphrase.TextChanged
         btnWritePassphrase.Enabled = False
         ' The button is enabled only for passphrases of 12 to 16 characters.
         If txtBxPassphrase.TextLength >= 12 And txtBxPassphrase.TextLength <= 16 Then btnWritePassphrase.Enabled = True

@@ -141,6 +141,25 @@ Partial Public Class frmDeviceFDU500
     Private Const WFupgrade As Integer = 21
     Private Const RWFeatureParas As Integer = 23
 
+    ''' <summary>
+    ''' Names of the DataRW slots the buttons wait on: the four parameter actions share slot 0,
+    ''' the counter streams 8 and 9 belong to the device and user statistics.
+    ''' </summary>
+    Private Enum RW
+        DEVICEPARAS = RWParas
+        WRITEPARAS = RWParas
+        READPARAS = RWParas
+        VALIDATEPARAS = RWParas
+        READKUNDENNAME = RWKdName
+        READUSERSTATISTIK = RWUserStat
+        READSTATISTIK = RWStat
+        RESETHISTORIE = RWHist
+        WRITEPIN = RWPIN
+        READHWPARAS = RWHWParas
+        RESETCOUNTER = StreamKromCounter
+        RESETUSERCOUNTER = StreamCustomCounter
+    End Enum
+
     Private Const BlockArrangeEdit As Integer = 13
 
 
@@ -181,6 +200,7 @@ Partial Public Class frmDeviceFDU500
     Public Event frmClosing As frmClosingEventHandler
     Public Event frmSaveProtocol As frmSaveProtocolEventHandler
     Public Event frmHWParasChanged As frmHWParasChangedEventHandler
+    Public Delegate Sub sendRestartInterfaceEventHandler(start As Integer)
     Public Event sendRestartInterface As sendRestartInterfaceEventHandler
 
 #End Region

@@ -295,7 +295,7 @@ Public Class clsDeviceLink
         Return InterfaceType
     End Function
 
-    ' The members below are called by no plug-in; the stand-in does not serve them.
+    ' The members below that throw are called by no plug-in; the stand-in does not serve them.
     Public Function DirectReadRequest(client As iCallbackDataInterface, Command As Byte, Address As UShort, Length As Byte) As e_ErrorType Implements iDataInterface.DirectReadRequest
         Throw New NotSupportedException
     End Function
