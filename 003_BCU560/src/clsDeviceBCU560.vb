@@ -1053,7 +1053,7 @@ Public Class clsDeviceBCU560
             For i = 0 To InfoNumberContents.Length - 1
                 InfoNumberContents(i) = New clsInfoNumberContent
                 InfoNumberContents(i).Content = 32768
-                InfoNumberContents(i).Result = e_ErrorType.ErrUnknown
+                InfoNumberContents(i).Result = e_ErrorType.NORESULT
                 InfoNumberContents(i).InfoNumber = aList.ViewItemInfonumber(i).InfoNumber
                 aList.ViewItemInfonumber(i).DataValid = False
             Next
@@ -1203,7 +1203,7 @@ Public Class clsDeviceBCU560
                         Char2 = K5KundenName.ViewItemInfonumber(i).Userdata Mod 256
                         If (Char2 <= 20) Or (Char2 > 127) Then
                             If Char2 = 0 Then
-                                KdName = KdName & ChrW(Char2)
+                                KdName = KdName & tmpstr & ChrW(Char2)
                                 Exit For
                             End If
                             tmpstr = tmpstr & " " & Char2.ToString & " "
@@ -1357,7 +1357,7 @@ Public Class clsDeviceBCU560
         Return bOk
     End Function
     Public Function StartReadUserStat() As Boolean
-        Dim ret As Boolean = myDataInterface.ReadK9_1(Me, 3, 0, 20, 32)
+        Dim ret As Boolean = (myDataInterface.ReadK9_1(Me, 3, 0, 20, 32) = e_ErrorType.SUCCESS)
         K5UserStat.ClearViewItems()
         CustomStat_stream = True
         Return ret
@@ -1380,13 +1380,13 @@ Public Class clsDeviceBCU560
     ''' stream has ended again.
     ''' </summary>
     Public Function StartStreamCounter(ByVal StreamID As UInt16) As Boolean
-        Dim ret As Boolean = myDataInterface.ReadK9_1(Me, StreamID, 0, 4, 100)
+        Dim ret As Boolean = (myDataInterface.ReadK9_1(Me, StreamID, 0, 4, 100) = e_ErrorType.SUCCESS)
         If StreamID = ID_K5_Dongle Then Counter_stream_ready = False
         If StreamID = 13 Then CustomCounter_stream_ready = False
         Return ret
     End Function
     Public Function StartReadStat() As Boolean
-        Dim ret As Boolean = myDataInterface.ReadK9_1(Me, 3, 0, 20, 32)
+        Dim ret As Boolean = (myDataInterface.ReadK9_1(Me, 3, 0, 20, 32) = e_ErrorType.SUCCESS)
         K5Stat.ClearViewItems()
         Stat_stream = True
         Return ret
@@ -1426,7 +1426,7 @@ Public Class clsDeviceBCU560
             K9_Hist_Stream(i).uStep = 0
             K9_Hist_Stream(i).valid = False
         Next
-        ret = myDataInterface.ReadK9_1(Me, 4, 0, 20, 200)
+        ret = (myDataInterface.ReadK9_1(Me, 4, 0, 20, 200) = e_ErrorType.SUCCESS)
         Return ret
     End Function
     ''' <summary>
@@ -1522,7 +1522,7 @@ Public Class clsDeviceBCU560
     ''' good data in place.
     ''' </summary>
     Public Overrides Sub RX(Result As e_ErrorType, Data() As Byte)
-        If Result = e_ErrorType.ErrNoError Then ServiceResultData = Data.Clone
+        If Result = e_ErrorType.SUCCESS Then ServiceResultData = Data.Clone
         ServiceResult = Result
     End Sub
     ''' <summary>
@@ -1534,10 +1534,10 @@ Public Class clsDeviceBCU560
         Dim tmp As String
 
         K1Data.DataValid = False
-        If Result <> e_ErrorType.ErrNoError Then
+        If Result <> e_ErrorType.SUCCESS Then
             Exit Sub
         End If
-        If Data.Length < 26 Then
+        If Data.Length < 34 Then
             Exit Sub
         End If
         ' Bytes 1 to 3 hold output bits and bytes 4 to 7 hold input bits, with bit 0 (&H01) being
@@ -1697,7 +1697,7 @@ Public Class clsDeviceBCU560
                 myINfoNr.ViewItemInfonumber(i).LoadProjectContent Then
                 numbers(j) = New clsInfoNumberContent
                 numbers(j).Content = myINfoNr.ViewItemInfonumber(i).Writedata
-                numbers(j).Result = e_ErrorType.ErrUnknown
+                numbers(j).Result = e_ErrorType.NORESULT
                 numbers(j).InfoNumber = myINfoNr.ViewItemInfonumber(i).InfoNumber
                 ' Clearing DataValid makes TransferReady wait for the device to confirm this item.
                 ' Clearing LoadProjectContent ensures a loaded project value is sent only once.
@@ -1855,6 +1855,7 @@ Public Class clsDeviceBCU560
                 prepareWriteData(StatePINRW, K5PIN)
                 prepareWriteData(StateParaRW, K5Paras)
                 prepareWriteData(StateHWParaRW, K5HWParas)
+                AbortWriting("Wrong PIN")
 
             End If
         Else
@@ -1866,11 +1867,20 @@ Public Class clsDeviceBCU560
                 ' If the device is already in the wanted mode, no mode change is sent. The
                 ' acknowledgement handler is called directly with the same &H81 code a real answer
                 ' would carry.
-                SetProgrammingModeResult(e_ErrorType.ErrNoError, &H81)
+                SetProgrammingModeResult(e_ErrorType.SUCCESS, &H81)
             End If
 
         End If
 
+    End Sub
+    ''' <summary>
+    ''' Ends every list still in Writing as Abort with this message.
+    ''' </summary>
+    Private Sub AbortWriting(message As String)
+        If StateKdNameRW = eStatePara.Writing Then StateKdNameRW = eStatePara.Abort : MessageStateKdNameRW = message
+        If StateParaRW = eStatePara.Writing Then StateParaRW = eStatePara.Abort : MessageStateParaRW = message
+        If StatePINRW = eStatePara.Writing Then StatePINRW = eStatePara.Abort : MessageStatePINRW = message
+        If StateHWParaRW = eStatePara.Writing Then StateHWParaRW = eStatePara.Abort : MessageStateHWParaRW = message
     End Sub
     Public Overrides Sub RequestModeResult(ByVal Result As Types.e_ErrorType, ByVal ShortAck As Boolean, ByVal RandomValue As UInt16)
 
@@ -1898,7 +1908,7 @@ Public Class clsDeviceBCU560
     Public Overrides Sub DirectRead_ID_Result(ByVal Result As Types.e_ErrorType, ByVal ID As UInt16, ByRef Data() As Types.clsDirectDataContent)
         Dim DirectDataContents(Data.Length - 1) As clsDirectDataContent
         If IsNothing(Data) Then Exit Sub
-        If Result <> e_ErrorType.ErrNoError Then Exit Sub
+        If Result <> e_ErrorType.SUCCESS Then Exit Sub
 
         Dim i As Integer
         Dim tmp As String
@@ -1910,7 +1920,7 @@ Public Class clsDeviceBCU560
             DirectDataContents(i).Adr = 0
             DirectDataContents(i).Cmd = "R"c
             DirectDataContents(i).Content = 0
-            DirectDataContents(i).Result = e_ErrorType.ErrUnknown
+            DirectDataContents(i).Result = e_ErrorType.NORESULT
         Next
         tmp = ""
         For i = 0 To Data.Length - 1
@@ -1933,7 +1943,7 @@ Public Class clsDeviceBCU560
     End Sub
     Public Overrides Sub ReadInfoNumbers_ID_Result(ByVal Result As Types.e_ErrorType, ByVal ID As UInt16, ByRef Contents() As Types.clsInfoNumberContent)
         If IsNothing(Contents) Then Exit Sub
-        If Result <> e_ErrorType.ErrNoError Then Exit Sub
+        If Result <> e_ErrorType.SUCCESS Then Exit Sub
         Dim InfoNumberContents(Contents.Length - 1) As clsInfoNumberContent
         Dim i As Integer
         Dim tmp As String
@@ -2018,6 +2028,7 @@ Public Class clsDeviceBCU560
                         (StateHWParaRW = eStatePara.Writing) Then
                         If bOK = False Then
                             MessageBox.Show("Different Device detected!" & vbLf & "Please read out data.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                            AbortWriting("Different Device detected!")
                         End If
                         ' The data exchange request resumes the write. Its answer comes back
                         ' through DataExchangeResult, which runs the COM access check. K1Data is
@@ -2057,7 +2068,7 @@ Public Class clsDeviceBCU560
         Dim tmp As String
         Dim DatenOk As Boolean = True
 
-        If (IsNothing(Contents)) Or (Result <> e_ErrorType.ErrNoError) Then
+        If (IsNothing(Contents)) Or (Result <> e_ErrorType.SUCCESS) Then
             MessageBox.Show("Error Tel: " & Result.ToString)
             Exit Sub
         End If
@@ -2069,7 +2080,7 @@ Public Class clsDeviceBCU560
 
         For i = 0 To Contents.Length - 1
             InfoNumberContents(i) = Contents(i)
-            If InfoNumberContents(i).Result <> e_ErrorType.ErrNoError Then
+            If InfoNumberContents(i).Result <> e_ErrorType.SUCCESS Then
                 DatenOk = False
                 Exit For
             End If
@@ -2150,7 +2161,7 @@ Public Class clsDeviceBCU560
         Dim CRC16 As UInt16
         Dim Invert As Byte
 
-        If Result <> e_ErrorType.ErrNoError Then Exit Sub
+        If Result <> e_ErrorType.SUCCESS Then Exit Sub
 
 
         If (TelType = &H84) And (Cmd = &H8004) Then
@@ -2168,7 +2179,7 @@ Public Class clsDeviceBCU560
                 Dim InfoNumberContents(0) As clsInfoNumberContent
                 InfoNumberContents(0) = New clsInfoNumberContent
                 InfoNumberContents(0).Content = CRC16
-                InfoNumberContents(0).Result = e_ErrorType.ErrUnknown
+                InfoNumberContents(0).Result = e_ErrorType.NORESULT
                 ' Para1 echoes the value sent with the request, so 3 belongs to the parameter list
                 ' and 1 to the hardware parameter list.
                 Select Case Para1
@@ -2292,7 +2303,7 @@ Public Class clsDeviceBCU560
     Public Overrides Sub ReadK9_1_ResponseResult(ByVal Result As Types.e_ErrorType, ByVal ID As UInt16, ByVal offset As UInt16, ByVal Data() As Byte)
         Dim i As UInt16
 
-        If Result <> e_ErrorType.ErrNoError Then Exit Sub
+        If Result <> e_ErrorType.SUCCESS Then Exit Sub
 
         If ID = 4 Then
 
@@ -2363,7 +2374,7 @@ Public Class clsDeviceBCU560
             ' Both statistics reads request stream 3 with the same arguments. Only these flags
             ' decide which list receives the bits, and if both are set, both lists get them.
             If CustomStat_stream = True Then
-                anz = Data.Length - 2
+                anz = Data.Length - 1
                 For tmp1 = 0 To anz
                     For tmp2 = 0 To 7
                         If Data(tmp1) And (1 << tmp2) Then
@@ -2380,7 +2391,7 @@ Public Class clsDeviceBCU560
                 End If
             End If
             If Stat_stream = True Then
-                anz = Data.Length - 2
+                anz = Data.Length - 1
                 For tmp1 = 0 To anz
                     For tmp2 = 0 To 7
                         If Data(tmp1) And (1 << tmp2) Then

@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 Imports PrideToInterfaces
-Imports PrideToInterfaces.iDeviceTool
+Imports s_Variant = PrideToInterfaces.iDeviceTool.s_Variant
 Public Class clsDeviceTool
     Inherits PrideToInterfaces.clsBaseDeviceTool
     Implements PrideToInterfaces.iCallbackDataInterface
@@ -10,6 +10,35 @@ Public Class clsDeviceTool
     Public Overrides Function Info() As iDeviceTool.clsDeviceToolInfo
         Return vDeviceToolInfo
     End Function
+
+    ''' <summary>
+    ''' Registers BCU560, BCU565 and BCU580 with four interfaces each (optical, PROFINET,
+    ''' EtherNet/IP, Modbus), in the blocks of four that GetNewDevice and GetNewDeviceByIdent use.
+    ''' </summary>
+    Public Sub New()
+        Dim hw() As String = {"560", "565", "580"}
+        Dim suffix() As String = {"", "-PN", "-EIP", "-MB"}
+        Dim module_() As String = {"", " mit PROFINET Kommunikationsmodul", " mit EtherNet/IP Kommunikationsmodul", " mit Modbus Kommunikationsmodul"}
+        Dim com() As Types.e_ComInterfaces = {Types.e_ComInterfaces.OPT, Types.e_ComInterfaces.PN, Types.e_ComInterfaces.EIP, Types.e_ComInterfaces.MB}
+        Dim key() As String = {"NC", "PN", "EP", "MB"}
+        vDeviceToolInfo.Name = "BCU560"
+        vDeviceToolInfo.Family = "System500"
+        vDeviceToolInfo.DeviceTool = Me
+        ReDim vDeviceToolInfo.Variants(11)
+        For i As Integer = 0 To 11
+            With vDeviceToolInfo.Variants(i)
+                .Name = "BCU" & hw(i \ 4) & suffix(i Mod 4)
+                .Description = "BCU" & hw(i \ 4) & module_(i Mod 4)
+                .Picture = My.Resources.BCU560
+                .SupportedComInterface = com(i Mod 4)
+                .CommStructure = New Types.e_CommStructure() {Types.e_CommStructure.Burner}
+                .key = key(i Mod 4) & "_System500_BCU" & hw(i \ 4) & suffix(i Mod 4).Replace("-", "")
+                .DeviceTool = Me
+                .PluggedCommStructure = Types.e_CommStructure.Burner
+                .VariantNumber = i
+            End With
+        Next
+    End Sub
 
     ''' <summary>
     ''' DirectCast throws InvalidCastException if Device is not a clsDeviceBCU560. Name becomes the

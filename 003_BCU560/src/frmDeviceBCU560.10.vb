@@ -31,7 +31,7 @@ Partial Public Class frmDeviceBCU560
         If DataRW(0) Then 'Parameter
             ' Called on every tick so values appear while reading; the call with True runs once
             ' the read is complete.
-            ShowParas(myDevice.K5Paras)
+            ShowParas(myDevice.K5Paras, False)
             If myDevice.StateParaRW = clsDeviceBCU560.eStatePara.ReadingReady Then
                 myDevice.StateParaRW = clsDeviceBCU560.eStatePara.None
                 DataRW(0) = False
@@ -315,7 +315,7 @@ Partial Public Class frmDeviceBCU560
         End If
 
         If DataRW(8) Then ' customer-counter
-            ready = myDevice.GetK9_Counter_Stream_Status(K9DataTypes.Customer_Counter)
+            ready = myDevice.GetK9_Counter_Stream_Status(e_StreamingIds.Kromstat)
             DataRW(8) = Not ready
 
             ' The stream gives only a ready flag here, so the bar moves 10 per tick.
@@ -347,7 +347,7 @@ Partial Public Class frmDeviceBCU560
             End If
         End If
         If DataRW(9) Then 'User-Counter
-            ready = myDevice.GetK9_Counter_Stream_Status(K9DataTypes.User_Counter)
+            ready = myDevice.GetK9_Counter_Stream_Status(e_StreamingIds.Kundenstat)
             DataRW(9) = Not ready
 
             If ProgressBarUserStat.Value < ProgressBarUserStat.Maximum Then ProgressBarUserStat.Value = ProgressBarUserStat.Value + 10
@@ -416,7 +416,7 @@ Partial Public Class frmDeviceBCU560
         TxtBxKundenName.Text = ""
     End Sub
 
-    Private Sub BtnReadKdName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnReadKdName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnReadKdName.Click
         ' A read or write of the name is already running.
         If DataRW(1) Then Exit Sub
         TxtBxKundenName.Text = ""
@@ -427,7 +427,7 @@ Partial Public Class frmDeviceBCU560
         End If
     End Sub
 
-    Private Sub BtnWriteKdName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnWriteKdName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnWriteKdName.Click
         If DataRW(1) Then Exit Sub
         ' Nothing is sent when the text matches the name last read from the device.
         If TxtBxKundenName.Text = myDevice.GetKdName Then

@@ -591,8 +591,8 @@ Partial Public Class frmDeviceBCU560
     End Sub
 
     Private Sub TCParameter_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TCParameter.SelectedIndexChanged
-        ' Tabs 0 to 4 share one parameter read, tracked by aDataRead(0).
-        If TCParameter.SelectedIndex < 5 Then
+        ' The tabs before Extras share one parameter read, tracked by aDataRead(0).
+        If TCParameter.SelectedIndex < TCParameter.TabPages.IndexOf(TbPgExtras) Then
             If Not aDataRead(0) Then
                 BtnParasRead_Click(Me, e)
                 ' Each flag is set after its read call without checking the outcome, so a tab is
@@ -601,7 +601,7 @@ Partial Public Class frmDeviceBCU560
             End If
         End If
 
-        If TCParameter.SelectedIndex = 5 Then
+        If TCParameter.SelectedTab Is TbPgExtras Then
             If Not aDataRead(1) Then
                 BtnReadKdName_Click(Me, e)
                 aDataRead(1) = True
@@ -691,7 +691,7 @@ Partial Public Class frmDeviceBCU560
         Dim iArray_HB(0) As Types.clsInfoNumberContent
         iArray_HB(0) = New Types.clsInfoNumberContent()
         iArray_HB(0).Content = &H8000 'Char 0
-        iArray_HB(0).Result = Types.e_ErrorType.OK
+        iArray_HB(0).Result = Types.e_ErrorType.SUCCESS
         iArray_HB(0).InfoNumber = 3810
         ' Reads info number 3810 after switching. The entry starts with result OK and content
         ' &H8000.

@@ -1,6 +1,6 @@
 Imports BCU560.modDeviceBCUBase
 Imports BCU560.modDeviceBCU560
-Imports BCU560.modBCU500
+Imports BCU560.modFCU500
 
 Imports BCU560.frmSetWaermebilanz
 Imports BCU560.frmWaermebilanz

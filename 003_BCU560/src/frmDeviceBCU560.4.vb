@@ -197,14 +197,14 @@ Partial Public Class frmDeviceBCU560
         ' runs. It gates every device action.
         Dim bOffline As Boolean = myDevice.Identification.BeOnline And Not TimerServices.Enabled
 
-        Me.GrpBxHB.Visible = bOffline And myDevice.InterfaceTyp = 2 And myDevice.CurrentUserRole > UserRole.OberService
+        Me.GrpBxHB.Visible = bOffline And myDevice.InterfaceTyp = 2 And myDevice.CurrentUserRole > e_UserRole.SpecialistRole
 
         ' Each DataRW index blocks its own operation while it runs: 0 parameters, 1 customer name,
         ' 2 and 9 user statistics, 3 and 8 statistics, 4 history, 5 power statistics, 6 PIN, 7
         ' hardware parameters.
         Me.BtnParasRead.Enabled = bOffline And Not DataRW(0)
-        ' Write and reset actions need a role above OberService.
-        Me.BtnParasWrite.Enabled = bOffline And Not DataRW(0) And myDevice.CurrentUserRole > UserRole.OberService
+        ' Write and reset actions need a role above SpecialistRole.
+        Me.BtnParasWrite.Enabled = bOffline And Not DataRW(0) And myDevice.CurrentUserRole > e_UserRole.SpecialistRole
 
         Me.BtnLoad.Enabled = myDevice.K5Paras.ProjectdataLoaded
 
@@ -214,15 +214,15 @@ Partial Public Class frmDeviceBCU560
         Me.BtnReadKdName.Enabled = bOffline And Not DataRW(1)
         Me.BtnWriteKdName.Enabled = bOffline And Not DataRW(1)
 
-        Me.BtnChangePIN.Enabled = bOffline And Not DataRW(6) And myDevice.CurrentUserRole > UserRole.OberService
+        Me.BtnChangePIN.Enabled = bOffline And Not DataRW(6) And myDevice.CurrentUserRole > e_UserRole.SpecialistRole
 
         Me.BtnReadHWParas.Enabled = bOffline And Not DataRW(7)
 
         Me.BtnReadHistorie.Enabled = bOffline And Not DataRW(4)
-        Me.BtnResetHistorie.Enabled = bOffline And Not DataRW(4) And (myDevice.CurrentUserRole > UserRole.OberService)
+        Me.BtnResetHistorie.Enabled = bOffline And Not DataRW(4) And (myDevice.CurrentUserRole > e_UserRole.SpecialistRole)
 
         Me.BtnReadUserStat.Enabled = bOffline And Not DataRW(2) And Not DataRW(9)
-        Me.BtnResetUserStat.Enabled = (bOffline) And Not DataRW(2) And Not DataRW(9) And (myDevice.CurrentUserRole > UserRole.OberService)
+        Me.BtnResetUserStat.Enabled = (bOffline) And Not DataRW(2) And Not DataRW(9) And (myDevice.CurrentUserRole > e_UserRole.SpecialistRole)
 
         Me.BtnReadStat.Enabled = bOffline And Not DataRW(3) And Not DataRW(8)
         Me.BtnReadPowerStat.Enabled = bOffline And Not DataRW(5)
@@ -230,17 +230,17 @@ Partial Public Class frmDeviceBCU560
 
         ' When bOffline is False, the combo boxes keep whatever enabled state they had before.
         If bOffline = True Then
-            Me.CbBxHWPara2.Enabled = (Me.myDevice.CurrentUserRole >= UserRole.Werkstatt)
-            Me.CbBxHWPara3.Enabled = (Me.myDevice.CurrentUserRole >= UserRole.Werkstatt)
-            Me.CbBxHWPara4.Enabled = (Me.myDevice.CurrentUserRole >= UserRole.Werkstatt)
-            Me.CbBxHWPara5.Enabled = (Me.myDevice.CurrentUserRole >= UserRole.Werkstatt)
-            Me.CbBxHWPara6.Enabled = (Me.myDevice.CurrentUserRole >= UserRole.Werkstatt)
-            Me.CbBxHWPara7.Enabled = (Me.myDevice.CurrentUserRole >= UserRole.Werkstatt)
+            Me.CbBxHWPara2.Enabled = (Me.myDevice.CurrentUserRole >= e_UserRole.WS_Service)
+            Me.CbBxHWPara3.Enabled = (Me.myDevice.CurrentUserRole >= e_UserRole.WS_Service)
+            Me.CbBxHWPara4.Enabled = (Me.myDevice.CurrentUserRole >= e_UserRole.WS_Service)
+            Me.CbBxHWPara5.Enabled = (Me.myDevice.CurrentUserRole >= e_UserRole.WS_Service)
+            Me.CbBxHWPara6.Enabled = (Me.myDevice.CurrentUserRole >= e_UserRole.WS_Service)
+            Me.CbBxHWPara7.Enabled = (Me.myDevice.CurrentUserRole >= e_UserRole.WS_Service)
 
         End If
 
-        Me.BtnWriteHWParas.Visible = (Me.myDevice.CurrentUserRole >= UserRole.Werkstatt) And bOffline
-        Me.BtnWriteHWParas.Enabled = (bOffline) And Not DataRW(7) And (Me.myDevice.CurrentUserRole >= UserRole.Werkstatt)
+        Me.BtnWriteHWParas.Visible = (Me.myDevice.CurrentUserRole >= e_UserRole.WS_Service) And bOffline
+        Me.BtnWriteHWParas.Enabled = (bOffline) And Not DataRW(7) And (Me.myDevice.CurrentUserRole >= e_UserRole.WS_Service)
 
     End Sub
 

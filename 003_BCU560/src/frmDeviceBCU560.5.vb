@@ -191,7 +191,7 @@ Partial Public Class frmDeviceBCU560
         ' entries for a 565, 18 otherwise, and 2 more with the 580 block. The InitViewItem
         ' blocks below must follow the same HWVariante conditions as the AddItem calls, or
         ' numbers and entries drift apart.
-        If (IsNothing(myDevice.K5PowerModulStat)) Then myDevice.Init_ListInfonumbers(myDevice.K5PowerModulStat, myDevice.PowerModulCounterEdit.GetAnz, clsDeviceBCU560.Listtag.PowerStat)
+        If (IsNothing(myDevice.K5PowerModulStat)) Then myDevice.Init_ListInfonumbers(myDevice.K5PowerModulStat, myDevice.PowerModulCounterEdit.GetAnz - 1, clsDeviceBCU560.Listtag.PowerStat)
         For index = 0 To 5
             myDevice.K5PowerModulStat.InitViewItem(index, 3896 + index, 2, 1, 0, 0, 65535, 5, 0)
         Next
@@ -419,13 +419,6 @@ Partial Public Class frmDeviceBCU560
                 aDataRead(7) = (myDevice.K5StatCounter.getanz() > 0)
             End If
         End If
-        For index = 0 To aDataRead.Length - 1
-            If index <> 2 Then
-                aDataRead(index) = True
-            Else
-                aDataRead(index) = False
-            End If
-        Next
         AddLogic()
 
     End Sub

@@ -11,9 +11,9 @@ Partial Public Class frmDeviceBCU560
 
         ' Set before the form and the lists below are relabelled, so all of that runs with the new
         ' language selected.
-        modBCU500.Trans.CurrentLanguage = lang
+        modFCU500.Trans.CurrentLanguage = lang
         Dim params As Object() = New Object() {}
-        modBCU500.Trans.SetLanguage(Me, params, lang)
+        modFCU500.Trans.SetLanguage(Me, params, lang)
         Dim myText As String = ""
         ' myDevice is used without a check and must be assigned before SetLanguage is called. Each
         ' edit list, and each item in it, may be Nothing and is then skipped. A list with GetAnz =
