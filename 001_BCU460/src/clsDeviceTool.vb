@@ -10,6 +10,33 @@ Public Class clsDeviceTool
 #End Region
 
 #Region "All public functions"
+    ''' <summary>
+    ''' Registers the BCU460, BCU465 and BCU480 with five variants each, in the slots GetNewDevice
+    ''' and GetNewDeviceByIdent use: type Bo, Coil, CoilNs, Bo again and the subtype variant.
+    ''' </summary>
+    Public Sub New()
+        Dim hw() As String = {"460", "465", "480"}
+        Dim kind() As String = {"", "-Coil", "-CoilNs", "-Bo", "-S"}
+        vDeviceToolInfo.Name = "BCU460"
+        vDeviceToolInfo.Family = "BCU400"
+        vDeviceToolInfo.DLL = "BCU460.dll"
+        vDeviceToolInfo.DeviceTool = Me
+        ReDim vDeviceToolInfo.Variants(14)
+        ' VariantNumber must equal the array index, because GetNewDevice selects on it and
+        ' GetNewDeviceByIdent indexes by it.
+        For ii As Integer = 0 To vDeviceToolInfo.Variants.Length - 1
+            vDeviceToolInfo.Variants(ii).Name = "BCU" & hw(ii \ 5) & kind(ii Mod 5)
+            vDeviceToolInfo.Variants(ii).Description = "BCU" & hw(ii \ 5) & kind(ii Mod 5)
+            vDeviceToolInfo.Variants(ii).Picture = My.Resources.BCU460
+            vDeviceToolInfo.Variants(ii).SupportedComInterface = Types.e_ComInterfaces.OPT
+            vDeviceToolInfo.Variants(ii).CommStructure = New Types.e_CommStructure() {Types.e_CommStructure.Burner}
+            vDeviceToolInfo.Variants(ii).PluggedCommStructure = Types.e_CommStructure.Burner
+            vDeviceToolInfo.Variants(ii).key = "OPT_BCU400_BCU" & hw(ii \ 5) & kind(ii Mod 5)
+            vDeviceToolInfo.Variants(ii).DeviceTool = Me
+            vDeviceToolInfo.Variants(ii).VariantNumber = ii
+        Next
+    End Sub
+
     Public Overrides Function Info() As iDeviceTool.clsDeviceToolInfo
         Return vDeviceToolInfo
     End Function
@@ -275,27 +302,27 @@ Public Class clsDeviceTool
 
     End Sub
 
-    Public Sub IdentResult(Result As Types.e_ErrorType, IdentData As clsIdentifikation) Implements iCallbackInterface.IdentResult
+    Public Sub IdentResult(Result As Types.e_ErrorType, IdentData As clsIdentifikation) Implements iCallbackDataInterface.IdentResult
 
     End Sub
 
-    Public Sub GetIdleServiceResult(Result As Types.e_ErrorType, Progmode As Boolean, AccessLevel As Byte, Testmode As Byte, Timeout As Byte) Implements iCallbackInterface.GetIdleServiceResult
+    Public Sub GetIdleServiceResult(Result As Types.e_ErrorType, Progmode As Boolean, AccessLevel As Byte, Testmode As Byte, Timeout As Byte) Implements iCallbackDataInterface.GetIdleServiceResult
 
     End Sub
 
-    Public Sub ReadK9_1_FSOE_Result(Result As Types.e_ErrorType, ID As UShort, offset As UShort, Data() As Byte) Implements iCallbackInterface.ReadK9_1_FSOE_Result
+    Public Sub ReadK9_1_FSOE_Result(Result As Types.e_ErrorType, ID As UShort, offset As UShort, Data() As Byte) Implements iCallbackDataInterface.ReadK9_1_FSOE_Result
 
     End Sub
 
-    Public Sub ReadK9_0_FSOE_Result(Result As Types.e_ErrorType, ID As UShort, Len As UShort, nn As Byte, access As Byte) Implements iCallbackInterface.ReadK9_0_FSOE_Result
+    Public Sub ReadK9_0_FSOE_Result(Result As Types.e_ErrorType, ID As UShort, Len As UShort, nn As Byte, access As Byte) Implements iCallbackDataInterface.ReadK9_0_FSOE_Result
 
     End Sub
 
-    Public Sub ReadK10_0_FSOE_Result(Result As Types.e_ErrorType, ID As UShort, Len As UShort, nn As Byte, access As Byte) Implements iCallbackInterface.ReadK10_0_FSOE_Result
+    Public Sub ReadK10_0_FSOE_Result(Result As Types.e_ErrorType, ID As UShort, Len As UShort, nn As Byte, access As Byte) Implements iCallbackDataInterface.ReadK10_0_FSOE_Result
 
     End Sub
 
-    Public Sub WriteK10_1_FSOE_Result(Result As Types.e_ErrorType, ID As UShort, offset As UShort, Anz As Byte) Implements iCallbackInterface.WriteK10_1_FSOE_Result
+    Public Sub WriteK10_1_FSOE_Result(Result As Types.e_ErrorType, ID As UShort, offset As UShort, Anz As Byte) Implements iCallbackDataInterface.WriteK10_1_FSOE_Result
 
     End Sub
 #End Region

@@ -5,10 +5,6 @@ Partial Public Class frmDeviceBCU460
     Inherits System.Windows.Forms.Form
     Implements iSetLanguage
 
-    ''' <summary>
-    ''' Access level used for the statistics reset when CbBxHWPara8 index 4 is selected.
-    ''' </summary>
-    Private Const HMIProcAirR1in As Integer = &H14 '20 dec = &H14
 
 #Region "MenuItem: Parameter"
     Private Sub BtnParasWrite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnParasWrite.Click
@@ -512,11 +508,12 @@ Partial Public Class frmDeviceBCU460
         sTitle = msg("reStat") 'Statistik-Rücksetzung
         varYesNo = MessageBox.Show(sMessage, sTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If varYesNo = DialogResult.Yes Then
-            ' This reset asks for no password. It sets a fixed level of 255 and neither sets a
-            ' busy flag nor starts the timer.
+            ' This reset asks for no password. It sets a fixed level of 255.
             myDevice.Need_Accesslevel = &HFF
 
             myDevice.StartResetStat()
+            DataRW(3) = True
+            TimerK5.Enabled = True
         Else
             'Do nothing
         End If

@@ -516,7 +516,7 @@ Partial Public Class frmDeviceBCU460
     End Sub
 
 
-    Private Sub TCParameter_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles TCParameter.SelectedIndexChanged
+    Private Sub TCParameter_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles TCParameter.SelectedIndexChanged, TC_Parameter.SelectedIndexChanged
         If TCParameter.SelectedIndex < 5 Then
             If aDataRead(0) = False Then
             End If
@@ -524,7 +524,7 @@ Partial Public Class frmDeviceBCU460
 
         ' This tab's data is read once per form; aDataRead(1) is set only after the read call
         ' returns.
-        If Me.TCParameter.SelectedIndex = 5 Then
+        If Me.TC_Parameter.SelectedIndex = 5 Then
             If aDataRead(1) = False Then
                 BtnReadKdName_Click(Me, e)
                 aDataRead(1) = True
@@ -533,11 +533,11 @@ Partial Public Class frmDeviceBCU460
 
         Dim b As Boolean = False
 
-        If IsNothing(TCParameter.SelectedTab) = False Then
+        If IsNothing(TCParameter.SelectedTab) = False And IsNothing(TC_Parameter.SelectedTab) = False Then
             ' And binds tighter than Or, so this means (not Extras2 and not Busmodul) or role >=
             ' 8. Both parameter group boxes hide on those two tabs unless the user role is at
             ' least 8. With no tab selected, b stays False and they hide.
-            b = TCParameter.SelectedTab.Name <> TbPgExtras2.Name And TCParameter.SelectedTab.Name <> TbPgBusmodul.Name Or (myDevice.CurrentUserRole >= 8)
+            b = TC_Parameter.SelectedTab.Name <> TbPgExtras2.Name And TCParameter.SelectedTab.Name <> TbPgBusmodul.Name Or (myDevice.CurrentUserRole >= 8)
         End If
         GrpBxParasDev.Visible = b
         GrpBxParasFile.Visible = b
@@ -563,10 +563,10 @@ Partial Public Class frmDeviceBCU460
             ElseIf TCStat.SelectedIndex = 1 Then
                 If aDataRead(4) = False Then
 
-                    ' This takes two visits. The first starts stream counter 15 and sets flag 7.
+                    ' This takes two visits. The first starts stream counter 17 and sets flag 7.
                     ' The read happens on a later selection, once status 17 reports True.
                     If aDataRead(7) = False Then
-                        myDevice.StartStreamCounter(15)
+                        myDevice.StartStreamCounter(17)
                         DataRW(8) = False
                         aDataRead(7) = True
                         TimerK5.Enabled = True
@@ -623,7 +623,7 @@ Partial Public Class frmDeviceBCU460
         ReDim ina(0)
         ina(0) = New clsInfoNumberContent
         ina(0).Content = &H8000
-        ina(0).Result = e_ErrorType.NoError
+        ina(0).Result = e_ErrorType.SUCCESS
         ina(0).InfoNumber = &HEE2
         b = myDevice.myDataInterface.ReadInfoNumbers_ID(myDevice, 100 / 2, ina)
     End Sub

@@ -4,7 +4,6 @@ Imports PrideToInterfaces
 Imports PrideToInterfaces.modCommunication
 Imports PrideToInterfaces.PrideToInterfaces
 Imports PrideToInterfaces.Types
-Imports PrideToInterfaces.iSetLanguage
 Imports System.IO.Ports
 Imports BCU460.clsDeviceBCU460
 Partial Public Class frmDeviceBCU460
@@ -569,7 +568,7 @@ Partial Public Class frmDeviceBCU460
         End If
         ' Sperrung Erdschlussschutz bei Typ1/Typ2
         If CbBxHWPara8.SelectedIndex > 2 Then
-            changeAccess(StateWSPINRW)
+            changeAccess(myDevice.StateWSPINRW)
             If CbBxHWPara8.SelectedIndex = 4 Then TxtBxA061.Enabled = False
         End If
     End Sub

@@ -86,10 +86,10 @@ Partial Public Class frmDeviceBCU460
 
         ' All four parameter lists are non-Nothing at this point, so the device always receives a
         ' valid list for each area.
-        myDevice.setInfoNrData(Types.e_ParameterArea.Paras, myDevice.K5Paras)
-        myDevice.setInfoNrData(Types.e_ParameterArea.OutputModulParas, myDevice.K5OutputModulParas)
-        myDevice.setInfoNrData(Types.e_ParameterArea.InterfaceParas, myDevice.K5InterfaceParas)
-        myDevice.setInfoNrData(Types.e_ParameterArea.FeatureParas, myDevice.K5FeatureParas)
+        myDevice.setInfoNrData(Types.e_ParameterArea.APPLICATION_PARAMETER, myDevice.K5Paras)
+        myDevice.setInfoNrData(Types.e_ParameterArea.OUTPUTMODUL_PARAMETER, myDevice.K5OutputModulParas)
+        myDevice.setInfoNrData(Types.e_ParameterArea.INTERFACE_PARAMETER, myDevice.K5InterfaceParas)
+        myDevice.setInfoNrData(Types.e_ParameterArea.FEATURE_PARAMETER, myDevice.K5FeatureParas)
 
 
         If IsNothing(myDevice.RalravioStatEdit) Then
@@ -191,7 +191,7 @@ Partial Public Class frmDeviceBCU460
             myDevice.Init_ListInfonumbers(myDevice.K5KundenName, 10, clsDeviceBCU460.Listtag.KdName)
         End If
 
-        For i As Integer = 0 To 10
+        For i As Integer = 0 To 9
             myDevice.K5KundenName.InitViewItem(i, 3886 + i, 2, 1, 0, 0, 65535, 5, 0, 0)
 
         Next
@@ -334,14 +334,6 @@ Partial Public Class frmDeviceBCU460
                 aDataRead(7) = (myDevice.K5StatCounter.getanz > 0)
             End If
         End If
-
-        For i As Integer = 0 To aDataRead.Length - 1
-            If i <> 2 Then
-                aDataRead(i) = True
-            Else
-                aDataRead(i) = False
-            End If
-        Next
 
         AddLogic()
 

@@ -289,7 +289,7 @@ Partial Public Class frmDeviceBCU460
         ' Users from the Service role upward skip this check. Below it, a wrong PIN stops the
         ' timer, drops every pending flag so nothing restarts it, resets the progress bar and
         ' returns before any state is processed.
-        If myDevice.bWrongPin = True And myDevice.CurrentUserRole < eUserRole.Service Then
+        If myDevice.bWrongPin = True And myDevice.CurrentUserRole < e_UserRole.EK_Service Then
             TimerK5.Enabled = False
             myDevice.bWrongPin = False
             For i = 0 To DataRW.Length - 1

@@ -14,7 +14,7 @@ Partial Public Class frmDeviceBCU460
     ''' </summary>
     Private Sub changeUserStat()
         Dim finish As Boolean
-        If DataRW(C_UserStat) = True Then
+        If DataRW(RWUserStat) = True Then
             If myDevice.StateUserStatRW = clsDeviceBCU460.eStatePara.None Then
                 ' TransferReady is only polled when no write or abort state is pending. Otherwise
                 ' finish keeps its False default until a state branch below handles it.
@@ -28,7 +28,7 @@ Partial Public Class frmDeviceBCU460
                     finish = True
                 End If
             End If
-            DataRW(C_UserStat) = Not (finish)
+            DataRW(RWUserStat) = Not (finish)
             ShowUserStatError()
             If finish = True Then
                 SetStatContent()
@@ -37,7 +37,7 @@ Partial Public Class frmDeviceBCU460
             ' it sets the flag again, even if a finished read just cleared it, so the write keeps
             ' being polled.
             If myDevice.StateUserStatRW = clsDeviceBCU460.eStatePara.Writing Then
-                DataRW(C_UserStat) = True
+                DataRW(RWUserStat) = True
                 Me.Cursor = Cursors.WaitCursor
             End If
             ' The state goes back to None before the flag is cleared, so the next start begins
@@ -46,7 +46,7 @@ Partial Public Class frmDeviceBCU460
             If myDevice.StateUserStatRW = clsDeviceBCU460.eStatePara.WritingReady Then
                 myDevice.StateUserStatRW = clsDeviceBCU460.eStatePara.None
                 Me.Cursor = Cursors.Default
-                DataRW(C_UserStat) = False
+                DataRW(RWUserStat) = False
                 ClearUserStat("0")
                 SetStatContent()
                 MessageBox.Show(msg("msgDelUserStat"))
@@ -55,47 +55,47 @@ Partial Public Class frmDeviceBCU460
             ' shown.
             If myDevice.StateUserStatRW = clsDeviceBCU460.eStatePara.Abort Then
                 myDevice.StateUserStatRW = clsDeviceBCU460.eStatePara.None
-                DataRW(C_UserStat) = False
+                DataRW(RWUserStat) = False
                 MessageBox.Show(myDevice.MessageStateUserStaRW)
             End If
         End If
 
         ' finish is reassigned here, so the statistics result above does not carry over.
-        If DataRW(C_UserStatCounter) Then
+        If DataRW(StreamCustomCounter) Then
             finish = myDevice.TransferReady(myDevice.K5UserCounter, False)
-            DataRW(C_UserStatCounter) = Not (finish)
+            DataRW(StreamCustomCounter) = Not (finish)
             ShowUserCounter()
             If finish Then
                 TCStat.Enabled = True
                 TimerK5.Enabled = False
             End If
         End If
-        If DataRW(C_UserMaxValue) Then
+        If DataRW(StreamUserMaxValue) Then
             finish = myDevice.TransferReady(myDevice.K5UserMaxValue, False)
-            DataRW(C_UserMaxValue) = Not (finish)
+            DataRW(StreamUserMaxValue) = Not (finish)
             If finish Then
                 ' Setting this flag chains the time counter transfer after the max values. The
                 ' block further down in this same pass already picks it up, so keep that block
                 ' below this one.
-                DataRW(C_UserTimeCounter) = True
+                DataRW(StreamUserTimeCnt) = True
                 TCStat.Enabled = True
                 TimerK5.Enabled = False
                 Call showUserMaxValue()
                 Call changeLabel(pnlUserMaxValue, myDevice.TempAnz.Unit)
             End If
         End If
-        If DataRW(C_UserOutputCounter) Then
+        If DataRW(StreamUserOutputCounter) Then
             finish = myDevice.TransferReady(myDevice.K5UserOutputCounter, False)
-            DataRW(C_UserOutputCounter) = Not (finish)
+            DataRW(StreamUserOutputCounter) = Not (finish)
             Call showUserOutputCounter()
             If finish Then
                 TCStat.Enabled = True
                 TimerK5.Enabled = False
             End If
         End If
-        If DataRW(C_UserTimeCounter) Then
+        If DataRW(StreamUserTimeCnt) Then
             finish = myDevice.TransferReady(myDevice.K5UserTimeCnt, False)
-            DataRW(C_UserTimeCounter) = Not (finish)
+            DataRW(StreamUserTimeCnt) = Not (finish)
             ShowUserTimeCnt()
             If finish Then
                 TCStat.Enabled = True
@@ -113,7 +113,7 @@ Partial Public Class frmDeviceBCU460
     Private Sub changeStat()
         Dim finish As Boolean
 
-        If DataRW(C_Stat) = True Then
+        If DataRW(RWStat) = True Then
             If myDevice.StateStatRW = clsDeviceBCU460.eStatePara.None Then
                 finish = myDevice.TransferReady(myDevice.K5Stat, False)
             End If
@@ -124,7 +124,7 @@ Partial Public Class frmDeviceBCU460
                     finish = True
                 End If
             End If
-            DataRW(C_Stat) = Not (finish)
+            DataRW(RWStat) = Not (finish)
             ShowStatError()
             If finish = True Then
                 TCStat.Enabled = True
@@ -133,35 +133,35 @@ Partial Public Class frmDeviceBCU460
             ' This check comes after the flag update above, so an ongoing write keeps the flag
             ' set.
             If myDevice.StateStatRW = clsDeviceBCU460.eStatePara.Writing Then
-                DataRW(C_Stat) = True
+                DataRW(RWStat) = True
             End If
             ' The state goes back to None before the flag is cleared. The statistics are then
             ' cleared and the view redrawn.
             If myDevice.StateStatRW = clsDeviceBCU460.eStatePara.WritingReady Then
                 myDevice.StateStatRW = clsDeviceBCU460.eStatePara.None
-                DataRW(C_Stat) = False
+                DataRW(RWStat) = False
                 ClearStat()
                 SetStatContent()
             End If
             If myDevice.StateStatRW = clsDeviceBCU460.eStatePara.Abort Then
                 myDevice.StateStatRW = clsDeviceBCU460.eStatePara.None
-                DataRW(C_Stat) = False
+                DataRW(RWStat) = False
                 MessageBox.Show(myDevice.MessageStateStatRW)
             End If
         End If
 
-        If DataRW(C_StatCounter) Then
+        If DataRW(StreamRalravioCounter) Then
             finish = myDevice.TransferReady(myDevice.K5StatCounter, False)
-            DataRW(C_StatCounter) = Not (finish)
+            DataRW(StreamRalravioCounter) = Not (finish)
             ShowStatCounter()
             If finish Then
                 TCStat.Enabled = True
                 TimerK5.Enabled = False
             End If
         End If
-        If DataRW(C_OutputCounter) Then
+        If DataRW(StreamOutputCounter) Then
             finish = myDevice.TransferReady(myDevice.K5OutputCounter, False)
-            DataRW(C_OutputCounter) = Not (finish)
+            DataRW(StreamOutputCounter) = Not (finish)
             Call showOutputCounter()
             If finish Then
                 TCStat.Enabled = True
@@ -170,9 +170,9 @@ Partial Public Class frmDeviceBCU460
         End If
         ' Unlike the user branch, finishing the max values here does not chain the time counter
         ' transfer.
-        If DataRW(C_MaxValue) Then
+        If DataRW(StreamMaxValue) Then
             finish = myDevice.TransferReady(myDevice.K5MaxValue, False)
-            DataRW(C_MaxValue) = Not (finish)
+            DataRW(StreamMaxValue) = Not (finish)
             If finish Then
                 TCStat.Enabled = True
                 TimerK5.Enabled = False
@@ -180,9 +180,9 @@ Partial Public Class frmDeviceBCU460
                 Call changeLabel(pnlMaxValue, myDevice.TempAnz.Unit)
             End If
         End If
-        If DataRW(C_TimeCounter) Then
+        If DataRW(StreamTimeCnt) Then
             finish = myDevice.TransferReady(myDevice.K5TimeCnt, False)
-            DataRW(C_TimeCounter) = Not (finish)
+            DataRW(StreamTimeCnt) = Not (finish)
             ShowTimeCnt()
             If finish Then
                 TCStat.Enabled = True
@@ -195,21 +195,21 @@ Partial Public Class frmDeviceBCU460
     ''' True while any user statistics transfer is still pending.
     ''' </summary>
     Private Function isUserStatStreaming() As Boolean
-        Return (DataRW(C_UserOutputCounter) Or DataRW(C_UserMaxValue) Or DataRW(C_UserTimeCounter) Or DataRW(C_UserStatCounter) Or DataRW(C_UserStat))
+        Return (DataRW(StreamUserOutputCounter) Or DataRW(StreamUserMaxValue) Or DataRW(StreamUserTimeCnt) Or DataRW(StreamCustomCounter) Or DataRW(RWUserStat))
     End Function
 
     ''' <summary>
     ''' True while any statistics transfer is still pending.
     ''' </summary>
     Private Function isStatStreaming() As Boolean
-        Return (DataRW(C_OutputCounter) Or DataRW(C_MaxValue) Or DataRW(C_TimeCounter) Or DataRW(C_StatCounter) Or DataRW(C_Stat))
+        Return (DataRW(StreamOutputCounter) Or DataRW(StreamMaxValue) Or DataRW(StreamTimeCnt) Or DataRW(StreamRalravioCounter) Or DataRW(RWStat))
     End Function
 
     ''' <summary>
-    ''' Unlike the write dialog check, this one also counts the feature update.
+    ''' Unlike the write dialog check, this one also counts the hardware parameters.
     ''' </summary>
     Private Function isParaUpdate() As Boolean
-        Return DataRW(C_Paras) Or DataRW(C_InterfaceParas) Or DataRW(C_OutputModulParas) Or DataRW(C_FeatureParas) Or DataRW(C_UpdateFeature)
+        Return DataRW(RWParas) Or DataRW(RWInterfaceParas) Or DataRW(RWOutputModulParas) Or DataRW(RWFeatureParas) Or DataRW(RWHWParas)
     End Function
     Private Sub setProgbar(ByRef prgBar As ProgressBar, ByVal stepValue As Integer)
         ' Value may only go up while it is below Maximum, and stepValue must not push it past
@@ -228,7 +228,7 @@ Partial Public Class frmDeviceBCU460
             cs = True
             ' The message is shown unless all four parameter flags are still set. It appears at
             ' most once while cs stays True, because only the False to True step is made here.
-            If Not (DataRW(C_Paras) And DataRW(C_InterfaceParas) And DataRW(C_OutputModulParas) And DataRW(C_FeatureParas)) Then
+            If Not (DataRW(RWParas) And DataRW(RWInterfaceParas) And DataRW(RWOutputModulParas) And DataRW(RWFeatureParas)) Then
                 Me.Cursor = Cursors.Default
                 Call MessageBox.Show(msg("msgDataTransmit"))
             End If
@@ -253,20 +253,20 @@ Partial Public Class frmDeviceBCU460
         TxtBxKundenName.Text = ""
     End Sub
 
-    Private Sub BtnReadKdName_Click(sender As Object, e As EventArgs)
-        If DataRW(C_KdName) = False Then
+    Private Sub BtnReadKdName_Click(sender As Object, e As EventArgs) Handles BtnReadKdName.Click
+        If DataRW(RWKdName) = False Then
             ' The field is emptied before the read. The flag and timer are set only when the
             ' device accepts the start.
             TxtBxKundenName.Text = ""
             If myDevice.StartReadKdName Then
-                DataRW(C_KdName) = True
+                DataRW(RWKdName) = True
                 TimerK5.Enabled = True
             End If
         End If
     End Sub
 
-    Private Sub BtnWriteKdName_Click(sender As Object, e As EventArgs)
-        If DataRW(C_KdName) = False Then
+    Private Sub BtnWriteKdName_Click(sender As Object, e As EventArgs) Handles BtnWriteKdName.Click
+        If DataRW(RWKdName) = False Then
             ' An unchanged name is not written and no PIN is asked for.
             If TxtBxKundenName.Text = myDevice.GetKdName Then
                 MessageBox.Show(msg("msgNoDataChanged"))
@@ -279,7 +279,7 @@ Partial Public Class frmDeviceBCU460
                     myDevice.DevicePin = pwddialog.Password
                     ' The flag is set before the write starts, so a second click cannot start
                     ' another write.
-                    DataRW(C_KdName) = True
+                    DataRW(RWKdName) = True
                     myDevice.StartWriteKdName(TxtBxKundenName.Text)
                     TimerK5.Enabled = True
                 End If
@@ -359,29 +359,29 @@ Partial Public Class frmDeviceBCU460
         ' On the first tab no read starts, the maximum stays 0, and neither the timer nor the
         ' progress bar is enabled.
         If TC.SelectedIndex <> 0 Then
-            If DataRW(C_FeatureParas) = False Then
+            If DataRW(RWFeatureParas) = False Then
                 ' And does not short-circuit, so the start call always runs once the outer check
                 ' passes. The flag and the progress maximum change only when it returns True.
-                If myDevice.StartReadFeatureParas And (DataRW(C_FeatureParas) = False) Then
-                    DataRW(C_FeatureParas) = True
+                If myDevice.StartReadFeatureParas And (DataRW(RWFeatureParas) = False) Then
+                    DataRW(RWFeatureParas) = True
                     ProgBarParas.Maximum += myDevice.K5FeatureParas.ViewItemInfonumber.Length - 1
                 End If
             End If
-            If DataRW(C_OutputModulParas) = False Then
-                If myDevice.StartReadOutputModulParas And (DataRW(C_OutputModulParas) = False) Then
-                    DataRW(C_OutputModulParas) = True
+            If DataRW(RWOutputModulParas) = False Then
+                If myDevice.StartReadOutputModulParas And (DataRW(RWOutputModulParas) = False) Then
+                    DataRW(RWOutputModulParas) = True
                     ProgBarParas.Maximum += myDevice.K5OutputModulParas.ViewItemInfonumber.Length - 1
                 End If
             End If
-            If DataRW(C_InterfaceParas) = False Then
-                If myDevice.StartReadInterfaceParas() And (DataRW(C_InterfaceParas) = False) Then
-                    DataRW(C_InterfaceParas) = True
+            If DataRW(RWInterfaceParas) = False Then
+                If myDevice.StartReadInterfaceParas() And (DataRW(RWInterfaceParas) = False) Then
+                    DataRW(RWInterfaceParas) = True
                     ProgBarParas.Maximum += myDevice.K5InterfaceParas.ViewItemInfonumber.Length - 1
                 End If
             End If
-            If DataRW(C_Paras) = False Then
-                If myDevice.StartReadParas = True And (DataRW(C_Paras) = False) Then
-                    DataRW(C_Paras) = True
+            If DataRW(RWParas) = False Then
+                If myDevice.StartReadParas = True And (DataRW(RWParas) = False) Then
+                    DataRW(RWParas) = True
                     ProgBarParas.Maximum += myDevice.K5Paras.ViewItemInfonumber.Length - 1
                 End If
             End If

@@ -366,8 +366,8 @@ Partial Public Class frmDeviceBCU460
 
 
         For infCount = 0 To K5ParaContainer.ViewItemInfonumber.Length - 1
-            ' The loop position, not the info number, is passed as the item key, cast to UInt16.
-            ' More than 65535 items would overflow that cast.
+            ' The loop position is the key of the control lookups, cast to UInt16. More than 65535
+            ' items would overflow that cast.
             myRefType = K5ParaContainer.getControlType(CType(infCount, UInt16))
 
             Select Case myRefType
@@ -380,7 +380,7 @@ Partial Public Class frmDeviceBCU460
                     ' A selection rejected by ValidateUserData only makes the result False.
                     ' Switching the tab and setting focus happen only when nothing is selected.
                     If bRet Then
-                        bRet = K5ParaContainer.ValidateUserData(CType(infCount, UInt16), myCBbx.SelectedIndex)
+                        bRet = K5ParaContainer.ValidateUserData(K5ParaContainer.ViewItemInfonumber(infCount).InfoNumber, myCBbx.SelectedIndex)
                     Else
                         ' The message box with the info number is shown only for user roles of 8
                         ' and above. Other users see only the focus change.
@@ -400,7 +400,7 @@ Partial Public Class frmDeviceBCU460
                     ' As with the combo boxes, text rejected by ValidateUserData stays black and
                     ' is not focused. Only empty or "??" text is marked.
                     If bRet Then
-                        bRet = K5ParaContainer.ValidateUserData(CType(infCount, UInt16), Me.myDevice.Identification.changeComDotLang(myTextBox.Text, 1))
+                        bRet = K5ParaContainer.ValidateUserData(K5ParaContainer.ViewItemInfonumber(infCount).InfoNumber, Me.myDevice.Identification.changeComDotLang(myTextBox.Text, 1))
                     Else
                         TCParameter.SelectedIndex = myIndex ' Tabpage of invalid TextField
                         If myTextBox.Text = "" Then

@@ -1,15 +1,40 @@
 Imports PrideToInterfaces
-Imports PrideToInterfaces.iDeviceTool
 Imports System.Windows.Forms
 Public Class clsDeviceTool
     Inherits clsBaseDeviceTool
     Implements iCallbackDataInterface
 
-    Dim vDeviceToolInfo As clsDeviceToolInfo
+    Dim vDeviceToolInfo As iDeviceTool.clsDeviceToolInfo
 
-    Public Overrides Function Info() As clsDeviceToolInfo
+    Public Overrides Function Info() As iDeviceTool.clsDeviceToolInfo
         Return vDeviceToolInfo
     End Function
+
+    ''' <summary>
+    ''' Fills the tool's identity and its variants, one per communication interface. The index is
+    ''' the variant number and the Geraetetyp that GetNewDevice sets (0, 1 or 3) and that
+    ''' GetNewDeviceByIdent looks up.
+    ''' </summary>
+    Public Sub New()
+        Dim names() As String = {"BCU570", "BCU570-PN", "BCU570-EIP", "BCU570-MB"}
+        Dim interfaces() As Types.e_ComInterfaces = {Types.e_ComInterfaces.OPT, Types.e_ComInterfaces.PN_OPT, Types.e_ComInterfaces.EIP_OPT, Types.e_ComInterfaces.MB_OPT}
+        vDeviceToolInfo.Name = "BCU500"
+        vDeviceToolInfo.Family = "System500"
+        vDeviceToolInfo.DLL = "BCU500.dll"
+        vDeviceToolInfo.DeviceTool = Me
+        ReDim vDeviceToolInfo.Variants(names.Length - 1)
+        For i As Integer = 0 To names.Length - 1
+            vDeviceToolInfo.Variants(i).Name = names(i)
+            vDeviceToolInfo.Variants(i).Description = names(i)
+            vDeviceToolInfo.Variants(i).Picture = My.Resources.BCU500
+            vDeviceToolInfo.Variants(i).SupportedComInterface = interfaces(i)
+            vDeviceToolInfo.Variants(i).CommStructure = New Types.e_CommStructure() {Types.e_CommStructure.Zone, Types.e_CommStructure.Burner}
+            vDeviceToolInfo.Variants(i).PluggedCommStructure = Types.e_CommStructure.Burner
+            vDeviceToolInfo.Variants(i).key = "System500_" & names(i)
+            vDeviceToolInfo.Variants(i).DeviceTool = Me
+            vDeviceToolInfo.Variants(i).VariantNumber = i
+        Next
+    End Sub
 
     Public Overrides Function GetNewForm(ByVal Name As String, ByRef Device As PrideToInterfaces.iDevice) As Form
         ' The wrapper receives the form's events, but only the inner form is returned. Because
@@ -129,15 +154,15 @@ Public Class clsDeviceTool
 
     End Sub
 
-    Public Sub RX(ByVal Result As PrideToInterfaces.Types.e_ErrorType, ByVal Data() As Byte) Implements PrideToInterfaces.iCallbackInterface.RX
+    Public Sub RX(ByVal Result As PrideToInterfaces.Types.e_ErrorType, ByVal Data() As Byte) Implements PrideToInterfaces.iCallbackDataInterface.RX
 
     End Sub
 
-    Public Sub IdentResult(ByVal Result As PrideToInterfaces.Types.e_ErrorType, ByVal IdentData As PrideToInterfaces.clsIdentifikation) Implements PrideToInterfaces.iCallbackInterface.IdentResult
+    Public Sub IdentResult(ByVal Result As PrideToInterfaces.Types.e_ErrorType, ByVal IdentData As PrideToInterfaces.clsIdentifikation) Implements PrideToInterfaces.iCallbackDataInterface.IdentResult
 
     End Sub
 
-    Public Sub GetIdleServiceResult(ByVal Result As PrideToInterfaces.Types.e_ErrorType, ByVal Progmode As Boolean, ByVal AccessLevel As Byte, ByVal Testmode As Byte, ByVal Timeout As Byte) Implements PrideToInterfaces.iCallbackInterface.GetIdleServiceResult
+    Public Sub GetIdleServiceResult(ByVal Result As PrideToInterfaces.Types.e_ErrorType, ByVal Progmode As Boolean, ByVal AccessLevel As Byte, ByVal Testmode As Byte, ByVal Timeout As Byte) Implements PrideToInterfaces.iCallbackDataInterface.GetIdleServiceResult
 
     End Sub
 
@@ -200,19 +225,19 @@ Public Class clsDeviceTool
     ''' <summary>
     ''' Like the callbacks above, these results are accepted and discarded.
     ''' </summary>
-    Public Sub ReadK9_1_FSOE_Result(ByVal Result As Types.e_ErrorType, ByVal ID As UShort, ByVal offset As UShort, ByVal Data() As Byte) Implements iCallbackInterface.ReadK9_1_FSOE_Result
+    Public Sub ReadK9_1_FSOE_Result(ByVal Result As Types.e_ErrorType, ByVal ID As UShort, ByVal offset As UShort, ByVal Data() As Byte) Implements iCallbackDataInterface.ReadK9_1_FSOE_Result
 
     End Sub
 
-    Public Sub ReadK9_0_FSOE_Result(ByVal Result As Types.e_ErrorType, ByVal ID As UShort, ByVal Len As UShort, ByVal nn As Byte, ByVal access As Byte) Implements iCallbackInterface.ReadK9_0_FSOE_Result
+    Public Sub ReadK9_0_FSOE_Result(ByVal Result As Types.e_ErrorType, ByVal ID As UShort, ByVal Len As UShort, ByVal nn As Byte, ByVal access As Byte) Implements iCallbackDataInterface.ReadK9_0_FSOE_Result
 
     End Sub
 
-    Public Sub ReadK10_0_FSOE_Result(ByVal Result As Types.e_ErrorType, ByVal ID As UShort, ByVal Len As UShort, ByVal nn As Byte, ByVal access As Byte) Implements iCallbackInterface.ReadK10_0_FSOE_Result
+    Public Sub ReadK10_0_FSOE_Result(ByVal Result As Types.e_ErrorType, ByVal ID As UShort, ByVal Len As UShort, ByVal nn As Byte, ByVal access As Byte) Implements iCallbackDataInterface.ReadK10_0_FSOE_Result
 
     End Sub
 
-    Public Sub WriteK10_1_FSOE_Result(ByVal Result As Types.e_ErrorType, ByVal ID As UShort, ByVal offset As UShort, ByVal Anz As Byte) Implements iCallbackInterface.WriteK10_1_FSOE_Result
+    Public Sub WriteK10_1_FSOE_Result(ByVal Result As Types.e_ErrorType, ByVal ID As UShort, ByVal offset As UShort, ByVal Anz As Byte) Implements iCallbackDataInterface.WriteK10_1_FSOE_Result
 
     End Sub
 End Class

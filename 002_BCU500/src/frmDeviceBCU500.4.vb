@@ -6,7 +6,7 @@ Partial Public Class frmDeviceBCU500
     Implements PrideToInterfaces.iSetLanguage
 
 
-    Public WriteOnly Property Id() As String Implements PrideToInterfaces.iSetLanguage.Id
+    Public WriteOnly Property Id() As String
         Set(ByVal Value As String)
             vId = Value
             Me.Text = vId
@@ -96,7 +96,7 @@ Partial Public Class frmDeviceBCU500
             H_max = ListEditVisuItems.GetVisibleAnz
             H_max = H_max \ 3
             If ListEditVisuItems.GetVisibleAnz Mod 3 > 0 Then H_max = H_max + 1
-            Debug.WriteLine(H_max.ToString & " " & ListEditVisuItems.GetVisibleAnz.ToString)
+            System.Diagnostics.Debug.WriteLine(H_max.ToString & " " & ListEditVisuItems.GetVisibleAnz.ToString)
         End If
 
         For i = 0 To ListEditVisuItems.GetAnz - 1

@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 Imports System.Windows.Forms
-Imports BCU500.modBCU500
+Imports BCU500.modFCU500
 Imports PrideToInterfaces.Types
 Partial Public Class frmDeviceBCU500
     Inherits System.Windows.Forms.Form

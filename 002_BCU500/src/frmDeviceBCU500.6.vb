@@ -181,24 +181,24 @@ Partial Public Class frmDeviceBCU500
         End If
 
         If Not IsNothing(myDevice.RalravioCounterEdit) Then
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.StdNetz), msg("StdNetz"))
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.StdStart), msg("StdStart"))
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.StdBetrieb), msg("StdBetrieb"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.StdNetz), msg("StdNetz"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.StdStart), msg("StdStart"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.StdBetrieb), msg("StdBetrieb"))
 
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.AnzNetz), msg("AnzNetz"))
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.AnzStart), msg("AnzStart"))
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.AnzV1), msg("AnzV1"))
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.AnzV2), msg("AnzV2"))
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.AnzV3), msg("AnzV3"))
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.AnzV4), msg("AnzV4"))
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.AnzZuendungen), msg("AnzZuendungen"))
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.AnzRegfrei), msg("AnzRegfrei"))
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.AnzMaxLeist), msg("AnzMaxLeist"))
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.AnzMinLeist), msg("AnzMinLeist"))
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.AnzZuendLeist), msg("AnzZuendLeist"))
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.AnzGeblaese), msg("AnzGeblaese"))
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.AnzStoerung), msg("AnzStoerung"))
-            myDevice.RalravioCounterEdit.AddItem(CInt(bcuKronenZaehlerEnum.AnzBetrieb), msg("AnzBetrieb"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.AnzNetz), msg("AnzNetz"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.AnzStart), msg("AnzStart"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.AnzV1), msg("AnzV1"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.AnzV2), msg("AnzV2"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.AnzV3), msg("AnzV3"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.AnzV4), msg("AnzV4"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.AnzZuendungen), msg("AnzZuendungen"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.AnzRegfrei), msg("AnzRegfrei"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.AnzMaxLeist), msg("AnzMaxLeist"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.AnzMinLeist), msg("AnzMinLeist"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.AnzZuendLeist), msg("AnzZuendLeist"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.AnzGeblaese), msg("AnzGeblaese"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.AnzStoerung), msg("AnzStoerung"))
+            myDevice.RalravioCounterEdit.SetLabel(CInt(bcuKronenZaehlerEnum.AnzBetrieb), msg("AnzBetrieb"))
 
         End If
 

@@ -392,7 +392,7 @@ Partial Public Class frmDeviceBCU500
                         ' progmode function code plus &H80.
                         If myDevice.Identification.CodierschalterAdr = frmdlg.Password Then
                             myDevice.StateParaRW = clsDeviceBCU500.eStatePara.Ethernet_OK
-                            myDevice.SetProgrammingModeResult(PrideToInterfaces.Types.e_ErrorType.ERR_NO_ERROR, PrideToInterfaces.clsModbus.FC.progmode + &H80)
+                            myDevice.SetProgrammingModeResult(PrideToInterfaces.Types.e_ErrorType.SUCCESS, &H81)
                         Else
                             bEditOK = True
                         End If
@@ -493,7 +493,7 @@ Partial Public Class frmDeviceBCU500
                     If frmdlg.Match > 0 Then
                         If myDevice.Identification.CodierschalterAdr = frmdlg.Password Then
                             myDevice.StatePINRW = clsDeviceBCU500.eStatePara.Ethernet_OK
-                            myDevice.SetProgrammingModeResult(PrideToInterfaces.Types.e_ErrorType.ERR_NO_ERROR, PrideToInterfaces.clsModbus.FC.progmode + &H80)
+                            myDevice.SetProgrammingModeResult(PrideToInterfaces.Types.e_ErrorType.SUCCESS, &H81)
                         Else
                             bEditOK = True
                         End If

@@ -1,4 +1,3 @@
-Imports BcDeviceCommunicationNS
 Imports System.Threading
 Imports PrideToInterfaces
 

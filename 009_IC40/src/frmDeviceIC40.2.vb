@@ -64,7 +64,7 @@ Partial Public Class frmDeviceIC40
         ClearTabPage(TbPgLimits)
     End Sub
 
-    Private Sub BtnParasRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnParasRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnParasRead.Click
         ' DataRW(0) is set while a read or write runs, and a click during that time does nothing.
         If DataRW(0) Then
             Exit Sub
@@ -389,7 +389,7 @@ Partial Public Class frmDeviceIC40
         myTxta = Split(Me.Text, "(", 2)
         Return check_Paras
     End Function
-    Private Sub BtnParasWrite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnParasWrite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnParasWrite.Click
         Dim noChange As Boolean = True
         ' This is the same busy guard as the read button. Validation follows before any
         ' conversion, so empty or "??" text does not reach the scaling in Paras_from_dlg.

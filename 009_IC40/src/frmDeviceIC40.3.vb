@@ -79,7 +79,7 @@ Partial Public Class frmDeviceIC40
             End If
         Next
     End Sub
-    Private Sub BtnReadStat_Click(sender As Object, e As EventArgs)
+    Private Sub BtnReadStat_Click(sender As Object, e As EventArgs) Handles BtnReadStat.Click
         If (DataRW(2) Or DataRW(6) Or DataRW(StreamMaxValue) Or DataRW(StreamTimeCnt)) Then Exit Sub
         ClearStat()
         If myDevice.StartReadCompleteRalravioStat() Then
@@ -98,13 +98,11 @@ Partial Public Class frmDeviceIC40
         Next
 
     End Sub
-    Private Sub BtnReadHistorie_Click(sender As Object, e As EventArgs)
+    Private Sub BtnReadHistorie_Click(sender As Object, e As EventArgs) Handles BtnReadHistorie.Click
         If (DataRW(3)) Then Exit Sub
         ClearHistory()
-        ' Only the stream start decides whether channel 3 is marked busy; this call's result is
-        ' ignored.
-        myDevice.StartReadHistory()
-        If myDevice.StartStreamHistory() Then
+        ' StartReadHistory reads the history numbers and starts the stream.
+        If myDevice.StartReadHistory() Then
             DataRW(3) = True
             TimerK5.Enabled = True
         End If
@@ -117,10 +115,9 @@ Partial Public Class frmDeviceIC40
         sT = msg("stat")
         sH = msg("reStat")
         Dim result As DialogResult = MessageBox.Show(sT, sH, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        ' Declining still sends a request to the device. Only Yes starts the reset and marks the
-        ' channels busy.
+        ' Only Yes starts the reset and marks the channels busy.
         If (result = DialogResult.No) Then
-            Call myDevice.myDataInterface.ServiceK8Request(myDevice, 0, 2898, 0, 0)
+            Exit Sub
         Else
             myDevice.StartResetUserStat()
             DataRW(1) = True
@@ -128,17 +125,16 @@ Partial Public Class frmDeviceIC40
             TimerK5.Enabled = True
         End If
     End Sub
-    Private Sub BtnResetHistorie_Click(sender As Object, e As EventArgs)
+    Private Sub BtnResetHistorie_Click(sender As Object, e As EventArgs) Handles BtnResetHistorie.Click
         If (DataRW(3)) Then Exit Sub
         Dim sT As String
         Dim sH As String
         sT = msg("hstat")
         sH = msg("reHist")
         Dim result As DialogResult = MessageBox.Show(sT, sH, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        ' Declining still sends a request to the device. Only Yes starts the reset and marks the
-        ' channels busy.
+        ' Only Yes starts the reset and marks the channels busy.
         If (result = DialogResult.No) Then
-            Call myDevice.myDataInterface.ServiceK8Request(myDevice, 0, 2925, 0, 0)
+            Exit Sub
         Else
             myDevice.StartResetHistory()
             DataRW(3) = True
@@ -146,7 +142,7 @@ Partial Public Class frmDeviceIC40
             TimerK5.Enabled = True
         End If
     End Sub
-    Private Sub BtnChangePIN_Click(sender As Object, e As EventArgs)
+    Private Sub BtnChangePIN_Click(sender As Object, e As EventArgs) Handles BtnChangePIN.Click
         If (DataRW(4)) Then Exit Sub
         Dim a, b As Integer
         If (TxtBxNewPIN.Text = "") Then
@@ -176,6 +172,10 @@ Partial Public Class frmDeviceIC40
             MessageBox.Show("New PIN <> 2. PIN")
             Exit Sub
         Else
+            If TxtBxPIN.Text <> "" Then myDevice.DevicePin = CUShort(TxtBxPIN.Text)
+            myDevice.StartWritePIN(a)
+            DataRW(4) = True
+            TimerK5.Enabled = True
         End If
 
     End Sub
@@ -192,7 +192,7 @@ Partial Public Class frmDeviceIC40
         CbBxHWPara9.SelectedIndex = -1
         ChkBxHWPara1.Checked = False
     End Sub
-    Private Sub BtnReadHWParas_Click(sender As Object, e As EventArgs)
+    Private Sub BtnReadHWParas_Click(sender As Object, e As EventArgs) Handles BtnReadHWParas.Click
         If (DataRW(5)) Then Exit Sub
         ClearHWParameter()
         If myDevice.StartReadHWParas() Then
@@ -227,7 +227,7 @@ Partial Public Class frmDeviceIC40
             End If
         Next
     End Sub
-    Private Sub TCParameter_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TCParameter_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TCParameter.SelectedIndexChanged
         ' The first time a tab below index 5 is opened while online, the parameters are read once;
         ' aDataRead(0) stops repeats.
         If TCParameter.SelectedIndex < 5 Then
@@ -257,7 +257,7 @@ Partial Public Class frmDeviceIC40
         End Try
     End Sub
 
-    Private Sub TCStat_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TCStat_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TCStat.SelectedIndexChanged
         ' Both timers are stopped on every tab change; only tab 0 turns them back on.
         TimerStatMaintanence.Enabled = False
         TimerProzesswerte.Enabled = False
@@ -275,11 +275,11 @@ Partial Public Class frmDeviceIC40
                 Exit Sub
             ElseIf TCStat.SelectedIndex = 1 Then
                 If Not aDataRead(3) Then
-                    ' Tab 1 needs two visits. The first only starts stream counter 15; a later
+                    ' Tab 1 needs two visits. The first only starts stream counter 17; a later
                     ' visit reads the statistics once status 17 is ready.
                     If Not aDataRead(5) Then
-                        myDevice.StartStreamCounter(15)
-                        DataRW(6) = False
+                        myDevice.StartStreamCounter(17)
+                        DataRW(6) = True
                         aDataRead(5) = True
                         TimerK5.Enabled = True
                         Exit Sub
@@ -304,7 +304,7 @@ Partial Public Class frmDeviceIC40
     End Sub
 
 
-    Private Sub BtnSetDefaultParas_Click(sender As Object, e As EventArgs)
+    Private Sub BtnSetDefaultParas_Click(sender As Object, e As EventArgs) Handles BtnSetDefaultParas.Click
         set_default_Paras()
 
     End Sub
@@ -324,7 +324,7 @@ Partial Public Class frmDeviceIC40
     End Sub
 
 
-    Private Sub BtnValidateParas_Click(sender As Object, e As EventArgs)
+    Private Sub BtnValidateParas_Click(sender As Object, e As EventArgs) Handles BtnValidateParas.Click
         Dim bValid As Boolean = True
         bValid = validate_Paras()
         ' A Boolean compared with 0 is True only when validation failed.
@@ -398,48 +398,48 @@ Partial Public Class frmDeviceIC40
         If (LstBxErrorInputs1.Items.Count > 2) Then LstBxErrorInputs1.ScrollAlwaysVisible = True
     End Sub
 
-    Private Sub BtnDiag1_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDiag1_Click(sender As Object, e As EventArgs) Handles BtnDiag1.Click
         ShowDiag(0, True)
         ' Buttons 1-10 show history entries 0-9 and move focus to the matching error box.
         Me.TxtBxError1.Select()
     End Sub
-    Private Sub BtnDiag2_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDiag2_Click(sender As Object, e As EventArgs) Handles BtnDiag2.Click
         ShowDiag(1, True)
         Me.TxtBxError2.Select()
     End Sub
-    Private Sub BtnDiag3_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDiag3_Click(sender As Object, e As EventArgs) Handles BtnDiag3.Click
         ShowDiag(2, True)
         Me.TxtBxError3.Select()
     End Sub
-    Private Sub BtnDiag4_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDiag4_Click(sender As Object, e As EventArgs) Handles BtnDiag4.Click
         ShowDiag(3, True)
         Me.TxtBxError4.Select()
     End Sub
-    Private Sub BtnDiag5_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDiag5_Click(sender As Object, e As EventArgs) Handles BtnDiag5.Click
         ShowDiag(4, True)
         Me.TxtBxError5.Select()
     End Sub
-    Private Sub BtnDiag6_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDiag6_Click(sender As Object, e As EventArgs) Handles BtnDiag6.Click
         ShowDiag(5, True)
         Me.TxtBxError6.Select()
     End Sub
-    Private Sub BtnDiag7_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDiag7_Click(sender As Object, e As EventArgs) Handles BtnDiag7.Click
         ShowDiag(6, True)
         Me.TxtBxError7.Select()
     End Sub
-    Private Sub BtnDiag8_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDiag8_Click(sender As Object, e As EventArgs) Handles BtnDiag8.Click
         ShowDiag(7, True)
         Me.TxtBxError8.Select()
     End Sub
-    Private Sub BtnDiag9_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDiag9_Click(sender As Object, e As EventArgs) Handles BtnDiag9.Click
         ShowDiag(8, True)
         Me.TxtBxError9.Select()
     End Sub
-    Private Sub BtnDiag10_Click(sender As Object, e As EventArgs)
+    Private Sub BtnDiag10_Click(sender As Object, e As EventArgs) Handles BtnDiag10.Click
         ShowDiag(9, True)
         Me.TxtBxError10.Select()
     End Sub
-    Private Sub btnImport_Click(sender As Object, e As EventArgs)
+    Private Sub btnImport_Click(sender As Object, e As EventArgs) Handles btnImport.Click
 
 
         Dim sT As String
@@ -640,7 +640,7 @@ Partial Public Class frmDeviceIC40
         SetParaContent()
     End Sub
 
-    Private Sub BtnLoad_Click(sender As Object, e As EventArgs)
+    Private Sub BtnLoad_Click(sender As Object, e As EventArgs) Handles BtnLoad.Click
         Dim pFilePath As String = myDevice.Identification.sProjectFolder
         ' Loads both the parameter and HW data from "<device key>.dev". If the folder is missing,
         ' nothing is loaded and the flag keeps its earlier value.

@@ -99,7 +99,7 @@ Partial Public Class frmDeviceIC40
     ''' Validation runs before check_Paras. If either fails, a message is shown and nothing is
     ''' written to the project.
     ''' </summary>
-    Private Sub BtnSave_Click(sender As Object, e As EventArgs)
+    Private Sub BtnSave_Click(sender As Object, e As EventArgs) Handles BtnSave.Click
         If validate_Paras() = False Then
             MessageBox.Show(msg("msgValidate"))
             Return
@@ -346,7 +346,7 @@ Partial Public Class frmDeviceIC40
         End If
     End Sub
 
-    Private Sub BtnSaveStat_Click(sender As Object, e As EventArgs)
+    Private Sub BtnSaveStat_Click(sender As Object, e As EventArgs) Handles BtnSaveStat.Click
         ' The statistics protocol is saved together with the parameter text, so both lists are
         ' rebuilt here even if no parameters were saved before.
         SetParaContent()  'It is always necessary,if Parametercontent is not filled
@@ -358,7 +358,7 @@ Partial Public Class frmDeviceIC40
     ''' <summary>
     ''' One-shot timer: the first tick disables it.
     ''' </summary>
-    Private Sub TimerServices_Tick(sender As Object, e As EventArgs)
+    Private Sub TimerServices_Tick(sender As Object, e As EventArgs) Handles TimerServices.Tick
         If TimerServices.Enabled Then
             Me.TimerServices.Enabled = False
         End If
@@ -396,7 +396,7 @@ Partial Public Class frmDeviceIC40
     ''' 23 px button this is (500 - 75 - 23) / 3 = 134. A tab height smaller than 5 * PanelOffset
     ''' plus the button height gives a negative value, which UShort cannot hold.
     ''' </summary>
-    Private Sub TbPgUserStat__Resize(sender As Object, e As EventArgs)
+    Private Sub TbPgUserStat__Resize(sender As Object, e As EventArgs) Handles TbPgUserStat_.Resize
         Dim gheight As UShort = (TbPgUserStat_.Height - 5 * PanelOffset - BtnReadUserStat.Height) / 3,
        gwidth As UShort = TbPgUserStat_.Width - 2 * PanelOffset
         ' With a width of 800: gwidth = 770, divgwidth = 370, locx = 415. This leaves a 30 px gap
@@ -454,7 +454,7 @@ Partial Public Class frmDeviceIC40
     ''' Same three-row scheme as the user statistics, but the counters take the full width of the
     ''' top row.
     ''' </summary>
-    Private Sub TbPgStat_ges_Resize(sender As Object, e As EventArgs)
+    Private Sub TbPgStat_ges_Resize(sender As Object, e As EventArgs) Handles TbPgStat_ges.Resize
         If PanelOffset <> 0 Then
             Dim gheight As UShort = (TbPgStat_ges.Height - 5 * PanelOffset - BtnReadStat.Height) / 3
             GrpBxCounter1.Height = gheight
@@ -479,10 +479,10 @@ Partial Public Class frmDeviceIC40
 
             BtnReadStat.Location = New Point(PanelOffset, TbPgStat_ges.Height - PanelOffset - BtnReadUserStat.Height)
             BtnSaveStat.Location = New Point(2 * PanelOffset + BtnReadStat.Width, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
-            btnResetStat.Location = New Point(2 * PanelOffset + BtnReadStat.Width, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
+            btnResetStat.Location = New Point(3 * PanelOffset + BtnReadStat.Width + BtnSaveStat.Width, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
 
-            ProgressBarStat.Location = New Point(PanelOffset + BtnSaveStat.Width + BtnSaveStat.Location.X, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
-            ProgressBarStat.Width = TbPgStat_ges.Width - 4 * PanelOffset - BtnReadStat.Width - BtnSaveStat.Width
+            ProgressBarStat.Location = New Point(PanelOffset + btnResetStat.Width + btnResetStat.Location.X, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
+            ProgressBarStat.Width = TbPgStat_ges.Width - 5 * PanelOffset - BtnReadStat.Width - BtnSaveStat.Width - btnResetStat.Width
 
         End If
         Try
@@ -495,7 +495,7 @@ Partial Public Class frmDeviceIC40
         End Try
     End Sub
 
-    Private Sub TbPgStat_Hist_Resize(sender As Object, e As EventArgs)
+    Private Sub TbPgStat_Hist_Resize(sender As Object, e As EventArgs) Handles TbPgStat_Hist.Resize
         BtnReadHistorie.Location = New Point(StreamMaxValue, TbPgStat_Hist.Height - 30)
         ' Buttons sit 30 px above the bottom of the tab, with 20 px gaps between the controls.
         BtnResetHistorie.Location = New Point(20 + BtnReadHistorie.Width, TbPgStat_Hist.Height - 30)
@@ -503,7 +503,7 @@ Partial Public Class frmDeviceIC40
         lblResErrorHist.Location = New Point(txtBxResErrorHist.Location.X + txtBxResErrorHist.Width + 20, txtBxResErrorHist.Location.Y + 2)
     End Sub
 
-    Private Sub TCParameter_Resize(sender As Object, e As EventArgs)
+    Private Sub TCParameter_Resize(sender As Object, e As EventArgs) Handles TCParameter.Resize
         grpBxCurve1.Location = New Point(
             grpBxPriority.Location.X,
             grpBxRuntime.Location.Y + StreamMaxValue
@@ -515,7 +515,7 @@ Partial Public Class frmDeviceIC40
         )
     End Sub
 
-    Private Sub btnResetStat_Click(sender As Object, e As EventArgs)
+    Private Sub btnResetStat_Click(sender As Object, e As EventArgs) Handles btnResetStat.Click
 
         ' While this flag is set, the reset is ignored without asking.
         If DataRW(2) Then Exit Sub
@@ -531,13 +531,15 @@ Partial Public Class frmDeviceIC40
         If wDialogResult = Windows.Forms.DialogResult.Yes Then
             myDevice.Need_Accesslevel = 255
             myDevice.StartResetStat()
+            DataRW(2) = True
+            TimerK5.Enabled = True
         Else
             Exit Sub
         End If
 
     End Sub
 
-    Private Sub TbPgParameters_Resize(sender As Object, e As EventArgs)
+    Private Sub TbPgParameters_Resize(sender As Object, e As EventArgs) Handles TbPgParameters.Resize
         ' The tab control takes the height left over above the bottom row of group boxes, minus 15
         ' px. The three group boxes then sit side by side, 5 px below it.
         TCParameter.Height = TbPgParameters.Height - GrpBxParasDev.Height - 15
@@ -548,7 +550,7 @@ Partial Public Class frmDeviceIC40
                                  TCParameter.Height + 5)
     End Sub
 
-    Private Sub btnCommisioning_Click(sender As Object, e As EventArgs)
+    Private Sub btnCommisioning_Click(sender As Object, e As EventArgs) Handles btnCommissioning.Click
         If (grpBxCommissioning.Visible) Then
             grpBxCommissioning.Visible = False
         Else

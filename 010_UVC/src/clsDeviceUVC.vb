@@ -721,6 +721,7 @@ Public Class clsDeviceUVC
                 K5HWParas.InitViewItem1(i1 - (paraPos + 1), BusId, Busdata)
                 K5HWParas.ProjectdataLoaded = True
             Next
+            Return e_ErrorType.SUCCESS
         Catch ex As Exception
             MessageBox.Show("Error during loadcontent " & ex.Message)
         End Try
@@ -768,10 +769,10 @@ Public Class clsDeviceUVC
 
         Catch ex As Exception
             MessageBox.Show("Error during savecontent " & ex.Message)
-            Return e_ErrorType.Err
+            Return e_ErrorType.NORESULT
         End Try
 
-        Return e_ErrorType.OK
+        Return e_ErrorType.SUCCESS
     End Function
     ''' <summary>
     ''' The section header is written only while the array has fewer than 6 slots, even when the
@@ -947,7 +948,7 @@ Public Class clsDeviceUVC
             For j = 0 To Content.Length - 1
                 Content(j) = New clsInfoNumberContent
                 Content(j).Content = 32768
-                Content(j).Result = e_ErrorType.Err
+                Content(j).Result = e_ErrorType.NORESULT
                 Content(j).InfoNumber = aList.ViewItemInfonumber(j).InfoNumber
                 aList.ViewItemInfonumber(j).DataValid = False
             Next
@@ -1453,7 +1454,7 @@ Public Class clsDeviceUVC
     ''' ServiceResult still reports the failure.
     ''' </summary>
     Public Overrides Sub RX(Result As e_ErrorType, Data() As Byte)
-        If Result = e_ErrorType.OK Then
+        If Result = e_ErrorType.SUCCESS Then
             ServiceResultData = Data.Clone
         End If
         ServiceResult = Result
@@ -1468,7 +1469,7 @@ Public Class clsDeviceUVC
         vorher = DateTime.Now
         ' Cleared first so that a failed or short frame leaves the status marked invalid.
         K1Data.DataValid = False
-        If Not Result = e_ErrorType.OK Then Exit Sub
+        If Not Result = e_ErrorType.SUCCESS Then Exit Sub
         ' ID_K5_MaxValue is 15, the highest index read below, so a frame needs at least 16 bytes.
         If Data.Length <= ID_K5_MaxValue Then Exit Sub
         ' Two-byte values are little-endian: Data(1) is the low byte and Data(2) the high byte.
@@ -1591,7 +1592,7 @@ Public Class clsDeviceUVC
                (myINfoNr.ViewItemInfonumber(i).LoadProjectContent = True) Then
                 numbers(count) = New clsInfoNumberContent
                 numbers(count).Content = myINfoNr.ViewItemInfonumber(i).Writedata
-                numbers(count).Result = e_ErrorType.Err
+                numbers(count).Result = e_ErrorType.NORESULT
                 numbers(count).InfoNumber = myINfoNr.ViewItemInfonumber(i).InfoNumber
                 ' Sent entries are marked invalid so that TransferReady(..., True) waits for each
                 ' confirmation. LoadProjectContent is cleared so the entry is sent only once.
@@ -1707,7 +1708,7 @@ Public Class clsDeviceUVC
             Else 'it's already in progMode
                 ' The device is already in the wanted mode, so the result handler is called
                 ' directly with the success code instead of switching.
-                SetProgrammingModeResult(e_ErrorType.OK, &H81)
+                SetProgrammingModeResult(e_ErrorType.SUCCESS, &H81)
             End If
         End If
     End Sub
@@ -1726,7 +1727,7 @@ Public Class clsDeviceUVC
     End Sub
 
     Public Overrides Sub DirectRead_ID_Result(Result As e_ErrorType, ID As UInt16, ByRef Data() As clsDirectDataContent)
-        If IsNothing(Data) Or (Not Result = e_ErrorType.OK) Then Exit Sub 'Should not happen
+        If IsNothing(Data) Or (Not Result = e_ErrorType.SUCCESS) Then Exit Sub 'Should not happen
         Dim Contents(Data.Length - 1) As clsDirectDataContent
 
 
@@ -1740,7 +1741,7 @@ Public Class clsDeviceUVC
             Contents(i).Adr = 0
             Contents(i).Cmd = "R"c
             Contents(i).Content = 0
-            Contents(i).Result = e_ErrorType.Err
+            Contents(i).Result = e_ErrorType.NORESULT
         Next
         str = ""
         For i = 0 To Data.Length - 1
@@ -1762,7 +1763,7 @@ Public Class clsDeviceUVC
     End Sub
 
     Public Overrides Sub ReadInfoNumbers_ID_Result(Result As e_ErrorType, ID As UInt16, ByRef Contents() As clsInfoNumberContent)
-        If IsNothing(Contents) Or (Not Result = e_ErrorType.OK) Then Exit Sub 'Should not happen
+        If IsNothing(Contents) Or (Not Result = e_ErrorType.SUCCESS) Then Exit Sub 'Should not happen
         Dim Content(Contents.Length - 1) As clsInfoNumberContent
 
         Dim i As Integer
@@ -1895,7 +1896,7 @@ Public Class clsDeviceUVC
         Dim i As Integer
         Dim str As String
         Dim ok As Boolean = True
-        If IsNothing(Contents) Or (Not Result = e_ErrorType.OK) Then
+        If IsNothing(Contents) Or (Not Result = e_ErrorType.SUCCESS) Then
             MessageBox.Show("Error Tel: " & Result.ToString())
             Exit Sub 'should not happen
         End If
@@ -1908,7 +1909,7 @@ Public Class clsDeviceUVC
         ' for the message, and no list is updated.
         For i = 0 To Contents.Length - 1
             Content(i) = Contents(i)
-            If Not Content(i).Result = e_ErrorType.OK Then
+            If Not Content(i).Result = e_ErrorType.SUCCESS Then
                 ok = False
                 Exit For
             End If
@@ -1987,7 +1988,7 @@ Public Class clsDeviceUVC
     ''' moves the sequence on.
     ''' </summary>
     Public Overrides Sub ServiceRequestResponseResult(Result As e_ErrorType, TelType As Byte, Cmd As UInt16, Para1 As Byte, Para2 As Byte, ByVal Data1 As Byte, ByVal Data2 As Byte, ByVal Data3 As Byte)
-        If Result <> e_ErrorType.OK Then Exit Sub
+        If Result <> e_ErrorType.SUCCESS Then Exit Sub
 
         If TelType = &H84 And Cmd = 32788 Then
             If Data1 = &H82 Then 'gegenstelle hat noch nicht geantwortet
@@ -2005,7 +2006,7 @@ Public Class clsDeviceUVC
 
                 CRC_Content(0) = New clsInfoNumberContent
                 CRC_Content(0).Content = aCRC
-                CRC_Content(0).Result = e_ErrorType.Err
+                CRC_Content(0).Result = e_ErrorType.NORESULT
                 ' Para1 echoes the argument of the original request: 3 for parameters and 1 for
                 ' hardware parameters. It selects the info number and ID for the checksum write.
                 Select Case Para1
@@ -2116,7 +2117,7 @@ Public Class clsDeviceUVC
     ''' each stream ID has its own record layout.
     ''' </summary>
     Public Overrides Sub ReadK9_1_ResponseResult(Result As e_ErrorType, ID As UInt16, offset As UInt16, Data() As Byte)
-        If Result <> e_ErrorType.OK Then Exit Sub
+        If Result <> e_ErrorType.SUCCESS Then Exit Sub
         Dim aOffset As UInt16
         If ID = &H3 Then 'Read StatistikBlock K9- Stream Statistics 01 00 00 C4 01 FA FF
 
@@ -2345,7 +2346,7 @@ Public Class clsDeviceUVC
             If temperature = 0 Then Return 0
 
             Select Case TempAnz.Unit
-                Case TemperatureUnits.Celsius
+                Case e_Temp_Unit.Celsius
                     If bDelta Then
                         temperature = (temperature - (0))
                     Else
@@ -2370,7 +2371,7 @@ Public Class clsDeviceUVC
                     Else
                         result_temperature = (temperature \ 10) + result_temperature
                     End If
-                Case TemperatureUnits.Fahrenheit
+                Case e_Temp_Unit.Fahrenheit
                     If bDelta Then
                         temperature = (temperature + (2732))
                     End If

@@ -1,7 +1,5 @@
 Imports PrideToInterfaces
 Imports PrideToInterfaces.Types
-Imports PrideToInterfaces.Types.enumIdents
-Imports PrideToInterfaces.Types.Errors
 Partial Public Class frmDeviceUVC
     Inherits System.Windows.Forms.Form
     Implements iSetLanguage
@@ -37,10 +35,10 @@ Partial Public Class frmDeviceUVC
         myDevice.MaxValueEdit = Nothing
         myDevice.TimeCntEdit.FreeItems()
         myDevice.TimeCntEdit = Nothing
-        myDevice.KromCounterEdit.FreeItems()
-        myDevice.KromCounterEdit = Nothing
-        myDevice.KromStatEdit.FreeItems()
-        myDevice.KromStatEdit = Nothing
+        myDevice.RalravioCounterEdit.FreeItems()
+        myDevice.RalravioCounterEdit = Nothing
+        myDevice.RalravioStatEdit.FreeItems()
+        myDevice.RalravioStatEdit = Nothing
         myDevice.K9_Hist_Stream = Nothing
         myDevice.K9_Output_Stream = Nothing
 

@@ -20,7 +20,7 @@ Partial Public Class frmDeviceUVC
     ''' Polls every transfer flagged in DataRW. A slot is cleared when its device state reaches
     ''' ready or abort, and the timer stays on only while at least one slot is still set.
     ''' </summary>
-    Private Sub TimerK5_Tick(sender As Object, e As EventArgs)
+    Private Sub TimerK5_Tick(sender As Object, e As EventArgs) Handles TimerK5.Tick
         Dim ndx As Integer
         Dim bReady As Boolean
 
@@ -207,17 +207,17 @@ Partial Public Class frmDeviceUVC
                     ' Edits are added only when the edit list has fewer entries than were
                     ' streamed. ItemAvail skips keys already present, so repeated reads do not
                     ' create duplicate fields.
-                    If (myDevice.KromCounterEdit.GetAnz() < anz) Then
+                    If (myDevice.RalravioCounterEdit.GetAnz() < anz) Then
                         For ndx = 0 To anz - 1
                             Dim iKey As UShort = myDevice.K5StatCounter.ViewItemInfonumber(ndx).InfoNumber
-                            If Not myDevice.KromCounterEdit.ItemAvail(iKey) Then
+                            If Not myDevice.RalravioCounterEdit.ItemAvail(iKey) Then
                                 Dim sTxt As String = GetCounterText(iKey)
-                                myDevice.KromCounterEdit.AddItem(myDevice.K5StatCounter.ViewItemInfonumber(ndx).InfoNumber, GetCounterText(myDevice.K5StatCounter.ViewItemInfonumber(ndx).InfoNumber))
+                                myDevice.RalravioCounterEdit.AddItem(myDevice.K5StatCounter.ViewItemInfonumber(ndx).InfoNumber, GetCounterText(myDevice.K5StatCounter.ViewItemInfonumber(ndx).InfoNumber))
                             End If
                         Next
                         ' Rearrange only when new edits may have been added. An unchanged list
                         ' keeps its layout.
-                        ArrangeEdits(myDevice.KromCounterEdit, GrpBxCounter1, 0)
+                        ArrangeEdits(myDevice.RalravioCounterEdit, GrpBxCounter1, 0)
                     End If
                 End If
             End If
@@ -301,7 +301,7 @@ Partial Public Class frmDeviceUVC
             If DataRW(StreamMaxValue) Then
                 bReady = myDevice.TransferReady(myDevice.K5MaxValue, False)
                 DataRW(StreamMaxValue) = Not bReady
-                ProgressBarUserStat.Visible = Not bReady
+                ProgressBarStat.Visible = Not bReady
 
                 If ProgressBarStat.Value < ProgressBarStat.Maximum Then ProgressBarStat.Value = ProgressBarStat.Value + StreamMaxValue
                 If bReady Then
@@ -454,7 +454,7 @@ Partial Public Class frmDeviceUVC
     ''' <summary>
     ''' Ignored while a parameter read or write (slot 0) is pending.
     ''' </summary>
-    Private Sub BtnParasRead_Click(sender As Object, e As EventArgs)
+    Private Sub BtnParasRead_Click(sender As Object, e As EventArgs) Handles BtnParasRead.Click
         If DataRW(0) Then Exit Sub
         ClearParameter()
         inf.Clear()
@@ -583,7 +583,7 @@ Partial Public Class frmDeviceUVC
     ''' bus data, ask for the PIN, then write. Paras_from_dlg must run before checkParaUpdate,
     ''' because the comparison reads Writedata.
     ''' </summary>
-    Private Sub BtnParasWrite_Click(sender As Object, e As EventArgs)
+    Private Sub BtnParasWrite_Click(sender As Object, e As EventArgs) Handles BtnParasWrite.Click
         Dim ndx As Integer
         Dim bCheck As Boolean = True
 
@@ -679,7 +679,7 @@ Partial Public Class frmDeviceUVC
     ''' Slots 1, 7, 8 and 9 are started together, so a new read is refused while any of them is
     ''' still pending.
     ''' </summary>
-    Private Sub BtnReadUserStat_Click(sender As Object, e As EventArgs)
+    Private Sub BtnReadUserStat_Click(sender As Object, e As EventArgs) Handles BtnReadUserStat.Click
         If DataRW(1) Or DataRW(7) Or DataRW(8) Or DataRW(9) Then Exit Sub
         ClearUserStat("")
         If myDevice.StartReadCompleteUserStat Then

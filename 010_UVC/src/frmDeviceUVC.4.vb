@@ -41,7 +41,7 @@ Partial Public Class frmDeviceUVC
   ''' One complete statistics read fills slots 2, 6, 10 and 11 together, so a read already running
   ''' in any of them blocks a new one.
   ''' </summary>
-  Private Sub BtnReadStat_Click(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub BtnReadStat_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnReadStat.Click
     If DataRW(2) = True Or DataRW(6) = True Or DataRW(StreamMaxValue) = True _
       Or DataRW(StreamTimeCnt) = True Then Exit Sub
     ClearStat()
@@ -70,16 +70,15 @@ Partial Public Class frmDeviceUVC
     Private Sub BtnReadHistorie_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnReadHistorie.Click
     If DataRW(3) = True Then Exit Sub
         ClearHistory()
-        ' Only the result of StartStreamHistory decides whether the busy flag is set.
-        myDevice.StartReadHistory()
-        If myDevice.StartStreamHistory() Then
+        ' StartReadHistory also starts the history stream; its result decides the busy flag.
+        If myDevice.StartReadHistory() Then
             DataRW(3) = True
             TimerK5.Enabled = True
         End If
     End Sub
 
 
-  Private Sub BtnResetUserStat_Click(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub BtnResetUserStat_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnResetUserStat.Click
     If DataRW(1) = True Then Exit Sub
 
         Dim text2 As String = modFCU500.msg("stat")
@@ -115,7 +114,7 @@ Partial Public Class frmDeviceUVC
       TimerK5.Enabled = True
     End If
   End Sub
-  Private Sub BtnChangePIN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub BtnChangePIN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnChangePIN.Click
     Dim PIN As Integer
     Dim PIN2 As Integer
     If DataRW(4) = True Then Exit Sub
@@ -160,7 +159,7 @@ Partial Public Class frmDeviceUVC
     LblHWParasStr.Text = ""
     TxtBxHWPara1.Text = ""
   End Sub
-  Private Sub BtnReadHWParas_Click(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub BtnReadHWParas_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnReadHWParas.Click
     If DataRW(5) = True Then Exit Sub
     ClearHWParameter()
     If myDevice.StartReadHWParas Then
@@ -173,7 +172,7 @@ Partial Public Class frmDeviceUVC
       ProgBarParas.Maximum = myDevice.K5HWParas.ViewItemInfonumber.Length - 1
     End If
   End Sub
-  Private Sub TCParameter_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub TCParameter_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TCParameter.SelectedIndexChanged
     ' Any tab with index below 5 triggers a single parameter read on first selection.
     If TCParameter.SelectedIndex < 5 Then
       If aDataRead(0) = False Then
@@ -197,7 +196,7 @@ Partial Public Class frmDeviceUVC
 
   End Sub
 
-  Private Sub TCStat_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+  Private Sub TCStat_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TCStat.SelectedIndexChanged
      ' Nothing is read while the device is offline. BtnReadHWParas_Click sets BeOnline.
      If myDevice.Identification.BeOnline = True Then
       If TCStat.SelectedIndex = 0 Then
@@ -210,8 +209,8 @@ Partial Public Class frmDeviceUVC
       ElseIf TCStat.SelectedIndex = 1 Then
          If aDataRead(3) = False Then
             If aDataRead(5) = False Then
-               myDevice.StartStreamCounter(15)
-               DataRW(6) = False
+               myDevice.StartStreamCounter(&H11)
+               DataRW(6) = True
                aDataRead(5) = True
                TimerK5.Enabled = True
             Else
@@ -230,7 +229,7 @@ Partial Public Class frmDeviceUVC
         End If
       End If
   End Sub
-  Private Sub BtnSetDefaultParas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub BtnSetDefaultParas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSetDefaultParas.Click
     set_default_Paras()
   End Sub
   Private Sub VisibleParas(ByVal bVisible As Boolean)
@@ -242,7 +241,7 @@ Partial Public Class frmDeviceUVC
             Me.TCParameter.TabPages.Remove(TbPgTC)  'Temp Control FY2016.05
         End If
     End Sub
-  Private Sub BtnValidateParas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub BtnValidateParas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnValidateParas.Click
     Dim bParaValid As Boolean = True
 
 
@@ -366,7 +365,7 @@ Partial Public Class frmDeviceUVC
     TxtBxError10.Select()
   End Sub
 
-  Private Sub BtnLoad_Click(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub BtnLoad_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnLoad.Click
     Dim AppPath As String = myDevice.Identification.sProjectFolder
     Dim sFilename As String
 
@@ -449,7 +448,7 @@ Partial Public Class frmDeviceUVC
     End Sub
 
 
-  Private Sub BtnSave_Click(ByVal sender As Object, ByVal e As EventArgs)
+  Private Sub BtnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnSave.Click
 
 
     Dim bParaValid As Boolean = True
@@ -593,7 +592,7 @@ Partial Public Class frmDeviceUVC
             Next
         End If
     End Sub
-    Private Sub BtnSaveStat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnSaveStat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSaveStat.Click
         Dim sFile As String = ""
         Dim anz As Integer
         SetStatContent()
@@ -634,7 +633,7 @@ Partial Public Class frmDeviceUVC
   ''' <summary>
   ''' Acts as a one-shot timer: the first tick switches it off.
   ''' </summary>
-  Private Sub TimerServices_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub TimerServices_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerServices.Tick
     If TimerServices.Enabled = True Then
       TimerServices.Enabled = False
     End If

@@ -3,12 +3,8 @@ Imports System.Drawing.Drawing2D
 Imports System.Runtime.CompilerServices
 Imports System.Threading
 Imports System.Windows.Forms.DataVisualization.Charting
-Imports UVC.clsDeviceTypeBase
 Imports PrideToInterfaces
 Imports PrideToInterfaces.Types
-Imports UVC.clsDataManagement
-Imports UVC.modBeckUsbDll
-Imports UVC.clsK5Communication
 
 
 Partial Public Class frmDeviceUVC
@@ -182,7 +178,7 @@ Partial Public Class frmDeviceUVC
     End Sub
 
 
-    Private Sub TbPgUserStat__Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TbPgUserStat__Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles TbPgUserStat_.Resize
         Dim newHeight As UInt16
         ' PanelOffset is a Byte, so this test is true only when it is nonzero, which means once
         ' the constructor has finished.
@@ -229,7 +225,7 @@ Partial Public Class frmDeviceUVC
     End Sub
 
 
-    Private Sub TbPgStat_ges_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TbPgStat_ges_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles TbPgStat_ges.Resize
         Dim newHeight As UInt16
         If PanelOffset <> Nothing Then
             ' Same three-row grid as the user statistics page.
@@ -274,7 +270,7 @@ Partial Public Class frmDeviceUVC
         BtnResetHistorie.Location = New System.Drawing.Point(20 + BtnReadHistorie.Width, TbPgStat_Hist.Height - 30)
     End Sub
 
-    Private Sub ProcessValues_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ProcessValues_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProcessValues.Resize
 
         btnK1Logger.Location = New System.Drawing.Point(ProcessValues.Width - btnK1Logger.Width * 2, btnK1Logger.Height)
         ' Example: page width 800 gives an offset of 80 and a group width of 640. The bar offset
@@ -344,7 +340,7 @@ Partial Public Class frmDeviceUVC
     End Sub
 
 
-    Private Sub TbPgParameters_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TbPgParameters_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles TbPgParameters.Resize
         ' The parameter tab control fills the page above the group boxes, with 15 pixels reserved.
         ' The three boxes follow in a row with 10 pixel gaps.
         Me.TCParameter.Height = Me.TbPgParameters.Height - Me.GrpBxParasDev.Height - 15
@@ -436,11 +432,11 @@ Partial Public Class frmDeviceUVC
 
         Dim sFileName As String
 
-        ' The file is written as <project folder>\<device key>.devt. If the folder does not exist,
+        ' The file is written as <project folder>\<device key>.dev. If the folder does not exist,
         ' nothing is saved and ProjectdataLoaded is left unchanged.
         sFileName = myDevice.Identification.sProjectFolder
         If My.Computer.FileSystem.DirectoryExists(sFileName) Then
-            sFileName = sFileName & "\" & myDevice.Identification.sDeviceKey & ".devt"
+            sFileName = sFileName & "\" & myDevice.Identification.sDeviceKey & ".dev"
             myDevice.SaveContent(sFileName)
 
             myDevice.K5Paras.ProjectdataLoaded = True

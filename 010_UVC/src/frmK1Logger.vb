@@ -383,6 +383,9 @@ Public Class frmK1Logger : Implements iSetLanguage
         Dim drawCrtl As Graphics                  ' Graphic control object 
         Dim rect As Rectangle                     ' Define size of the bitmap on the picturebox              
 
+        ' Mono sizes an AutoSize form to its docked content and ignores MinimumSize.
+        AutoSize = False
+        Size = New Size(Math.Max(Width, MinimumSize.Width), Math.Max(Height, MinimumSize.Height))
         Dim PenOption As Pen = New Pen(Color.Blue, 3)
         Dim PenOption1 As Pen = New Pen(Color.Red, 3)
         Dim PenOption2 As Pen = New Pen(Color.Green, 3)
@@ -454,9 +457,9 @@ Public Class frmK1Logger : Implements iSetLanguage
                             Case "Ausgang (Flamme)"
                                 ChartK1Logger.Series("Ausgang (Flamme)").Points.AddY(a6(i))
                             Case "UV-Signal (Sensor)"
-                                ChartK1Logger.Series("UV-Signal (Sensor)").Points.AddY(a7(i))
+                                ChartK1Logger.Series("Stromsignal (out)").Points.AddY(a7(i))
                             Case "Stromsignal (out)"
-                                ChartK1Logger.Series("Stromsignal (out)").Points.AddY(a8(i))
+                                ChartK1Logger.Series("UV-Signal (Sensor)").Points.AddY(a8(i))
                         End Select
                     Next
                     ChartK1Logger.Series("dummy").Color = Color.Transparent

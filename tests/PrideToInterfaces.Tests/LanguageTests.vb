@@ -1,3 +1,4 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 Public Class LanguageTests
     Private Const Table As String = "Key;Deutsch;English" & vbCrLf & "msgHello;Hallo;Hello" & vbCrLf &
         "frmTest.btnRead;Lesen;Read" & vbCrLf & "frmTest.mnuFile;Datei;File" & vbCrLf
