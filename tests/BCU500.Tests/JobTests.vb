@@ -50,7 +50,8 @@ Public Class JobTests
             b.Click("BtnHBOK")
             b.Click("BtnDeactivateHB")
             Bench.Pump(100)
-            Dim commands = b.Link.Requests.Where(Function(r) r.StartsWith("K8E &H8002 4 1 3 ")).Select(Function(r) r.Split(" "c)(6)).ToList
+            ' In remote control the live view repeats the current command (0 here) every 8th frame.
+            Dim commands = b.Link.Requests.Where(Function(r) r.StartsWith("K8E &H8002 4 1 3 ")).Select(Function(r) r.Split(" "c)(6)).Where(Function(c) c <> "0").ToList
             Assert.Equal({"2", "4", "3", "1"}, commands)
             Assert.Equal("MODE 0", b.Link.Requests.Last(Function(r) r.StartsWith("MODE")))
         End Using
