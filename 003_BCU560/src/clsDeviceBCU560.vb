@@ -634,10 +634,10 @@ Public Class clsDeviceBCU560
 
     Public DevicePin As UInt16 = 1234
     Public bWrongPin As Boolean = False
-    Dim AnzSetPin As UInt16 = 0
+    Protected AnzSetPin As UInt16 = 0
 
-    Dim Counter_stream_ready As Boolean = False
-    Dim CustomCounter_stream_ready As Boolean = False
+    Protected Counter_stream_ready As Boolean = False
+    Protected CustomCounter_stream_ready As Boolean = False
 
     Public Stat_stream As Boolean
     Public CustomStat_stream As Boolean
@@ -770,7 +770,7 @@ Public Class clsDeviceBCU560
     ''' Order matters: 3167 replaces the whole string and the other cases append to it, so 3167 must
     ''' come before them in the list.
     ''' </summary>
-    Public Function BuildHWConfigStr() As String
+    Public Overridable Function BuildHWConfigStr() As String
         Dim retstr As String = ""
         Dim ValueInt, ValueInt1 As Integer
         For i = 0 To K5HWParas.ViewItemInfonumber.Length - 1
@@ -909,7 +909,7 @@ Public Class clsDeviceBCU560
     ''' Items never read from the device (Busdata 32768) are skipped. Any other item must equal the
     ''' file value, and the first difference stops the check.
     ''' </summary>
-    Private Sub CompareMyContent(ByVal myList As clsListInfonumbers, ByRef Ok As Boolean)
+    Protected Sub CompareMyContent(ByVal myList As clsListInfonumbers, ByRef Ok As Boolean)
         Dim i As Integer
 
         If Not IsNothing(myList) Then
@@ -986,7 +986,7 @@ Public Class clsDeviceBCU560
     ''' <summary>
     ''' True only when all 10 history records have arrived since the last clear.
     ''' </summary>
-    Public Function GetK9_Hist_Stream_Status() As Boolean
+    Public Overridable Function GetK9_Hist_Stream_Status() As Boolean
         Dim i As UInt16
         Dim bReady As Boolean = True
 
@@ -1044,7 +1044,7 @@ Public Class clsDeviceBCU560
     ''' All items are marked not valid before the request, so TransferReady waits for fresh answers.
     ''' An empty Errorstr suppresses the message box.
     ''' </summary>
-    Private Function StartReadInfoNrList(ByRef aList As clsListInfonumbers, ByRef aID As Integer, ByRef Errorstr As String) As Boolean
+    Protected Function StartReadInfoNrList(ByRef aList As clsListInfonumbers, ByRef aID As Integer, ByRef Errorstr As String) As Boolean
         Dim i As Integer
         Dim InfoNumberContents() As clsInfoNumberContent
 
@@ -1172,7 +1172,7 @@ Public Class clsDeviceBCU560
     ''' Returns "??" until every slot has been read. A 0 byte is appended and ends the name. Bytes
     ''' up to 20 or above 127 appear as their decimal number between spaces.
     ''' </summary>
-    Public Function GetKdName() As String
+    Public Overridable Function GetKdName() As String
         Dim Char1, Char2 As Byte
         Dim Bereit As Boolean
         Dim tmpstr As String
@@ -1225,7 +1225,7 @@ Public Class clsDeviceBCU560
         End Try
         Return KdName
     End Function
-    Public Function StartReadParas() As Boolean
+    Public Overridable Function StartReadParas() As Boolean
         Dim retVal As Boolean = StartReadInfoNrList(K5Paras, ID_K5_Paras, "")
         If retVal Then
             StateParaRW = eStatePara.Reading
@@ -1244,7 +1244,7 @@ Public Class clsDeviceBCU560
     ''' SetProgrammingModeResult finally sends the changed values. Need_ProgMode_ON and
     ''' Need_Accesslevel must be set before this chain starts, because every later step reads them.
     ''' </summary>
-    Public Function StartWriteParas() As Boolean
+    Public Overridable Function StartWriteParas() As Boolean
         Need_ProgMode_ON = True
         Need_Accesslevel = 10
         If StartReadInfoNrList(K5Identdata, ID_K5_Identdata, "") Then
@@ -1259,7 +1259,7 @@ Public Class clsDeviceBCU560
     ''' Clearing DataValid lets TransferReady wait for the device to confirm the PIN. prepareData
     ''' sends it only if Writedata differs from Busdata.
     ''' </summary>
-    Public Function StartWritePIN(ByRef iPIN As UInt16) As Boolean
+    Public Overridable Function StartWritePIN(ByRef iPIN As UInt16) As Boolean
         K5PIN.ViewItemInfonumber(0).Writedata = iPIN
         K5PIN.ViewItemInfonumber(0).DataValid = False
         Need_ProgMode_ON = True
@@ -1272,7 +1272,7 @@ Public Class clsDeviceBCU560
         End If
     End Function
 
-    Public Function StartReadHWParas() As Boolean
+    Public Overridable Function StartReadHWParas() As Boolean
         Dim retVal As Boolean = StartReadInfoNrList(K5HWParas, ID_K5_HWParas, "")
         If retVal Then
             StateHWParaRW = eStatePara.Reading
@@ -1303,7 +1303,7 @@ Public Class clsDeviceBCU560
     ''' Otherwise the stream runs first, and its end in ReadK9_1_ResponseResult starts the counter
     ''' read.
     ''' </summary>
-    Public Function StartReadCompleteUserStat() As Boolean
+    Public Overridable Function StartReadCompleteUserStat() As Boolean
         Dim bOk As Boolean = False
 
         StateUserStatRW = eStatePara.None
@@ -1333,7 +1333,7 @@ Public Class clsDeviceBCU560
     ''' Same two-step read as the user statistics, using stream ID 12 (ID_K5_Dongle) and the K5Stat
     ''' lists.
     ''' </summary>
-    Public Function StartReadCompleteRalravioStat() As Boolean
+    Public Overridable Function StartReadCompleteRalravioStat() As Boolean
         Dim bOk As Boolean = False
 
 
@@ -1356,7 +1356,7 @@ Public Class clsDeviceBCU560
         End If
         Return bOk
     End Function
-    Public Function StartReadUserStat() As Boolean
+    Public Overridable Function StartReadUserStat() As Boolean
         Dim ret As Boolean = (myDataInterface.ReadK9_1(Me, 3, 0, 20, 32) = e_ErrorType.SUCCESS)
         K5UserStat.ClearViewItems()
         CustomStat_stream = True
@@ -1369,7 +1369,7 @@ Public Class clsDeviceBCU560
     ''' The reset needs access level 10 but not programming mode. GetMode starts the login, and
     ''' SetProgrammingModeResult then sends service &amp;HB52.
     ''' </summary>
-    Public Function StartResetUserStat() As Boolean
+    Public Overridable Function StartResetUserStat() As Boolean
         Need_ProgMode_ON = False
         Need_Accesslevel = 10
         myDataInterface.GetMode(Me)
@@ -1379,13 +1379,13 @@ Public Class clsDeviceBCU560
     ''' The ready flag is cleared so that GetK9_Counter_Stream_Status reports False until this
     ''' stream has ended again.
     ''' </summary>
-    Public Function StartStreamCounter(ByVal StreamID As UInt16) As Boolean
+    Public Overridable Function StartStreamCounter(ByVal StreamID As UInt16) As Boolean
         Dim ret As Boolean = (myDataInterface.ReadK9_1(Me, StreamID, 0, 4, 100) = e_ErrorType.SUCCESS)
         If StreamID = ID_K5_Dongle Then Counter_stream_ready = False
         If StreamID = 13 Then CustomCounter_stream_ready = False
         Return ret
     End Function
-    Public Function StartReadStat() As Boolean
+    Public Overridable Function StartReadStat() As Boolean
         Dim ret As Boolean = (myDataInterface.ReadK9_1(Me, 3, 0, 20, 32) = e_ErrorType.SUCCESS)
         K5Stat.ClearViewItems()
         Stat_stream = True
@@ -1396,7 +1396,7 @@ Public Class clsDeviceBCU560
         Return StartReadInfoNrList(K5StatCounter, ID_K5_StatCounter, "Error in StartReadStatCounter")
     End Function
 
-    Public Function StartReadHistory() As Boolean
+    Public Overridable Function StartReadHistory() As Boolean
         Dim Ok As Boolean
         Ok = StartReadInfoNrList(K5History, 4, "Error in StartReadHistory")
         If Ok Then
@@ -1413,7 +1413,7 @@ Public Class clsDeviceBCU560
     ''' <summary>
     ''' Records are cleared before the request, so the ready check waits for fresh data.
     ''' </summary>
-    Public Function StartStreamHistory() As Boolean
+    Public Overridable Function StartStreamHistory() As Boolean
         Dim i As UInt16
         Dim ret As Boolean
         For i = 0 To 9
@@ -1432,7 +1432,7 @@ Public Class clsDeviceBCU560
     ''' <summary>
     ''' Same path as the user statistics reset, ending with service &amp;HB65.
     ''' </summary>
-    Public Function StartResetHistory() As Boolean
+    Public Overridable Function StartResetHistory() As Boolean
         Need_ProgMode_ON = False
         Need_Accesslevel = 10
         myDataInterface.GetMode(Me)
@@ -1487,7 +1487,7 @@ Public Class clsDeviceBCU560
     ''' Answers are matched by infonumber, so their order does not matter. Contents not in the list
     ''' are ignored, and each match recomputes Userdata and sets DataValid.
     ''' </summary>
-    Private Function SetInfoNumberToList(ByVal aList As clsListInfonumbers, ByVal InfoNumberContents() As clsInfoNumberContent) As Boolean
+    Protected Function SetInfoNumberToList(ByVal aList As clsListInfonumbers, ByVal InfoNumberContents() As clsInfoNumberContent) As Boolean
         Dim i As Integer
         Dim j As Integer
         Dim ValueInt As Integer
@@ -1679,7 +1679,7 @@ Public Class clsDeviceBCU560
     ''' one entry per item to send. An item is sent when Writedata differs from Busdata or when
     ''' LoadProjectContent is set.
     ''' </summary>
-    Private Sub prepareData(ByRef myINfoNr As clsListInfonumbers, ByRef numbers() As clsInfoNumberContent)
+    Protected Sub prepareData(ByRef myINfoNr As clsListInfonumbers, ByRef numbers() As clsInfoNumberContent)
         Dim j, i As Integer
 
 
@@ -1815,7 +1815,7 @@ Public Class clsDeviceBCU560
         End If
 
     End Sub
-    Private Sub prepareWriteData(ByRef myeStatePara As eStatePara, ByRef myInfoNr As clsListInfonumbers)
+    Protected Sub prepareWriteData(ByRef myeStatePara As eStatePara, ByRef myInfoNr As clsListInfonumbers)
         Dim i As Integer
 
         If myeStatePara <> eStatePara.Writing Then Exit Sub
@@ -2237,7 +2237,7 @@ Public Class clsDeviceBCU560
             End If
         End If
     End Sub
-    Public Function GetK9_Counter_Stream_Status(ByVal StreamID As UInt16) As Boolean
+    Public Overridable Function GetK9_Counter_Stream_Status(ByVal StreamID As UInt16) As Boolean
         Select Case StreamID
             Case ID_K5_Dongle
                 GetK9_Counter_Stream_Status = Counter_stream_ready
