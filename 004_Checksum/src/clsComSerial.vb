@@ -1,6 +1,3 @@
-Imports System.IO.Ports
-Imports CalreBex
-
 ''' <summary>
 ''' The serial port to the device. TX sends one telegram and reads the whole reply: a single status
 ''' byte (&amp;H80 or more), or a length byte followed by that many bytes. The reply goes to the

@@ -1,5 +1,3 @@
-Imports CalreBex
-
 ''' <summary>
 ''' One device of the project: the tool that made it, the device itself, its data interface, and
 ''' its place in the project.

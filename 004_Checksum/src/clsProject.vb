@@ -1,5 +1,3 @@
-Imports CalreBex
-
 ''' <summary>
 ''' The devices the program works with.
 ''' </summary>

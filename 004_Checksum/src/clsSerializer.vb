@@ -1,7 +1,3 @@
-Imports System.Threading
-Imports CalreBex
-Imports CalreBex.Types
-
 ''' <summary>
 ''' Serves the requests of the data interfaces on one port, one at a time, on its own thread. Each
 ''' request is queued with a copy of its telegram and its reply is handed to the requesting client's
@@ -25,8 +21,8 @@ Public Class clsSerializer
     Private Clients As New List(Of clsDataInterfaceChipCom)
     Private RestrictedTo As clsDataInterfaceChipCom
     Private Requests As New List(Of clsRequest)
-    Private Worker As Thread
-    Private ReplyArrived As New AutoResetEvent(False)
+    Private Worker As Threading.Thread
+    Private ReplyArrived As New Threading.AutoResetEvent(False)
     Private Reply() As Byte
     Private ReplyResult As e_ErrorType
 
@@ -55,7 +51,7 @@ Public Class clsSerializer
             If Not Clients.Contains(client) Then Return e_ErrorType.Communication_not_release
             Requests.Add(New clsRequest With {.Client = client, .TX = CType(TX.Clone, Byte()), .Prio = Prio, .ID = ID})
             If IsNothing(Worker) Then
-                Worker = New Thread(AddressOf Serve)
+                Worker = New Threading.Thread(AddressOf Serve)
                 Worker.IsBackground = True
                 Worker.Start()
             End If

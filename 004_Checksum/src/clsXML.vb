@@ -1,5 +1,3 @@
-Imports System.Text.RegularExpressions
-
 ''' <summary>
 ''' Reads an XML text by paths of element names separated by "\", starting at the root element;
 ''' "Name(i)" is the i-th element of that name, counted from 0.

@@ -1,5 +1,3 @@
-Imports CalreBex.Types
-
 ''' <summary>
 ''' Base of a device: holds its data interface, identification, user role and interface type, and
 ''' answers every callback of the data interface with an empty Overridable body.

@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' The text table: a CSV text with ';' as separator, a header line, then one row per key with one
 ''' text per language ("key;English text;German text"). The column of a language is

@@ -1,7 +1,3 @@
-Imports System.IO
-Imports PrideToInterfaces
-Imports PrideToInterfaces.Types
-
 ''' <summary>
 ''' The IC40 actuator. Communication, statistics, history and PIN work as in the UVC, so the class
 ''' derives from clsDeviceUVC and adds what is the IC40's own: its 42 parameters and 8 hardware

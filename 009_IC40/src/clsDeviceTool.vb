@@ -1,6 +1,3 @@
-Imports PrideToInterfaces
-Imports PrideToInterfaces.Types
-
 ''' <summary>
 ''' The class the host loads: it describes the IC40 variant and creates its device and window.
 ''' </summary>

@@ -1,5 +1,3 @@
-Imports PrideToInterfaces.Types
-
 ''' <summary>
 ''' Window life cycle, host messages, the K5 poll that turns device states into results, the
 ''' display of parameters, hardware, statistics, history and process values, and the local
