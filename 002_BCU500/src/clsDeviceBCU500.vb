@@ -75,10 +75,18 @@ Public Enum bcuBusInputs2 As Byte
     KlappeZuBus = &H80
 End Enum
 
+''' <summary>
+''' The BCU500 device (a BCU570). It works as the BCU560 does: the lists, the file content, the
+''' read and write chains and the resets all come from clsDeviceBCU560. What stays here is its own:
+''' its status frame and the fields it fills, the Write_OK state, its list sizes, the HW config
+''' string, the customer name text, the plain info-number reads of its statistics and history,
+''' a login that the ident check's own status frame continues, and a wrong PIN that drops the
+''' edits without aborting the write.
+''' </summary>
 Public Class clsDeviceBCU500
-    Inherits clsBaseDevice
+    Inherits BCU560.clsDeviceBCU560
 
-    Class clsK1Data
+    Shadows Class clsK1Data
         Public DataValid As Boolean
 
         Public EingangStart As Boolean
@@ -133,339 +141,22 @@ Public Class clsDeviceBCU500
     '// K5
     '/////////////////////////////////////////////
 
-    Public K1Data As clsK1Data
+    Public Shadows K1Data As clsK1Data
 
 
-    Class clsEditVisuItem
-        Public Infonumber As UInt16
-        Public Text As String
-        Public Edit As TextBox
-        Public Label As Label
-        Sub New()
-            Infonumber = 0
-            Edit = New TextBox
-            Label = New Label
-            Text = ""
-        End Sub
-
-    End Class
-
-    Class clsListInfonumbers
-        Public ProjectdataLoaded As Boolean = False
-        Public ViewItemInfonumber() As clsViewItemInfonumber
-
-        ''' <summary>
-        ''' 32768 marks "no value" throughout these lists. An unknown infonumber also gives 32768,
-        ''' so a real value of 32768 cannot be told apart.
-        ''' </summary>
-        Public Function GetValue(ByVal aInfoNr As UInt16) As Double
-            Dim i As Integer
-            Dim tmp As Double = 32768
-            For i = 0 To ViewItemInfonumber.Length - 1
-                If ViewItemInfonumber(i).InfoNumber = aInfoNr Then
-                    tmp = ViewItemInfonumber(i).Userdata
-                    Exit For
-                End If
-            Next
-            Return tmp
-        End Function
-        ''' <summary>
-        ''' Inverse of Userdata = raw * Gain + Offset. With Gain 0.1 and Offset -10, a value of 15
-        ''' gives 250. Results outside 0 to 65535 throw, and Writedata then stays unchanged.
-        ''' </summary>
-        Public Sub ConvertToWritedata(ByVal aInfoNr As UInt16, ByVal value As Double)
-            Dim i As Integer
-            Dim tmp As UInt16
-            For i = 0 To ViewItemInfonumber.Length - 1
-                If ViewItemInfonumber(i).InfoNumber = aInfoNr Then
-                    Try
-                        tmp = (value - ViewItemInfonumber(i).Offset) / ViewItemInfonumber(i).Gain
-                        ViewItemInfonumber(i).Writedata = tmp
-                    Catch EX As Exception
-                        MessageBox.Show("Error ConvertToWritedata: " & aInfoNr.ToString)
-                    End Try
-
-                    Exit For
-                End If
-            Next
-        End Sub
-        ''' <summary>
-        ''' An infonumber not in the list passes validation.
-        ''' </summary>
-        Public Function ValidateUserData(ByVal aInfoNr As UInt16, ByVal value As Double) As Boolean
-            Dim i As Integer
-            Dim valid As Boolean = True
-
-            For i = 0 To ViewItemInfonumber.Length - 1
-                With ViewItemInfonumber(i)
-                    If (.InfoNumber = aInfoNr) Then
-                        If (value < .Minlimit) Or (value > .Maxlimit) Then
-                            MessageBox.Show("Value out of limits! [" & _
-                                            .Minlimit.ToString & _
-                                            "..." & _
-                                            .Maxlimit.ToString & _
-                                            "]")
-                            valid = False
-                        End If
-                        Exit For
-                    End If
-                End With
-            Next
-            Return valid
-        End Function
-        ''' <summary>
-        ''' Type 0 keeps only the low byte, so &amp;H1234 gives 52. Types 2 and unknown types are
-        ''' taken as unsigned 16-bit.
-        ''' </summary>
-        Public Function ConvertDataType(ByVal aContent As UInt16, ByVal aDataType As Byte) As Integer
-            Dim ValueInt As Integer
-            Select Case aDataType
-                Case 0 '---- 8 bit unsigned
-                    aContent = aContent And &HFF
-                    ValueInt = CType(aContent, Byte)
-                Case 1  '-----8 bit signed
-                    ValueInt = CType(aContent, SByte)
-                Case 2  '-----16 bit unsigned
-                    ValueInt = aContent
-                Case 3  '----16 bit signed
-                    ValueInt = CType(aContent, Int16)
-                Case Else
-                    ValueInt = aContent
-            End Select
-            Return ValueInt
-        End Function
-
-        Public Sub InitViewItem(ndx As Integer, ByVal aInfoNr As UInt16, ByVal aDataType As Byte, _
-                                ByVal aGain As Double, ByVal aOffset As Double, ByVal aMinlimit As Double, ByVal aMaxlimit As Double, _
-                                ByVal aVisuPara1 As UInt16, ByVal aVisuPara2 As UInt16)
-            Dim i As Integer
-            Dim ValueInt As Integer
-            Dim infonumberfound As Boolean = False
-
-            ' An existing infonumber is updated in place. Otherwise the first slot with InfoNumber
-            ' 0 is used, and if none is free nothing is added.
-            For i = 0 To ViewItemInfonumber.Length - 1
-                If IsNothing(ViewItemInfonumber(i)) _
-                Then ViewItemInfonumber(i) = New clsViewItemInfonumber
-                If (ViewItemInfonumber(i).InfoNumber = aInfoNr) Then
-                    infonumberfound = True
-                    ViewItemInfonumber(i).DataType = aDataType
-                    ViewItemInfonumber(i).Gain = aGain
-                    ViewItemInfonumber(i).Offset = aOffset
-                    ViewItemInfonumber(i).Minlimit = aMinlimit
-                    ViewItemInfonumber(i).Maxlimit = aMaxlimit
-                    ViewItemInfonumber(i).VisuPara1 = aVisuPara1
-                    ViewItemInfonumber(i).VisuPara2 = aVisuPara2
-
-                    If (ViewItemInfonumber(i).DataValid) Then
-                        ValueInt = ConvertDataType(ViewItemInfonumber(i).Busdata, aDataType)
-                        ViewItemInfonumber(i).Userdata = ValueInt * aGain + aOffset
-                    End If
-                    Exit For
-                End If
-            Next
-            If Not infonumberfound Then
-                For i = 0 To ViewItemInfonumber.Length - 1
-                    If (ViewItemInfonumber(i).InfoNumber = 0) Then
-                        ViewItemInfonumber(i).InfoNumber = aInfoNr
-                        ViewItemInfonumber(i).DataType = aDataType
-                        ViewItemInfonumber(i).Gain = aGain
-                        ViewItemInfonumber(i).Offset = aOffset
-                        ViewItemInfonumber(i).Minlimit = aMinlimit
-                        ViewItemInfonumber(i).Maxlimit = aMaxlimit
-                        ViewItemInfonumber(i).VisuPara1 = aVisuPara1
-                        ViewItemInfonumber(i).VisuPara2 = aVisuPara2
-                        ViewItemInfonumber(i).Userdata = 32768
-                        ViewItemInfonumber(i).DataValid = False
-                        ViewItemInfonumber(i).Writedata = 32768
-                        ViewItemInfonumber(i).Busdata = 32768
-                        Exit For
-                    End If
-                Next
-            End If
-        End Sub
-        ''' <summary>
-        ''' Sets a slot by position with a value from file. DataValid is False when the value is
-        ''' 32768, and Busdata is set only when the slot is created.
-        ''' </summary>
-        Public Sub InitViewItem1(ndx As Integer, ByVal aInfoNr As UInt16, ByVal busdata As UInt16)
-            If (ndx <= ViewItemInfonumber.Length - 1) Then
-                If IsNothing(ViewItemInfonumber(ndx)) Then
-                    ViewItemInfonumber(ndx) = New clsViewItemInfonumber
-                    ViewItemInfonumber(ndx).Busdata = 32768
-                End If
-                ViewItemInfonumber(ndx).InfoNumber = aInfoNr
-                ViewItemInfonumber(ndx).ProjectData = busdata
-                ViewItemInfonumber(ndx).Userdata = 32768
-                ViewItemInfonumber(ndx).Writedata = 32768
-                ViewItemInfonumber(ndx).DataValid = If(busdata = 32768, False, True)
-            End If
-        End Sub
-
-
-        Public Function getanz() As Integer
-            Return ViewItemInfonumber.Length
-        End Function
-        Public Function getLimitString(ByVal aInfoNr As UInt16) As String
-            Dim i As Integer
-            Dim RetStr As String = "--"
-            For i = 0 To ViewItemInfonumber.Length - 1
-                If (ViewItemInfonumber(i).InfoNumber = aInfoNr) Then
-                    RetStr = ViewItemInfonumber(i).Minlimit.ToString & "..." & ViewItemInfonumber(i).Maxlimit.ToString
-                    Exit For
-                End If
-            Next
-            Return RetStr
-        End Function
-    End Class
-
+    Public Shadows Const AnzParas As Integer = 43
+    Public Shadows Const AnzHWParas As Integer = 7
     ''' <summary>
-    ''' The array always keeps one empty slot at the end. AddItem fills it and then grows the array,
-    ''' which is why the lookups stop at GetAnz() - 2.
+    ''' Sum of AnzParas and AnzHWParas (43 + 7).
     ''' </summary>
-    Class clsListEditVisuItems
-        Public EditVisuItems(0) As clsEditVisuItem
+    Public Shadows Const AnzMaxParas As Integer = 50
 
-        Public Function GetAnz() As UInt16
-            Dim tmp As UInt16
-            tmp = EditVisuItems.Length
-            Return tmp
-        End Function
-        ''' <summary>
-        ''' Counts only items that have both a text and a non-zero infonumber.
-        ''' </summary>
-        Public Function GetVisibleAnz() As UInt16
-            Dim ndx As UInt16
-            Dim anz As UInt16 = 0
-
-            For ndx = 0 To CType(EditVisuItems.Length - 1, UInt16)
-                If Not IsNothing(EditVisuItems(ndx)) Then
-                    If ((EditVisuItems(ndx).Text <> "") _
-                    And (EditVisuItems(ndx).Infonumber <> 0)) Then
-                        anz = anz + 1
-                    End If
-                End If
-            Next
-            Return anz
-        End Function
-        Public Sub AddItem(ByVal iInfoNr As UInt16, ByVal aText As String)
-            Dim ndx As UInt16
-            ndx = GetAnz() - 1
-            EditVisuItems(ndx) = New clsEditVisuItem
-            EditVisuItems(ndx).Infonumber = iInfoNr
-            EditVisuItems(ndx).Text = aText
-            ReDim Preserve EditVisuItems(GetAnz)
-        End Sub
-        Public Sub SetEdit(ByVal iInfoNr As UInt16, ByVal aValue As Double)
-            Dim ndx As Integer
-
-            For ndx = 0 To GetAnz() - 2
-                If (EditVisuItems(ndx).Infonumber = iInfoNr) Then
-                    EditVisuItems(ndx).Edit.Text = aValue
-                    Exit For
-                End If
-            Next
-        End Sub
-        Public Sub SetLabel(ByVal iInfoNr As UInt16, ByVal aText As String)
-            Dim ndx As Integer
-
-            For ndx = 0 To GetAnz() - 2
-                If (EditVisuItems(ndx).Infonumber = iInfoNr) Then
-                    EditVisuItems(ndx).Label.Text = aText
-                    Exit For
-                End If
-            Next
-        End Sub
-        Public Sub FreeItems()
-            Dim i As UInt16
-            For i = 0 To CType(EditVisuItems.Length - 1, UInt16)
-                If Not IsNothing(EditVisuItems(i)) Then
-                    EditVisuItems(i).Edit = Nothing
-                    EditVisuItems(i).Label = Nothing
-                    EditVisuItems(i).Text = Nothing
-                    EditVisuItems(i).Infonumber = 0
-                End If
-            Next
-        End Sub
-        Public Function GetIndexText(ByVal ndx As Integer) As String
-            Dim aText As String
-            If (ndx <= EditVisuItems.Length - 1) Then
-                If Not IsNothing(EditVisuItems(ndx)) Then
-                    aText = EditVisuItems(ndx).Label.Text
-                Else
-                    aText = "unknown!"
-                End If
-            Else
-                aText = "unknown!"
-            End If
-            Return aText
-        End Function
-
-        Public Sub SetIndexText(ByVal ndx As Integer, Text As String)
-            If (ndx <= EditVisuItems.Length - 1) Then
-                If Not IsNothing(EditVisuItems(ndx)) Then
-                    EditVisuItems(ndx).Label.Text = Text
-                End If
-            End If
-        End Sub
-    End Class
-
-
-    Public Const AnzParas As Integer = 43
-    Public Const AnzHWParas As Integer = 7
-    ''' <summary>
-    ''' Sum of AnzParas and AnzHWParas (43 + 7), the number of value lines a file can hold.
-    ''' </summary>
-    Public Const AnzMaxParas As Integer = 50
-
-    Public UserStatEdit As clsListEditVisuItems
-    Public UserCounterEdit As clsListEditVisuItems
-    Public RalravioStatEdit As clsListEditVisuItems
-    Public RalravioCounterEdit As clsListEditVisuItems
-    Public PowerModulCounterEdit As clsListEditVisuItems
-    Public ProcessEdit As clsListEditVisuItems
-
-    Public K5Paras As clsListInfonumbers
-    Public K5UserStat As clsListInfonumbers
-    Public K5Stat As clsListInfonumbers
-    Public K5History As clsListInfonumbers
-    Public K5PowerModulStat As clsListInfonumbers
-    Public K5KundenName As clsListInfonumbers
-    Public K5PIN As clsListInfonumbers
-    Public K5HWParas As clsListInfonumbers
-    Public K5Identdata As clsListInfonumbers
-
-
-    Public Const ID_K5_Paras As Integer = 1
-    Public Const ID_K5_UserStat As Integer = 2
-    Public Const ID_K5_Stat As Integer = 3
-    Public Const ID_K5_History As Integer = 4
-    Public Const ID_K5_PowerModulStat As Integer = 5
-    Public Const ID_K5_KundenName As Integer = 6
-    Public Const ID_K5_PIN As Integer = 7
-    Public Const ID_K5_HWParas As Integer = 8
-    Public Const ID_K5_Identdata As Integer = 9
-    Public Const ID_K5_Dongle As Integer = 12
-    Public Const ID_K5_Paras_CRC As Integer = 20
-    Public Const ID_K5_HWParas_CRC As Integer = 21
-    Public Const ID_K5_P40 As Integer = 50
-
-
-    Public P40_Klappe As Boolean
-    Public ProgMode_ON As Boolean
-    Public Device_AccessLevel As Byte
-    Public Need_ProgMode_ON As Boolean
-    Public Need_Accesslevel As Byte
-
-    Public DevicePin As UInt16 = 1234
-    Public bWrongPin As Boolean = False
-    Dim AnzSetPin As UInt16 = 0
     ' Set when the ident check asks for the status frame that continues a write; the live view's
     ' frames arriving meanwhile do not start the login again.
     Dim LoginFrameRequested As Boolean = False
 
-
-    Enum eStatePara
+    ' The BCU560's states and Write_OK, which the form waits in while a statistics reset is busy.
+    Shadows Enum eStatePara
         None = 0
         Reading
         Writing
@@ -477,29 +168,11 @@ Public Class clsDeviceBCU500
         Ethernet_OK
         Write_OK
     End Enum
-    Public StateParaRW As eStatePara = eStatePara.None
-    Public MessageStateParaRW As String = ""
-
-    Public StateHWParaRW As eStatePara = eStatePara.None
-    Public MessageStateHWParaRW As String = ""
-
-    Public StatePINRW As eStatePara = eStatePara.None
-    Public MessageStatePINRW As String = ""
-
-    Public StateKdNameRW As eStatePara = eStatePara.None
-    Public MessageStateKdNameRW As String = ""
-
-    Public StateUserStatRW As eStatePara = eStatePara.None
-    Public MessageStateUserStaRW As String = ""
-
-    Public StateHistRW As eStatePara = eStatePara.None
-    Public MessageStateHistRW As String = ""
-
-    Public KdName As String
 
     ''' <summary>
     ''' File layout: a "[Parameter]" line, then "infonumber;value" lines, then "[HWParas]" with its
-    ''' lines, then "[END]". Returns 1 on success and 0 on any error.
+    ''' lines, then "[END]". Returns 1 on success and 0 on any error. The lists keep the BCU500's
+    ''' sizes, AnzParas and AnzHWParas.
     ''' </summary>
     Public Overrides Function LoadContent(Filename As String) As e_ErrorType   'load data from file
         Dim i As Integer
@@ -573,7 +246,7 @@ Public Class clsDeviceBCU500
     ''' Order matters: 3167 replaces the whole string and the other cases append to it, so 3167 must
     ''' come before them in the list.
     ''' </summary>
-    Public Function BuildHWConfigStr() As String
+    Public Overrides Function BuildHWConfigStr() As String
         Dim retstr As String = ""
         Dim ValueInt, ValueInt1 As Integer
         For i = 0 To K5HWParas.ViewItemInfonumber.Length - 1
@@ -644,539 +317,34 @@ Public Class clsDeviceBCU500
         Next
         Return retstr
     End Function
+
     ''' <summary>
-    ''' Saves the device value when one has been read, and otherwise the value loaded from file.
+    ''' The BCU500's lists carry no tag.
     ''' </summary>
-    Private Function GetContent(ByVal myList As clsListInfonumbers, ByVal ndx As Integer) As String
-        Dim Content As String
-        Content = ""
-        Content = myList.ViewItemInfonumber(ndx).InfoNumber.ToString & ";"
-        If myList.ViewItemInfonumber(ndx).Busdata <> CType(32768, UInt16) Then
-            Content = Content & myList.ViewItemInfonumber(ndx).Busdata.ToString
-        Else
-            Content = Content & myList.ViewItemInfonumber(ndx).ProjectData.ToString
-        End If
-        Return Content
-    End Function
-    Public Overrides Function SaveContent(Filename As String) As e_ErrorType   'save data to file
-        Dim strCont(), tmpCont() As String
-
-        Try
-            ' The file is created empty if missing, so ReadAllLines does not fail.
-            If Not IO.File.Exists(Filename) Then
-                Dim fs As IO.FileStream = IO.File.Create(Filename)
-                fs.Close()
-            End If
-
-            ReDim strCont(0)
-
-            WriteDEVvalue(K5Paras, strCont, "[Parameter]")
-            WriteDEVvalue(K5HWParas, strCont, "[HWParas]")
-
-            strCont(strCont.Length - 1) = "[END]"
-            tmpCont = System.IO.File.ReadAllLines(Filename)
-            ' An existing file is overwritten only when it has no more lines than the new content.
-            ' A longer file is left as it is, and 1 is still returned.
-            If (tmpCont.Length = strCont.Length) Or (tmpCont.Length < strCont.Length) Then
-                System.IO.File.WriteAllLines(Filename, strCont)
-            End If
-        Catch Except As Exception
-            MessageBox.Show("Error during savecontent " & Except.Message)
-            Return 0
-        End Try
-        Return 1
-    End Function
-    ''' <summary>
-    ''' strCont always ends in one free slot. Each value is written into it and the array then grows
-    ''' by one, and SaveContent puts "[END]" into the last free slot.
-    ''' </summary>
-    Private Sub WriteDEVvalue(ByVal K5Data As clsListInfonumbers, ByRef strCont() As String, ByVal paraArea As String)
-        ' AnzMaxParas 50 plus two section headers plus "[END]" gives 53 lines. A header is added
-        ' only while the content is shorter than that.
-        If (strCont.Length < AnzMaxParas + 2 + 1) Then
-            strCont(strCont.Length - 1) = paraArea
-            ReDim Preserve strCont(strCont.Length)
-        End If
-
-        If Not IsNothing(K5Data) Then
-            For i = 0 To K5Data.ViewItemInfonumber.Length - 1
-                If K5Data.ViewItemInfonumber(i).DataValid Then
-                    strCont(strCont.Length - 1) = GetContent(K5Data, i)
-                    ReDim Preserve strCont(strCont.Length)
-                End If
-            Next
-        End If
+    Public Overloads Sub Init_ListInfonumbers(ByRef aList As clsListInfonumbers, ByVal anz As UInt16)
+        Init_ListInfonumbers(aList, anz, 0)
     End Sub
-
-    ''' <summary>
-    ''' Items never read from the device (Busdata 32768) are skipped. Any other item must equal the
-    ''' file value, and the first difference stops the check.
-    ''' </summary>
-    Private Sub CompareMyContent(ByVal myList As clsListInfonumbers, ByRef Ok As Boolean)
-        Dim i As Integer
-
-        If Not IsNothing(myList) Then
-            For i = 0 To myList.getanz - 1
-                If myList.ViewItemInfonumber(i).Busdata = CType(32768, UInt16) Then
-                Else
-                    If myList.ViewItemInfonumber(i).Busdata <> myList.ViewItemInfonumber(i).ProjectData Then
-                        Ok = False
-                        Exit For
-                    End If
-                End If
-            Next
-        End If
-    End Sub
-
-    Public Overrides Function CompareContent() As Boolean
-        Dim Ok As Boolean = True
-
-        CompareMyContent(K5Paras, Ok)
-        If Ok Then
-            CompareMyContent(K5HWParas, Ok)
-            If Ok Then
-                CompareMyContent(K5UserStat, Ok)
-                If Ok Then
-                    CompareMyContent(K5Stat, Ok)
-                    If Ok Then
-                        CompareMyContent(K5History, Ok)
-                        If Ok Then
-                            CompareMyContent(K5PowerModulStat, Ok)
-                            If Ok Then
-                                CompareMyContent(K5Identdata, Ok)
-                                If Ok Then
-                                    CompareMyContent(K5KundenName, Ok)
-                                    If Ok Then
-                                        CompareMyContent(K5PIN, Ok)
-                                    End If
-                                End If
-                            End If
-                        End If
-                    End If
-                End If
-            End If
-        End If
-        Return Ok
-    End Function
-
-    ''' <summary>
-    ''' Replaces aList with a new list of anz empty slots. Gain 1, Offset 0 and limits 0 to 65535
-    ''' make Userdata equal the raw value until InitViewItem sets real scaling.
-    ''' </summary>
-    Public Sub Init_ListInfonumbers(ByRef aList As clsListInfonumbers, ByVal anz As UInt16)
-        Dim i As Integer
-
-        aList = New clsListInfonumbers
-        ReDim aList.ViewItemInfonumber(anz - 1)
-        For i = 0 To anz - 1
-            aList.ViewItemInfonumber(i) = New clsViewItemInfonumber
-            aList.ViewItemInfonumber(i).Busdata = 32768
-            aList.ViewItemInfonumber(i).Userdata = 32768
-            aList.ViewItemInfonumber(i).Offset = 0
-            aList.ViewItemInfonumber(i).Gain = 1
-            aList.ViewItemInfonumber(i).DataValid = False
-            aList.ViewItemInfonumber(i).DataType = 0
-            aList.ViewItemInfonumber(i).InfoNumber = 0
-            aList.ViewItemInfonumber(i).Writedata = 32768
-            aList.ViewItemInfonumber(i).Minlimit = 0
-            aList.ViewItemInfonumber(i).Maxlimit = 65535
-            aList.ViewItemInfonumber(i).VisuPara1 = 4
-            aList.ViewItemInfonumber(i).VisuPara2 = 0
-        Next
-    End Sub
-
-    Sub New()
-        Dim i As Byte
-        '-----------------K5-----------------------------
-        K5Identdata = New clsListInfonumbers
-        ' Fixed ident layout: 4009, 4011, 4012 in slots 0 to 2, 537 to 541 in slots 3 to 7, and
-        ' 3167 in slot 8, as read by CheckIdentdata.
-        Init_ListInfonumbers(K5Identdata, 9)
-        K5Identdata.InitViewItem(0, 4009, 2, 1, 0, 0, 65535, 4, 0)
-        K5Identdata.InitViewItem(1, 4011, 2, 1, 0, 0, 65535, 4, 0)
-        K5Identdata.InitViewItem(2, 4012, 2, 1, 0, 0, 65535, 4, 0)
-        For i = 0 To 4
-            K5Identdata.InitViewItem(i + 3, 537 + i, 2, 1, 0, 0, 65535, 4, 0)  'identdate (text SW)
-        Next
-        K5Identdata.InitViewItem(8, 3167, 2, 1, 0, 0, 65535, 4, 0)
-    End Sub
-
-    ''' <summary>
-    ''' All items are marked not valid before the request, so TransferReady waits for fresh answers.
-    ''' An empty Errorstr suppresses the message box.
-    ''' </summary>
-    Private Function StartReadInfoNrList(ByRef aList As clsListInfonumbers, ByRef aID As Integer, ByRef Errorstr As String) As Boolean
-        Dim i As Integer
-        Dim InfoNumberContents() As clsInfoNumberContent
-
-        Try
-            ReDim InfoNumberContents(aList.ViewItemInfonumber.Length - 1)
-            For i = 0 To InfoNumberContents.Length - 1
-                InfoNumberContents(i) = New clsInfoNumberContent
-                InfoNumberContents(i).Content = 32768
-                InfoNumberContents(i).Result = e_ErrorType.NORESULT
-                InfoNumberContents(i).InfoNumber = aList.ViewItemInfonumber(i).InfoNumber
-                aList.ViewItemInfonumber(i).DataValid = False
-            Next
-
-            myDataInterface.ReadInfoNumbers_ID(Me, aID, InfoNumberContents)
-        Catch Ex As Exception
-            If Errorstr <> "" Then MessageBox.Show(Errorstr)
-            Return False
-        End Try
-
-        Return True
-    End Function
-
-    ''' <summary>
-    ''' Checks that the connected device is the one whose data was read before. Serial number, the
-    ''' tmpYear/tmpKW pair, HWVariante and FWString must all match Identification.
-    ''' </summary>
-    Public Function CheckIdentdata() As Boolean
-        Dim tmpSerialNr As UInt32
-        Dim tmpYear As Byte
-        Dim tmpKW As Byte
-        Dim valid As Boolean
-        Dim tmpSWIdent, tmpHWVariant As String
-        Dim ndx As Integer
-
-        ' 4012 is the high word and 4011 the low word of the serial number. For example, 1 and 2
-        ' give 65538. A result of 0 is treated as 1.
-        tmpSerialNr = CType(K5Identdata.GetValue(4012), UInt32) * CType(2 ^ 16, UInt32) Or _
-                      CType(K5Identdata.GetValue(4011), UInt32)
-        If (tmpSerialNr = 0) Then tmpSerialNr = 1
-
-        ' 32768 is the "not read" value. The fallback 12 (the value of ID_K5_Dongle) and 1 are
-        ' then used, and the same fallbacks apply when a byte is out of range.
-        If (K5Identdata.GetValue(4009) = CType(32768, UInt16)) Then
-            tmpYear = ID_K5_Dongle
-            tmpKW = 1
-        Else
-            ' High byte to tmpYear, low byte to tmpKW. For example, &H1705 = 5893 gives tmpKW 5
-            ' and tmpYear 23.
-            tmpKW = K5Identdata.GetValue(4009) Mod 256
-            tmpYear = K5Identdata.GetValue(4009) \ 256
-            If (tmpYear <= 0) Or (tmpYear > 99) Then
-                tmpYear = ID_K5_Dongle
-            End If
-            If (tmpKW < 1) Or (tmpKW > 52) Then tmpKW = 1
-        End If
-
-        valid = (Identification.SerialNr = tmpSerialNr) And _
-                (Identification.Jahr = tmpYear) And _
-                (Identification.KW = tmpKW)
-        tmpSWIdent = ""
-        ' Infonumbers 537 to 541 each hold two characters, high byte first, giving a 10-character
-        ' string.
-        For ndx = 537 To 541
-            tmpSWIdent = tmpSWIdent & ChrW(K5Identdata.GetValue(ndx) \ 256) & ChrW(K5Identdata.GetValue(ndx) Mod 256)
-        Next
-        ' tmpSerialNr is reused here for the value of 3167. Values above 100 keep only their last
-        ' two digits, so 570 gives "7" and "0" after the character from 540.
-        tmpSerialNr = K5Identdata.GetValue(3167)
-        If tmpSerialNr > 100 Then tmpSerialNr = tmpSerialNr Mod 100
-
-        tmpHWVariant = ChrW(K5Identdata.GetValue(540) \ 256)
-        tmpHWVariant = tmpHWVariant & tmpSerialNr \ 10 & tmpSerialNr Mod 10
-
-        valid = valid And (Identification.HWVariante = tmpHWVariant) And _
-                (Identification.FWString = tmpSWIdent)
-
-        Return valid
-    End Function
-
-    Public Function StartReadKdName() As Boolean
-        Dim retVal As Boolean = StartReadInfoNrList(K5KundenName, ID_K5_KundenName, "")
-        If retVal Then
-            StateKdNameRW = eStatePara.Reading
-        Else
-            StateKdNameRW = eStatePara.Abort
-            MessageStateKdNameRW = "Error in StartReadKdName"
-        End If
-        Return retVal
-    End Function
-
-    ''' <summary>
-    ''' The name is padded with spaces to two characters per slot, and characters beyond that are
-    ''' ignored. Each slot holds two characters, first in the high byte: "AB" gives 65 * 256 + 66 =
-    ''' 16706. A character code of 256 or more overflows the UInt16 word.
-    ''' </summary>
-    Public Function StartWriteKdName(ByRef aName As String) As Boolean
-        Dim i As Integer
-        Dim Name As String
-        Dim cont As UInt16
-
-        Name = aName
-        If Name.Length < (2 * K5KundenName.ViewItemInfonumber.Length) Then
-            For i = Name.Length To (2 * K5KundenName.ViewItemInfonumber.Length - 1)
-                Name = Name & " "
-            Next
-        End If
-        For i = 0 To K5KundenName.ViewItemInfonumber.Length - 1
-            cont = AscW(Name(2 * i))
-            cont = 256 * cont
-            cont = cont + AscW(Name(2 * i + 1))
-            K5KundenName.ViewItemInfonumber(i).Writedata = cont
-        Next
-        Need_ProgMode_ON = True
-        Need_Accesslevel = 10
-        If StartReadInfoNrList(K5Identdata, ID_K5_Identdata, "") Then
-            StateKdNameRW = eStatePara.Writing
-        Else
-            StateKdNameRW = eStatePara.Abort
-            MessageStateKdNameRW = "Error reading Ident-data"
-        End If
-
-    End Function
-
-    ''' <summary>
-    ''' Returns "??" until every slot has been read. A 0 byte is appended and ends the name. Bytes
-    ''' up to 20 or above 127 appear as their decimal number between spaces.
-    ''' </summary>
-    Public Function GetKdName() As String
-        Dim Char1, Char2 As Byte
-        Dim Bereit As Boolean
-        Dim tmpstr As String
-
-        KdName = ""
-        Try
-            Bereit = True
-            For i = 0 To K5KundenName.ViewItemInfonumber.Length - 1
-                If K5KundenName.ViewItemInfonumber(i).DataValid = False Then
-                    Bereit = False
-                    Exit For
-                End If
-            Next
-
-            If Bereit Then
-                For i = 0 To K5KundenName.ViewItemInfonumber.Length - 1
-                    If K5KundenName.ViewItemInfonumber(i).DataValid Then
-                        Char1 = K5KundenName.ViewItemInfonumber(i).Userdata \ 256
-                        If (Char1 <= 20) Or (Char1 > 127) Then
-                            If (Char1 = 0) Then
-                                KdName = KdName & ChrW(Char1)
-                                Exit For
-                            End If
-                            tmpstr = " " & Char1.ToString & " "
-                        Else
-                            tmpstr = ChrW(Char1)
-                        End If
-                        Char2 = K5KundenName.ViewItemInfonumber(i).Userdata Mod 256
-                        If (Char2 <= 20) Or (Char2 > 127) Then
-                            If Char2 = 0 Then
-                                KdName = KdName & ChrW(Char2)
-                                Exit For
-                            End If
-                            tmpstr = tmpstr & " " & Char2.ToString & " "
-                        Else
-                            tmpstr = tmpstr & ChrW(Char2)
-                        End If
-                        KdName = KdName & tmpstr
-
-
-                    Else
-
-                    End If
-                Next
-            Else
-                KdName = "??"
-            End If
-        Catch
-            MessageBox.Show("Fehler in GetKdName")
-        End Try
-        Return KdName
-    End Function
-    Public Function StartReadParas() As Boolean
-        Dim retVal As Boolean = StartReadInfoNrList(K5Paras, ID_K5_Paras, "")
-        If retVal Then
-            StateParaRW = eStatePara.Reading
-        Else
-            StateParaRW = eStatePara.Abort
-            MessageStateParaRW = "Error in StartReadParas"
-        End If
-        Return retVal
-    End Function
-
-    ''' <summary>
-    ''' Every write starts the same way: the ident data is read back first. The
-    ''' ReadInfoNumbers_ID_Result handler compares it with Identification and, on a match, sends a
-    ''' data exchange request. The next DataExchangeResult checks COM access and calls GetMode.
-    ''' GetModeResult then raises the access level and switches programming mode, and
-    ''' SetProgrammingModeResult finally sends the changed values. Need_ProgMode_ON and
-    ''' Need_Accesslevel must be set before this chain starts, because every later step reads them.
-    ''' </summary>
-    Public Function StartWriteParas() As Boolean
-        Need_ProgMode_ON = True
-        Need_Accesslevel = 10
-        If StartReadInfoNrList(K5Identdata, ID_K5_Identdata, "") Then
-            StateParaRW = eStatePara.Writing
-        Else
-            StateParaRW = eStatePara.Abort
-            MessageStateParaRW = "Error reading Ident-data"
-        End If
-    End Function
-
-    ''' <summary>
-    ''' Clearing DataValid lets TransferReady wait for the device to confirm the PIN. prepareData
-    ''' sends it only if Writedata differs from Busdata.
-    ''' </summary>
-    Public Function StartWritePIN(ByRef iPIN As UInt16) As Boolean
-        K5PIN.ViewItemInfonumber(0).Writedata = iPIN
-        K5PIN.ViewItemInfonumber(0).DataValid = False
-        Need_ProgMode_ON = True
-        Need_Accesslevel = 10
-        If StartReadInfoNrList(K5Identdata, ID_K5_Identdata, "") Then
-            StatePINRW = eStatePara.Writing
-        Else
-            StatePINRW = eStatePara.Abort
-            MessageStatePINRW = "Error reading Ident-data"
-        End If
-    End Function
-
-    Public Function StartReadHWParas() As Boolean
-        Dim retVal As Boolean = StartReadInfoNrList(K5HWParas, ID_K5_HWParas, "")
-        If retVal Then
-            StateHWParaRW = eStatePara.Reading
-        Else
-            StateHWParaRW = eStatePara.Abort
-            MessageStateHWParaRW = "Error in StartReadHWParas"
-        End If
-        Return retVal
-    End Function
-
-    ''' <summary>
-    ''' Hardware parameters need access level 100, while names, PIN and parameters need 10.
-    ''' </summary>
-    Public Function StartWriteHWParas() As Boolean
-        Need_ProgMode_ON = True
-        Need_Accesslevel = 100
-        If StartReadInfoNrList(K5Identdata, ID_K5_Identdata, "") Then
-            StateHWParaRW = eStatePara.Writing
-        Else
-            StateHWParaRW = eStatePara.Abort
-            MessageStateHWParaRW = "Error reading Ident-data"
-        End If
-    End Function
 
 
     ''' <summary>
     ''' The statistics lists hold fixed info numbers (the form builds them), so each is read with one
     ''' request, and TransferReady tells when its answer is in.
     ''' </summary>
-    Public Function StartReadUserStat() As Boolean
+    Public Overrides Function StartReadUserStat() As Boolean
         Return StartReadInfoNrList(K5UserStat, ID_K5_UserStat, "Error in StartReadUserStat")
     End Function
-    ''' <summary>
-    ''' The reset needs access level 10 but not programming mode. GetMode starts the login, and
-    ''' SetProgrammingModeResult then sends service &amp;HB52.
-    ''' </summary>
-    Public Function StartResetUserStat() As Boolean
-        Need_ProgMode_ON = False
-        Need_Accesslevel = 10
-        myDataInterface.GetMode(Me)
-        StateUserStatRW = eStatePara.Writing
-    End Function
-    Public Function StartReadStat() As Boolean
+    Public Overrides Function StartReadStat() As Boolean
         Return StartReadInfoNrList(K5Stat, ID_K5_Stat, "Error in StartReadStat")
     End Function
-
-    Public Function StartReadHistory() As Boolean
-        Dim Ok As Boolean
-        Ok = StartReadInfoNrList(K5History, ID_K5_History, "Error in StartReadHistory")
-        If Ok Then
-            StateHistRW = eStatePara.Reading
-        Else
-            StateHistRW = eStatePara.Abort
-            MessageStateHistRW = "Error in StartReadHistory"
-        End If
-        Return Ok
-
-    End Function
     ''' <summary>
-    ''' Same path as the user statistics reset, ending with service &amp;HB65.
+    ''' The history is read as plain info numbers only: there is no record stream to start.
     ''' </summary>
-    Public Function StartResetHistory() As Boolean
-        Need_ProgMode_ON = False
-        Need_Accesslevel = 10
-        myDataInterface.GetMode(Me)
-        StateHistRW = eStatePara.Writing
-    End Function
-    Public Function StartReadPowermodulStat() As Boolean
-        Return StartReadInfoNrList(K5PowerModulStat, 5, "Error in StartReadK5PowerModulStat")
-    End Function
-
-    ''' <summary>
-    ''' Empty lists never count as ready. For a write, every item must be valid again. For a read, a
-    ''' list also counts as ready when its last item is valid, even if earlier ones are not.
-    ''' </summary>
-    Public Function TransferReady(ByRef ListInfonumbers As clsListInfonumbers, Optional ByVal bWrite As Boolean = False) As Boolean
-        Dim i As Integer
-        Dim bready = True
-
-        If ListInfonumbers.ViewItemInfonumber.Length = 0 Then Return False
-        For i = 0 To ListInfonumbers.ViewItemInfonumber.Length - 1
-            bready = ListInfonumbers.ViewItemInfonumber(i).DataValid
-            If (bready = False) Then
-                Exit For
-            End If
-        Next
-        If (bready = False) And (bWrite = False) Then
-            bready = ListInfonumbers.ViewItemInfonumber(ListInfonumbers.ViewItemInfonumber.Length - 1).DataValid
-        End If
-        Return bready
-    End Function
-
-
-    ''' <summary>
-    ''' Runs the file values through the same decoding as a device read, so Busdata, Userdata and
-    ''' DataValid then reflect the file.
-    ''' </summary>
-    Public Function ConvertLoadedData(ByVal aList As clsListInfonumbers) As Boolean
-        Dim i As Integer = 0
-        Dim InfoNumberContents(aList.getanz - 1) As clsInfoNumberContent
-        For i = 0 To InfoNumberContents.Length - 1
-            InfoNumberContents(i) = New clsInfoNumberContent
-        Next
-        For i = 0 To InfoNumberContents.Length - 1
-            InfoNumberContents(i).InfoNumber = aList.ViewItemInfonumber(i).InfoNumber
-            InfoNumberContents(i).Content = aList.ViewItemInfonumber(i).ProjectData
-        Next
-
-        SetInfoNumberToList(aList, InfoNumberContents)
+    Public Overrides Function StartStreamHistory() As Boolean
         Return True
     End Function
-    ''' <summary>
-    ''' Answers are matched by infonumber, so their order does not matter. Contents not in the list
-    ''' are ignored, and each match recomputes Userdata and sets DataValid.
-    ''' </summary>
-    Private Function SetInfoNumberToList(ByVal aList As clsListInfonumbers, ByVal InfoNumberContents() As clsInfoNumberContent) As Boolean
-        Dim i As Integer
-        Dim j As Integer
-        Dim ValueInt As Integer
-        If IsNothing(aList) Then Return False
-        If IsNothing(InfoNumberContents) Then Return False
 
-        Try
-
-            For i = 0 To aList.ViewItemInfonumber.Length - 1
-                For j = 0 To InfoNumberContents.Length - 1
-                    If (aList.ViewItemInfonumber(i).InfoNumber = InfoNumberContents(j).InfoNumber) Then
-
-                        aList.ViewItemInfonumber(i).Busdata = InfoNumberContents(j).Content
-
-                        With aList.ViewItemInfonumber(i)
-                            ValueInt = aList.ConvertDataType(.Busdata, .DataType)
-                            .Userdata = ValueInt * .Gain + .Offset
-                            .DataValid = True
-                        End With
-                        Exit For
-                    End If
-                Next
-            Next
-        Catch Except As Exception
-            MessageBox.Show("SetInfoNumberToList: " & InfoNumberContents(j).InfoNumber.ToString)
-        End Try
-        Return True
+    Public Overloads Function TransferReady(ByRef ListInfonumbers As clsListInfonumbers) As Boolean
+        Return TransferReady(ListInfonumbers, False)
     End Function
 
     ''' <summary>
@@ -1288,164 +456,12 @@ Public Class clsDeviceBCU500
         K1Data.DataValid = True
 
     End Sub
-    ''' <summary>
-    ''' This pass runs twice over the list: once to count and once to fill, so the array has exactly
-    ''' one entry per item to send. An item is sent when Writedata differs from Busdata or when
-    ''' LoadProjectContent is set.
-    ''' </summary>
-    Private Sub prepareData(ByRef myINfoNr As clsListInfonumbers, ByRef numbers() As clsInfoNumberContent)
-        Dim j, i As Integer
-
-
-        j = 0
-        For i = 0 To myINfoNr.ViewItemInfonumber.Length - 1
-            If (myINfoNr.ViewItemInfonumber(i).Busdata <> myINfoNr.ViewItemInfonumber(i).Writedata) Or _
-                myINfoNr.ViewItemInfonumber(i).LoadProjectContent Then j += 1
-        Next
-
-        ReDim numbers(j - 1)
-
-        j = 0
-        For i = 0 To myINfoNr.ViewItemInfonumber.Length - 1
-            If (myINfoNr.ViewItemInfonumber(i).Busdata <> myINfoNr.ViewItemInfonumber(i).Writedata) Or _
-                myINfoNr.ViewItemInfonumber(i).LoadProjectContent Then
-                numbers(j) = New clsInfoNumberContent
-                numbers(j).Content = myINfoNr.ViewItemInfonumber(i).Writedata
-                numbers(j).Result = e_ErrorType.NORESULT
-                numbers(j).InfoNumber = myINfoNr.ViewItemInfonumber(i).InfoNumber
-                ' Clearing DataValid makes TransferReady wait for the device to confirm this item.
-                ' Clearing LoadProjectContent ensures a loaded project value is sent only once.
-                myINfoNr.ViewItemInfonumber(i).DataValid = False
-                myINfoNr.ViewItemInfonumber(i).LoadProjectContent = False
-                j += 1
-            End If
-        Next
-
-    End Sub
-    Public Overrides Sub SetProgrammingModeResult(ByVal Result As Types.e_ErrorType, ByVal Data As Byte)
-        Dim numbers(0) As clsInfoNumberContent
-
-        ' Only the &H81 answer drives the state machine. Any other code leaves every state
-        ' unchanged.
-        If Data = &H81 Then
-
-            ' The requested mode is taken as current once acknowledged. From here on,
-            ' Need_ProgMode_ON decides whether this call ends a write or a reset, or starts
-            ' sending data.
-            ProgMode_ON = Need_ProgMode_ON
-            If Not ProgMode_ON Then
-                ' Reset requests run with programming mode off. The service request is sent once
-                ' the mode acknowledgement arrives, and the reset ends in
-                ' ServiceRequestResponseResult.
-                If StateUserStatRW = eStatePara.Writing Then
-                    myDataInterface.ServiceK8Request(Me, &H0, &HB52, &H0, &H0)
-                Else
-                    If StateHistRW = eStatePara.Writing Then
-                        myDataInterface.ServiceK8Request(Me, &H0, &HB65, &H0, &H0)
-                    Else
-                        If StateParaRW = eStatePara.Writing Then StateParaRW = eStatePara.WritingReady
-                        If StateHWParaRW = eStatePara.Writing Then StateHWParaRW = eStatePara.WritingReady
-                        If StatePINRW = eStatePara.Writing Then StatePINRW = eStatePara.WritingReady
-                        If StateKdNameRW = eStatePara.Writing Then StateKdNameRW = eStatePara.WritingReady
-                    End If
-
-                End If
-            Else
-                ' On InterfaceTyp 1, a PIN or parameter write pauses in EthernetRequest until some
-                ' other code sets Ethernet_OK. Because the first block has already turned Writing
-                ' into EthernetRequest, nothing is sent on the call that makes the switch.
-                If InterfaceTyp = 1 Then
-                    If (StatePINRW = eStatePara.Writing) Or (StateParaRW = eStatePara.Writing) Then
-                        If StatePINRW = eStatePara.Writing Then StatePINRW = eStatePara.EthernetRequest
-                        If StateParaRW = eStatePara.Writing Then StateParaRW = eStatePara.EthernetRequest
-                    End If
-                    If (StatePINRW = eStatePara.Ethernet_OK) Or (StateParaRW = eStatePara.Ethernet_OK) Then
-                        If StatePINRW = eStatePara.Ethernet_OK Then StatePINRW = eStatePara.Writing
-                        If StateParaRW = eStatePara.Ethernet_OK Then StateParaRW = eStatePara.Writing
-                    End If
-
-                End If
-
-
-                ' Only one list is written per acknowledgement, in the priority name, PIN,
-                ' parameters, hardware parameters. A list with no changes leaves programming mode
-                ' immediately, which ends that write.
-                If StateKdNameRW = eStatePara.Writing Then
-                    prepareData(K5KundenName, numbers)
-                    If numbers.Length > 0 Then
-                        myDataInterface.WriteInfoNumbers_ID(Me, ID_K5_KundenName, numbers)
-                    Else
-                        Need_ProgMode_ON = False
-                        myDataInterface.SetProgrammingMode(Me, Need_ProgMode_ON)
-                    End If
-                Else
-                    If StatePINRW = eStatePara.Writing Then
-                        prepareData(K5PIN, numbers)
-                        If numbers.Length > 0 Then
-                            myDataInterface.WriteInfoNumbers_ID(Me, ID_K5_PIN, numbers)
-                        Else
-                            Need_ProgMode_ON = False
-                            myDataInterface.SetProgrammingMode(Me, Need_ProgMode_ON)
-                        End If
-                    Else
-                        If StateParaRW = eStatePara.Writing Then
-                            prepareData(K5Paras, numbers)
-                            If numbers.Length > 0 Then
-                                myDataInterface.WriteInfoNumbers_ID(Me, ID_K5_Paras, numbers)
-                            Else
-                                Need_ProgMode_ON = False
-                                myDataInterface.SetProgrammingMode(Me, Need_ProgMode_ON)
-                            End If
-                        Else
-                            If StateHWParaRW = eStatePara.Writing Then
-                                ' For hardware parameters, a single item carrying Key_UserID is
-                                ' sent under ID_K5_Dongle just before the changed values. Its
-                                ' write result sets StateHWParaRW back to Writing.
-                                ReDim numbers(0)
-                                numbers(0) = New clsInfoNumberContent
-                                numbers(0).InfoNumber = &H1AB
-                                numbers(0).Content = Key_UserID
-                                myDataInterface.WriteInfoNumbers_ID(Me, ID_K5_Dongle, numbers)
-                                ' numbers is passed ByRef, so prepareData replaces the array. When
-                                ' nothing changed it becomes an empty array with Length 0.
-                                prepareData(K5HWParas, numbers)
-                                If numbers.Length > 0 Then
-                                    myDataInterface.WriteInfoNumbers_ID(Me, ID_K5_HWParas, numbers)
-                                Else
-                                    Need_ProgMode_ON = False
-                                    myDataInterface.SetProgrammingMode(Me, Need_ProgMode_ON)
-                                End If
-                            Else
-
-                            End If
-
-                        End If
-                    End If
-                End If
-
-            End If
-        Else
-
-        End If
-
-    End Sub
-    Private Sub prepareWriteData(ByRef myeStatePara As eStatePara, ByRef myInfoNr As clsListInfonumbers)
-        Dim i As Integer
-
-        If myeStatePara <> eStatePara.Writing Then Exit Sub
-
-        For i = 0 To myInfoNr.ViewItemInfonumber.Length - 1
-            If (myInfoNr.ViewItemInfonumber(i).Busdata <> myInfoNr.ViewItemInfonumber(i).Writedata) Then
-                myInfoNr.ViewItemInfonumber(i).Writedata = myInfoNr.ViewItemInfonumber(i).Busdata
-                myInfoNr.ViewItemInfonumber(i).DataValid = True
-            End If
-        Next
-    End Sub
 
     ''' <summary>
     ''' This method is called again after every RequestMode/ConfirmMode round, so it acts as the
     ''' retry loop of the login. AnzSetPin allows one RequestMode with DevicePin. On the second call
-    ''' that still finds the level too low, the login gives up and pending edits are dropped.
+    ''' that still finds the level too low, the login gives up and pending edits are dropped; the
+    ''' lists are not aborted here, the form reports bWrongPin.
     ''' </summary>
     Public Overrides Sub GetModeResult(ByVal Result As Types.e_ErrorType, ByVal Progmode As Boolean, ByVal AccessLevel As Byte, ByVal Testmode As Byte, ByVal Timeout As Byte)
         ProgMode_ON = Progmode
@@ -1486,76 +502,28 @@ Public Class clsDeviceBCU500
         End If
 
     End Sub
-    Public Overrides Sub RequestModeResult(ByVal Result As Types.e_ErrorType, ByVal ShortAck As Boolean, ByVal RandomValue As UInt16)
-
-        Dim pw As UInt16
-
-        ' A password is computed only when the device answers with a short acknowledgement and a
-        ' non-zero random value. Otherwise no ConfirmMode is sent, and the login waits for the
-        ' next GetMode.
-        If (ShortAck = True) And (RandomValue <> 0) Then
-            pw = clc_Random_pw(Need_Accesslevel, RandomValue)
-            myDataInterface.ConfirmMode(Me, pw)
-        Else
-        End If
-    End Sub
-    Public Overrides Sub ConfirmModeResult(ByVal Result As Types.e_ErrorType, ByVal Data As Byte)
-        myDataInterface.GetMode(Me)
-    End Sub
-
+    ''' <summary>
+    ''' The history and the ident data are the BCU500's own; every other list is handled as in the
+    ''' BCU560. The history is plain info numbers and is ready once they are in. A matching ident
+    ''' asks for the status frame (command 4) that continues the write; a different device only
+    ''' shows its message.
+    ''' </summary>
     Public Overrides Sub ReadInfoNumbers_ID_Result(ByVal Result As Types.e_ErrorType, ByVal ID As UInt16, ByRef Contents() As Types.clsInfoNumberContent)
+        If (ID <> ID_K5_History) And (ID <> ID_K5_Identdata) Then
+            MyBase.ReadInfoNumbers_ID_Result(Result, ID, Contents)
+            Exit Sub
+        End If
         If IsNothing(Contents) Then Exit Sub
         If Result <> e_ErrorType.SUCCESS Then Exit Sub
-        Dim InfoNumberContents(Contents.Length - 1) As clsInfoNumberContent
-        Dim i As Integer
-        Dim tmp As String
-
-
-        For i = 0 To Contents.Length - 1
-            InfoNumberContents(i) = New clsInfoNumberContent
-        Next
-
-        For i = 0 To Contents.Length - 1
-            InfoNumberContents(i) = Contents(i)
-        Next
 
         Select Case ID
-
-            Case ID_K5_Paras
-                SetInfoNumberToList(K5Paras, InfoNumberContents)
-                If TransferReady(K5Paras, False) Then
-                    StateParaRW = eStatePara.ReadingReady
-                End If
-            Case ID_K5_UserStat
-                SetInfoNumberToList(K5UserStat, InfoNumberContents)
-            Case ID_K5_Stat
-                SetInfoNumberToList(K5Stat, InfoNumberContents)
             Case ID_K5_History
-                SetInfoNumberToList(K5History, InfoNumberContents)
+                SetInfoNumberToList(K5History, Contents)
                 If TransferReady(K5History, False) Then
                     StateHistRW = eStatePara.ReadingReady
                 End If
-            Case ID_K5_PowerModulStat
-                SetInfoNumberToList(K5PowerModulStat, InfoNumberContents)
-            Case ID_K5_KundenName
-                SetInfoNumberToList(K5KundenName, InfoNumberContents)
-                If TransferReady(K5KundenName, False) Then
-                    StateKdNameRW = eStatePara.ReadingReady
-                End If
-            Case ID_K5_PIN
-                SetInfoNumberToList(K5PIN, InfoNumberContents)
-                If TransferReady(K5PIN, False) Then
-                    StatePINRW = eStatePara.ReadingReady
-                End If
-            Case ID_K5_HWParas
-                SetInfoNumberToList(K5HWParas, InfoNumberContents)
-                If TransferReady(K5HWParas, False) Then
-                    StateHWParaRW = eStatePara.ReadingReady
-                End If
-            Case ID_K5_Dongle
-                StateHWParaRW = eStatePara.Reading
             Case ID_K5_Identdata
-                SetInfoNumberToList(K5Identdata, InfoNumberContents)
+                SetInfoNumberToList(K5Identdata, Contents)
                 If TransferReady(K5Identdata, False) Then
                     Dim bOK As Boolean
                     bOK = CheckIdentdata()
@@ -1581,183 +549,14 @@ Public Class clsDeviceBCU500
                         End If
                     End If
                 End If
-            ' P40_Klappe is True only for the values 1 and 2.
-            Case ID_K5_P40
-                P40_Klappe = ((InfoNumberContents(0).Content = 1) Or (InfoNumberContents(0).Content = 2))
-
-            Case Else
-                tmp = Result.ToString & " " & ID.ToString
-                For i = 0 To Contents.Length - 1
-                    tmp = tmp & " InfoNr: " & InfoNumberContents(i).InfoNumber.ToString
-                    tmp = tmp & " Content: " & InfoNumberContents(i).Content.ToString
-                Next
-                MessageBox.Show(tmp)
         End Select
-
-    End Sub
-    Public Overrides Sub WriteInfoNumbers_ID_Result(ByVal Result As Types.e_ErrorType, ByVal ID As UInt16, ByRef Contents() As Types.clsInfoNumberContent)
-        Dim InfoNumberContents() As clsInfoNumberContent
-        Dim i As Integer
-        Dim tmp As String
-        Dim DatenOk As Boolean = True
-
-        If (IsNothing(Contents)) Or (Result <> e_ErrorType.SUCCESS) Then
-            MessageBox.Show("Error Tel: " & Result.ToString)
-            Exit Sub
-        End If
-
-        ReDim InfoNumberContents(Contents.Length - 1)
-        For i = 0 To Contents.Length - 1
-            InfoNumberContents(i) = New clsInfoNumberContent
-        Next
-
-        For i = 0 To Contents.Length - 1
-            InfoNumberContents(i) = Contents(i)
-            If InfoNumberContents(i).Result <> e_ErrorType.SUCCESS Then
-                DatenOk = False
-                Exit For
-            End If
-        Next
-
-        ' i still points at the first item whose Result was not ErrNoError, so the message shows
-        ' that item's error. Nothing is stored when any item fails.
-        If Not DatenOk Then
-            MessageBox.Show("Error Tel: " & InfoNumberContents(i).Result.ToString)
-            Exit Sub
-        End If
-
-
-        ' After parameters or the PIN are fully confirmed, service &H8004 is started with Para1 3,
-        ' and hardware parameters use Para1 1. The answer arrives in ServiceRequestResponseResult,
-        ' which writes a check value and then runs service &H8006.
-        Select Case ID
-            Case ID_K5_Paras
-                SetInfoNumberToList(K5Paras, InfoNumberContents)
-                If TransferReady(K5Paras, True) Then
-                    myDataInterface.ServiceK8Request(Me, &H4, &H8004, &H3, &H0)
-                End If
-            Case ID_K5_HWParas
-                SetInfoNumberToList(K5HWParas, InfoNumberContents)
-                If TransferReady(K5HWParas, True) Then
-                    myDataInterface.ServiceK8Request(Me, &H4, &H8004, &H1, &H0)
-                End If
-            Case ID_K5_UserStat
-                SetInfoNumberToList(K5UserStat, InfoNumberContents)
-            Case ID_K5_Stat
-                SetInfoNumberToList(K5Stat, InfoNumberContents)
-            Case ID_K5_History
-                SetInfoNumberToList(K5History, InfoNumberContents)
-            Case ID_K5_PowerModulStat
-                SetInfoNumberToList(K5PowerModulStat, InfoNumberContents)
-            Case ID_K5_KundenName
-                SetInfoNumberToList(K5KundenName, InfoNumberContents)
-                ' The name is complete without a check-value step: the display name is rebuilt
-                ' from the confirmed values and programming mode is left at access level 0.
-                If TransferReady(K5KundenName, True) Then
-                    Identification.Geraetename = GetKdName()
-                    Need_ProgMode_ON = False
-                    Need_Accesslevel = 0
-                    myDataInterface.SetProgrammingMode(Me, Need_ProgMode_ON)
-                End If
-            ' &H14 equals ID_K5_Paras_CRC (20). The literal and the constant name the same case.
-            Case &H14                                            'ID_K5_Paras_CRC
-                myDataInterface.ServiceK8Request(Me, &H4, &H8006, &H3, &H0)
-            Case ID_K5_PIN
-                SetInfoNumberToList(K5PIN, InfoNumberContents)
-                If TransferReady(K5PIN, True) Then
-                    myDataInterface.ServiceK8Request(Me, &H4, &H8004, &H3, &H0)
-                End If
-            Case ID_K5_HWParas_CRC
-                myDataInterface.ServiceK8Request(Me, &H4, &H8006, &H1, &H0)
-
-            ' &H0C equals ID_K5_Dongle (12).
-            Case &H0C                                            'ID_K5_Dongle
-                StateHWParaRW = eStatePara.Writing
-            Case Else
-                tmp = Result.ToString & " " & ID.ToString
-                For i = 0 To Contents.Length - 1
-                    tmp = tmp & " InfoNr: " & InfoNumberContents(i).InfoNumber.ToString
-                    tmp = tmp & " Content: " & InfoNumberContents(i).Content.ToString
-                Next
-                MessageBox.Show(tmp)
-        End Select
-
     End Sub
     Public Overrides Sub ServiceRequestResponseResult(ByVal Result As Types.e_ErrorType, ByVal TelType As Byte, ByVal Cmd As UInt16, ByVal Para1 As Byte, ByVal Para2 As Byte, ByVal Data1 As Byte, ByVal Data2 As Byte, ByVal Data3 As Byte)
-        Dim CRC16 As UInt16
-
-        If Result <> e_ErrorType.SUCCESS Then Exit Sub
-
-
-        If (TelType = &H84) And (Cmd = &H8004) Then
-            ' Data1 1 means the device is still busy, so the same request is repeated with Para2
-            ' set to 1 until Data1 comes back 0.
-            If Data1 = 1 Then
-                myDataInterface.ServiceK8Request(Me, &H4, &H8004, Para1, &H1)
-            End If
-            If Data1 = 0 Then
-                ' The value written back is the 16-bit complement of Data2:Data3, high byte first.
-                ' For example, Data2 &H12 and Data3 &H34 give &H1234 = 4660, and 65535 - 4660 =
-                ' 60875 (&HEDCB).
-                CRC16 = 65535 - (Data2 * 256 + Data3)
-                Dim InfoNumberContents(0) As clsInfoNumberContent
-                InfoNumberContents(0) = New clsInfoNumberContent
-                InfoNumberContents(0).Content = CRC16
-                InfoNumberContents(0).Result = e_ErrorType.NORESULT
-                ' Para1 echoes the value sent with the request, so 3 belongs to the parameter list
-                ' and 1 to the hardware parameter list.
-                Select Case Para1
-                    Case 3
-                        InfoNumberContents(0).InfoNumber = &HC51
-                        myDataInterface.WriteInfoNumbers_ID(Me, ID_K5_Paras_CRC, InfoNumberContents)
-                    Case 1
-                        InfoNumberContents(0).InfoNumber = &HC67
-                        myDataInterface.WriteInfoNumbers_ID(Me, ID_K5_HWParas_CRC, InfoNumberContents)
-                    Case Else
-                        MessageBox.Show("Invalid interval request!")
-                End Select
-            End If
+        ' While the device is busy with the user statistics reset, the form waits in Write_OK
+        ' before polling goes on.
+        If (Result = e_ErrorType.SUCCESS) And (TelType = &H80) And (Cmd = &HB52) And (Data1 = 1) Then
+            StateUserStatRW = eStatePara.Write_OK
         End If
-        If (TelType = &H84) And (Cmd = &H8006) Then
-            ' &H82 restarts the request with Para2 0, 1 polls again, and 0 ends the write by
-            ' leaving programming mode at access level 0.
-            If Data1 = &H82 Then
-                myDataInterface.ServiceK8Request(Me, &H4, &H8006, Para1, &H0)
-            End If
-            If Data1 = 1 Then
-                myDataInterface.ServiceK8Request(Me, &H4, &H8006, Para1, &H1)
-            End If
-            If Data1 = 0 Then
-                Need_ProgMode_ON = False
-                Need_Accesslevel = 0
-                myDataInterface.SetProgrammingMode(Me, Need_ProgMode_ON)
-            End If
-        End If
-        If (TelType = &H80) And (Cmd = &HB52) Then
-            ' While the device is busy the form waits in Write_OK before polling goes on.
-            If Data1 = 1 Then
-                StateUserStatRW = eStatePara.Write_OK
-                myDataInterface.ServiceK8Request(Me, &H0, &HB52, Para1, &H1)     'State reset user statistic
-            End If
-            ' A finished reset drops the raised access level again through RequestMode with level
-            ' 0.
-            If Data1 = 0 Then
-                StateUserStatRW = eStatePara.WritingReady
-                MessageStateUserStaRW = "Reset Statistics successfull"
-                myDataInterface.RequestMode(Me, &H0, &H0, 0)
-            End If
-        End If
-        If (TelType = &H80) And (Cmd = &HB65) Then
-            If Data1 = 1 Then
-                myDataInterface.ServiceK8Request(Me, &H0, &HB65, Para1, &H1) 'State reset externer Speicher (History)
-            End If
-            ' History records are cleared locally too, so the old content is not shown after the
-            ' device has erased it.
-            If Data1 = 0 Then
-                StateHistRW = eStatePara.WritingReady
-                MessageStateHistRW = "Reset History successfull"
-                myDataInterface.RequestMode(Me, &H0, &H0, 0)
-            End If
-        End If
+        MyBase.ServiceRequestResponseResult(Result, TelType, Cmd, Para1, Para2, Data1, Data2, Data3)
     End Sub
 End Class

@@ -211,63 +211,6 @@ Public Class clsDeviceFCU500
     End Function
 
     ''' <summary>
-    ''' Returns "??" until every slot has been read. A 0 byte is appended and ends the name. Bytes
-    ''' up to 20 or above 127 appear as their decimal number between spaces.
-    ''' </summary>
-    Public Overrides Function GetKdName() As String
-        Dim Char1, Char2 As Byte
-        Dim Bereit As Boolean
-        Dim tmpstr As String
-
-        KdName = ""
-        Try
-            Bereit = True
-            For i = 0 To K5KundenName.ViewItemInfonumber.Length - 1
-                If K5KundenName.ViewItemInfonumber(i).DataValid = False Then
-                    Bereit = False
-                    Exit For
-                End If
-            Next
-
-            If Bereit Then
-                For i = 0 To K5KundenName.ViewItemInfonumber.Length - 1
-                    If K5KundenName.ViewItemInfonumber(i).DataValid Then
-                        Char1 = K5KundenName.ViewItemInfonumber(i).Userdata \ 256
-                        If (Char1 <= 20) Or (Char1 > 127) Then
-                            If (Char1 = 0) Then
-                                KdName = KdName & ChrW(Char1)
-                                Exit For
-                            End If
-                            tmpstr = " " & Char1.ToString & " "
-                        Else
-                            tmpstr = ChrW(Char1)
-                        End If
-                        Char2 = K5KundenName.ViewItemInfonumber(i).Userdata Mod 256
-                        If (Char2 <= 20) Or (Char2 > 127) Then
-                            If Char2 = 0 Then
-                                KdName = KdName & ChrW(Char2)
-                                Exit For
-                            End If
-                            tmpstr = tmpstr & " " & Char2.ToString & " "
-                        Else
-                            tmpstr = tmpstr & ChrW(Char2)
-                        End If
-                        KdName = KdName & tmpstr
-
-
-                    Else
-
-                    End If
-                Next
-            Else
-                KdName = "??"
-            End If
-        Catch
-            MessageBox.Show("Fehler in GetKdName")
-        End Try
-        Return KdName
-    End Function
-    ''' <summary>
     ''' Decodes the live status frame. DataValid stays False until the whole frame has been decoded,
     ''' so a rejected or short frame never shows as current. Layout of the 23 bytes: 0 command echo,
     ''' 1-4 inputs, 5-6 outputs, 7-8 FCode, 9-10 WCode, 11 StepHB, 12 ModusHB, 13-14 display, 15-16
