@@ -107,7 +107,7 @@ Public Class clsDeviceBCU560
         Public uStep As Byte
         Public valid As Boolean
 
-        Public Sub clear()
+        Public Overridable Sub clear()
             Input = 0
             uError = 0
             Diag = 0
@@ -348,7 +348,7 @@ Public Class clsDeviceBCU560
         ''' Sets a slot by position with a value from file. DataValid is False when the value is
         ''' 32768, and Busdata is set only when the slot is created.
         ''' </summary>
-        Public Sub InitViewItem1(ndx As Integer, ByVal aInfoNr As UInt16, ByVal busdata As UInt16)
+        Public Overridable Sub InitViewItem1(ndx As Integer, ByVal aInfoNr As UInt16, ByVal busdata As UInt16)
             If (ndx <= ViewItemInfonumber.Length - 1) Then
                 If IsNothing(ViewItemInfonumber(ndx)) Then
                     ViewItemInfonumber(ndx) = New clsViewItemInfonumber
@@ -844,7 +844,7 @@ Public Class clsDeviceBCU560
     ''' <summary>
     ''' Saves the device value when one has been read, and otherwise the value loaded from file.
     ''' </summary>
-    Private Function GetContent(ByVal myList As clsListInfonumbers, ByVal ndx As Integer) As String
+    Protected Function GetContent(ByVal myList As clsListInfonumbers, ByVal ndx As Integer) As String
         Dim Content As String
         Content = ""
         Content = myList.ViewItemInfonumber(ndx).InfoNumber.ToString & ";"
@@ -960,7 +960,7 @@ Public Class clsDeviceBCU560
     ''' Replaces aList with a new list of anz empty slots. Gain 1, Offset 0 and limits 0 to 65535
     ''' make Userdata equal the raw value until InitViewItem sets real scaling.
     ''' </summary>
-    Public Sub Init_ListInfonumbers(ByRef aList As clsListInfonumbers, ByVal anz As UInt16, ByVal LstTag As Listtag)
+    Public Overridable Sub Init_ListInfonumbers(ByRef aList As clsListInfonumbers, ByVal anz As UInt16, ByVal LstTag As Listtag)
         Dim i As Integer
 
         aList = New clsListInfonumbers
@@ -1439,7 +1439,7 @@ Public Class clsDeviceBCU560
         StateHistRW = eStatePara.Writing
     End Function
 
-    Public Function StartReadPowermodulStat() As Boolean
+    Public Overridable Function StartReadPowermodulStat() As Boolean
         Return StartReadInfoNrList(K5PowerModulStat, 5, "Error in StartReadK5PowerModulStat")
     End Function
 
@@ -1876,7 +1876,7 @@ Public Class clsDeviceBCU560
     ''' <summary>
     ''' Ends every list still in Writing as Abort with this message.
     ''' </summary>
-    Private Sub AbortWriting(message As String)
+    Protected Overridable Sub AbortWriting(message As String)
         If StateKdNameRW = eStatePara.Writing Then StateKdNameRW = eStatePara.Abort : MessageStateKdNameRW = message
         If StateParaRW = eStatePara.Writing Then StateParaRW = eStatePara.Abort : MessageStateParaRW = message
         If StatePINRW = eStatePara.Writing Then StatePINRW = eStatePara.Abort : MessageStatePINRW = message
@@ -2266,7 +2266,7 @@ Public Class clsDeviceBCU560
     ''' value. A missing 3828 gives 32768 and so fails those tests, and with no hardware parameter
     ''' list at all the counter is kept.
     ''' </summary>
-    Private Function DynamicCounter(ByVal Infonummer As UInt16) As Boolean
+    Protected Function DynamicCounter(ByVal Infonummer As UInt16) As Boolean
         DynamicCounter = True
         Select Case Infonummer
             Case 3472, 3473, 3772, 3773

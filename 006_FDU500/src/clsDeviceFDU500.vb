@@ -1,14 +1,15 @@
 ''' <summary>
 ''' The FDU 5xx flame detector as the host holds it: its info-number lists, the K9 streams it reads,
-''' the live process frame and the login and write chain, on the pattern of the BCU device classes.
+''' the live process frame and the login and write chain. It derives from 003's BCU560 device class
+''' and holds only what the FDU has of its own or does differently.
 ''' </summary>
 Public Class clsDeviceFDU500
-    Inherits clsBaseDevice
+    Inherits BCU560.clsDeviceBCU560
 
     ''' <summary>
     ''' The live process frame: 16-bit values high byte first, the flame current signed in 1/1000 µA.
     ''' </summary>
-    Class clsK1Data
+    Shadows Class clsK1Data
         Public DataValid As Boolean
         Public Netzspannung As UInt16
         Public Temperatur As Int16
@@ -20,55 +21,32 @@ Public Class clsDeviceFDU500
         Public Flammenstrom1 As Double
     End Class
 
-    Public K1Data As clsK1Data
+    Public Shadows K1Data As clsK1Data
     ''' <summary>
     ''' One 24-byte history record as streamed under ID 4; byte 19 holds the event code
     ''' (Types.e_Eventhistory), bytes 20 to 23 mains voltage and temperature.
     ''' </summary>
-    Class clsK9_Hist_Stream
-        Public Input, uError, Diag, Std As UInt32
-        Public ECode_L As UInt16
-        Public ECode_s As Byte
+    Shadows Class clsK9_Hist_Stream
+        Inherits BCU560.clsDeviceBCU560.clsK9_Hist_Stream
         Public uEvent As Byte
         Public MainVoltage As UInt16
         Public Temperatur As Int16
-        Public valid As Boolean
 
-        Public Sub clear()
-            Input = 0
-            uError = 0
-            Diag = 0
-            Std = 0
-            ECode_L = 0
-            ECode_s = 0
+        Public Shadows Sub clear()
+            MyBase.clear()
             uEvent = 0
             MainVoltage = 0
             Temperatur = 0
-            valid = False
         End Sub
     End Class
 
-    Public K9_Hist_Stream(9) As clsK9_Hist_Stream
+    Public Shadows K9_Hist_Stream(9) As clsK9_Hist_Stream
     ''' <summary>
     ''' The passphrase as the device holds it, one character per element.
     ''' </summary>
     Public K9_Passphrase() As Char = {}
 
-    Class clsEditVisuItem
-        Public Infonumber As UInt16
-        Public Text As String
-        Public Edit As TextBox
-        Public Label As Label
-        Sub New()
-            Infonumber = 0
-            Edit = New TextBox
-            Label = New Label
-            Text = ""
-        End Sub
-
-    End Class
-
-    Public Enum Listtag
+    Public Shadows Enum Listtag
         HWParas = 1
         Paras
         UserStat
@@ -90,10 +68,8 @@ Public Class clsDeviceFDU500
         UserTimeCnt
         UserOutputCounter
     End Enum
-    Class clsListInfonumbers
-        Public tag As Listtag
-        Public ProjectdataLoaded As Boolean = False
-        Public ViewItemInfonumber() As clsViewItemInfonumber
+    Shadows Class clsListInfonumbers
+        Inherits BCU560.clsDeviceBCU560.clsListInfonumbers
 
         ''' <summary>
         ''' What the form shows an item in; the value is the item's data type (8 or 16 bit unsigned).
@@ -110,7 +86,7 @@ Public Class clsDeviceFDU500
         ''' <summary>
         ''' As the 9-argument form; aWriteAccess is the access level a change of the item needs.
         ''' </summary>
-        Public Sub InitViewItem(ndx As Integer, ByVal aInfoNr As UInt16, ByVal aDataType As Byte,
+        Public Overloads Sub InitViewItem(ndx As Integer, ByVal aInfoNr As UInt16, ByVal aDataType As Byte,
                                 ByVal aGain As Double, ByVal aOffset As Double, ByVal aMinlimit As Double, ByVal aMaxlimit As Double,
                                 ByVal aVisuPara1 As UInt16, ByVal aVisuPara2 As UInt16, ByVal aWriteAccess As UInt16)
             InitViewItem(ndx, aInfoNr, aDataType, aGain, aOffset, aMinlimit, aMaxlimit, aVisuPara1, aVisuPara2)
@@ -127,59 +103,11 @@ Public Class clsDeviceFDU500
         Public Function getControlType(ByVal ndx As Integer) As UInt16
             Return ViewItemInfonumber(ndx).controlType
         End Function
-
-        ''' <summary>
-        ''' 32768 marks "no value" throughout these lists. An unknown infonumber also gives 32768,
-        ''' so a real value of 32768 cannot be told apart.
-        ''' </summary>
-        Public Function GetValue(ByVal aInfoNr As UInt16) As Double
-            Dim i As Integer
-            Dim tmp As Double = 32768
-            For i = 0 To ViewItemInfonumber.Length - 1
-                If ViewItemInfonumber(i).InfoNumber = aInfoNr Then
-                    tmp = ViewItemInfonumber(i).Userdata
-                    Exit For
-                End If
-            Next
-            Return tmp
-        End Function
-        Public Function GetIndex(ByVal aInfoNr As UInt16) As Integer
-            Dim i As Integer
-            Dim index As Integer = -1
-            For i = 0 To ViewItemInfonumber.Length - 1
-                If ViewItemInfonumber(i).InfoNumber = aInfoNr Then
-                    index = i
-                    Exit For
-                End If
-            Next
-            Return index
-        End Function
-
-        ''' <summary>
-        ''' Inverse of Userdata = raw * Gain + Offset. With Gain 0.1 and Offset -10, a value of 15
-        ''' gives 250. Results outside 0 to 65535 throw, and Writedata then stays unchanged.
-        ''' </summary>
-        Public Sub ConvertToWritedata(ByVal aInfoNr As UInt16, ByVal value As Double)
-            Dim i As Integer
-            Dim tmp As UInt16
-            For i = 0 To ViewItemInfonumber.Length - 1
-                If ViewItemInfonumber(i).InfoNumber = aInfoNr Then
-                    Try
-                        tmp = (value - ViewItemInfonumber(i).Offset) / ViewItemInfonumber(i).Gain
-                        ViewItemInfonumber(i).Writedata = tmp
-                    Catch EX As Exception
-                        MessageBox.Show("Error ConvertToWritedata: " & aInfoNr.ToString)
-                    End Try
-
-                    Exit For
-                End If
-            Next
-        End Sub
         ''' <summary>
         ''' Checks the value against the limits of the item at position ndx; the value is what the
         ''' control holds (a combo box's index).
         ''' </summary>
-        Public Function ValidateUserData(ByVal ndx As Integer, ByVal value As Double) As Boolean
+        Public Shadows Function ValidateUserData(ByVal ndx As Integer, ByVal value As Double) As Boolean
             With ViewItemInfonumber(ndx)
                 If (value < .Minlimit) Or (value > .Maxlimit) Then
                     MessageBox.Show("Value out of limits! [" &
@@ -192,281 +120,62 @@ Public Class clsDeviceFDU500
             End With
             Return True
         End Function
-        ''' <summary>
-        ''' Type 0 keeps only the low byte, so &amp;H1234 gives 52. Types 2 and unknown types are
-        ''' taken as unsigned 16-bit.
-        ''' </summary>
-        Public Function ConvertDataType(ByVal aContent As UInt16, ByVal aDataType As Byte) As Integer
-            Dim ValueInt As Integer
-            Select Case aDataType
-                Case 0 '---- 8 bit unsigned
-                    aContent = aContent And &HFF
-                    ValueInt = CType(aContent, Byte)
-                Case 1  '-----8 bit signed
-                    ValueInt = CType(aContent, SByte)
-                Case 2  '-----16 bit unsigned
-                    ValueInt = aContent
-                Case 3  '----16 bit signed
-                    ValueInt = CType(aContent, Int16)
-                Case Else
-                    ValueInt = aContent
-            End Select
-            Return ValueInt
-        End Function
-
-        Public Sub InitViewItem(ndx As Integer, ByVal aInfoNr As UInt16, ByVal aDataType As Byte, _
-                                ByVal aGain As Double, ByVal aOffset As Double, ByVal aMinlimit As Double, ByVal aMaxlimit As Double, _
-                                ByVal aVisuPara1 As UInt16, ByVal aVisuPara2 As UInt16)
-            Dim i As Integer
-            Dim ValueInt As Integer
-            Dim infonumberfound As Boolean = False
-
-            ' An existing infonumber is updated in place. Otherwise the first slot with InfoNumber
-            ' 0 is used, and if none is free nothing is added.
-            For i = 0 To ViewItemInfonumber.Length - 1
-                If IsNothing(ViewItemInfonumber(i)) _
-                Then ViewItemInfonumber(i) = New clsViewItemInfonumber
-                If (ViewItemInfonumber(i).InfoNumber = aInfoNr) Then
-                    infonumberfound = True
-                    ViewItemInfonumber(i).DataType = aDataType
-                    ViewItemInfonumber(i).Gain = aGain
-                    ViewItemInfonumber(i).Offset = aOffset
-                    ViewItemInfonumber(i).Minlimit = aMinlimit
-                    ViewItemInfonumber(i).Maxlimit = aMaxlimit
-                    ViewItemInfonumber(i).VisuPara1 = aVisuPara1
-                    ViewItemInfonumber(i).VisuPara2 = aVisuPara2
-
-                    If (ViewItemInfonumber(i).DataValid) Then
-                        ValueInt = ConvertDataType(ViewItemInfonumber(i).Busdata, aDataType)
-                        ViewItemInfonumber(i).Userdata = ValueInt * aGain + aOffset
-                    End If
-                    Exit For
-                End If
-            Next
-            If Not infonumberfound Then
-                For i = 0 To ViewItemInfonumber.Length - 1
-                    If (ViewItemInfonumber(i).InfoNumber = 0) Then
-                        ViewItemInfonumber(i).InfoNumber = aInfoNr
-                        ViewItemInfonumber(i).DataType = aDataType
-                        ViewItemInfonumber(i).Gain = aGain
-                        ViewItemInfonumber(i).Offset = aOffset
-                        ViewItemInfonumber(i).Minlimit = aMinlimit
-                        ViewItemInfonumber(i).Maxlimit = aMaxlimit
-                        ViewItemInfonumber(i).VisuPara1 = aVisuPara1
-                        ViewItemInfonumber(i).VisuPara2 = aVisuPara2
-                        ViewItemInfonumber(i).Userdata = 32768
-                        ViewItemInfonumber(i).DataValid = False
-                        ViewItemInfonumber(i).Writedata = 32768
-                        ViewItemInfonumber(i).Busdata = 32768
-                        Exit For
-                    End If
-                Next
-            End If
-        End Sub
-        ''' <summary>
-        ''' Unlike InitViewItem, this grows the array by one. Every slot must already hold an
-        ''' object, and ClearViewItems leaves an empty array that this can grow from.
-        ''' </summary>
-        Public Sub AddViewItem(ByVal aInfoNr As UInt16, ByVal aDataType As Byte, _
-                               ByVal aGain As Double, ByVal aOffset As Double, ByVal aMinlimit As Double, ByVal aMaxlimit As Double, _
-                               ByVal aVisuPara1 As UInt16, ByVal aVisuPara2 As UInt16)
-            Dim i As Integer
-            Dim ValueInt As Integer
-            Dim infonumberfound As Boolean = False
-
-            For i = 0 To ViewItemInfonumber.Length - 1
-                If (ViewItemInfonumber(i).InfoNumber = aInfoNr) Then
-                    infonumberfound = True
-                    ViewItemInfonumber(i).DataType = aDataType
-                    ViewItemInfonumber(i).Gain = aGain
-                    ViewItemInfonumber(i).Offset = aOffset
-                    ViewItemInfonumber(i).Minlimit = aMinlimit
-                    ViewItemInfonumber(i).Maxlimit = aMaxlimit
-                    ViewItemInfonumber(i).VisuPara1 = aVisuPara1
-                    ViewItemInfonumber(i).VisuPara2 = aVisuPara2
-
-                    If (ViewItemInfonumber(i).DataValid) Then
-                        ValueInt = ConvertDataType(ViewItemInfonumber(i).Busdata, aDataType)
-                        ViewItemInfonumber(i).Userdata = ValueInt * aGain + aOffset
-                    End If
-                    Exit For
-                End If
-            Next
-            If Not infonumberfound Then
-                i = ViewItemInfonumber.Length
-                ReDim Preserve ViewItemInfonumber(i)
-                ViewItemInfonumber(i) = New clsViewItemInfonumber
-                ViewItemInfonumber(i).InfoNumber = aInfoNr
-                ViewItemInfonumber(i).DataType = aDataType
-                ViewItemInfonumber(i).Gain = aGain
-                ViewItemInfonumber(i).Offset = aOffset
-                ViewItemInfonumber(i).Minlimit = aMinlimit
-                ViewItemInfonumber(i).Maxlimit = aMaxlimit
-                ViewItemInfonumber(i).VisuPara1 = aVisuPara1
-                ViewItemInfonumber(i).VisuPara2 = aVisuPara2
-                ViewItemInfonumber(i).Userdata = 32768
-                ViewItemInfonumber(i).DataValid = False
-                ViewItemInfonumber(i).Writedata = 32768
-                ViewItemInfonumber(i).Busdata = 32768
-            End If
-        End Sub
-
-        Public Sub ClearViewItems()
-            Dim i As Integer
-            If ViewItemInfonumber.Length = 0 Then Exit Sub
-            For i = 0 To ViewItemInfonumber.Length - 1
-                ViewItemInfonumber(i) = Nothing
-            Next
-            ReDim ViewItemInfonumber(-1)
-        End Sub
-
-
-
-        Public Function getanz() As Integer
-            Return ViewItemInfonumber.Length
-        End Function
-
-
     End Class
 
-    ''' <summary>
-    ''' The array always keeps one empty slot at the end. AddItem fills it and then grows the array,
-    ''' which is why the lookups stop at GetAnz() - 2.
-    ''' </summary>
-    Class clsListEditVisuItems
-        Public EditVisuItems(0) As clsEditVisuItem
-
-        Public Function ItemAvail(ByVal iInfoNr As UInt16) As Boolean
-            Dim ndx As UInt16
-            Dim bAvail As Boolean = False
-
-            For ndx = 0 To CType(EditVisuItems.Length - 1, UInt16)
-                If Not IsNothing(EditVisuItems(ndx)) Then
-                    If (EditVisuItems(ndx).Infonumber = iInfoNr) Then
-                        bAvail = True
-                        Exit For
-                    End If
-                End If
-            Next
-            Return bAvail
-        End Function
-        Public Function GetAnz() As UInt16
-            Dim tmp As UInt16
-            tmp = EditVisuItems.Length
-            Return tmp
-        End Function
-        ''' <summary>
-        ''' Counts only items that have both a text and a non-zero infonumber.
-        ''' </summary>
-        Public Function GetVisibleAnz() As UInt16
-            Dim ndx As UInt16
-            Dim anz As UInt16 = 0
-
-            For ndx = 0 To CType(EditVisuItems.Length - 1, UInt16)
-                If Not IsNothing(EditVisuItems(ndx)) Then
-                    If ((EditVisuItems(ndx).Text <> "") _
-                    And (EditVisuItems(ndx).Infonumber <> 0)) Then
-                        anz = anz + 1
-                    End If
-                End If
-            Next
-            Return anz
-        End Function
-        Public Sub AddItem(ByVal iInfoNr As UInt16, ByVal aText As String)
-            Dim ndx As UInt16
-            ndx = GetAnz() - 1
-            EditVisuItems(ndx) = New clsEditVisuItem
-            EditVisuItems(ndx).Infonumber = iInfoNr
-            EditVisuItems(ndx).Text = aText
-            ReDim Preserve EditVisuItems(GetAnz)
-        End Sub
-        Public Sub SetEdit(ByVal iInfoNr As UInt16, ByVal aValue As Double)
-            Dim ndx As Integer
-
-            For ndx = 0 To GetAnz() - 2
-                If (EditVisuItems(ndx).Infonumber = iInfoNr) Then
-                    EditVisuItems(ndx).Edit.Text = aValue
-                    Exit For
-                End If
-            Next
-        End Sub
-        Public Sub FreeItems()
-            Dim i As UInt16
-            For i = 0 To CType(EditVisuItems.Length - 1, UInt16)
-                If Not IsNothing(EditVisuItems(i)) Then
-                    EditVisuItems(i).Edit = Nothing
-                    EditVisuItems(i).Label = Nothing
-                    EditVisuItems(i).Text = Nothing
-                    EditVisuItems(i).Infonumber = 0
-                End If
-            Next
-        End Sub
-        Public Sub VisibleItem(ByVal ndx As Integer, ByVal bVisible As Boolean)
-            If (ndx <= EditVisuItems.Length - 1) Then
-                EditVisuItems(ndx).Edit.Visible = bVisible
-                EditVisuItems(ndx).Label.Visible = bVisible
-            End If
-        End Sub
-
-        Public Sub SetIndexText(ByVal ndx As Integer, Text As String)
-            If (ndx <= EditVisuItems.Length - 1) Then
-                If Not IsNothing(EditVisuItems(ndx)) Then
-                    EditVisuItems(ndx).Label.Text = Text
-                End If
-            End If
-        End Sub
-    End Class
-
-    Public UserStatEdit As clsListEditVisuItems
-    Public UserCounterEdit As clsListEditVisuItems
     Public UserMaxValueEdit As clsListEditVisuItems
     Public UserTimeCntEdit As clsListEditVisuItems
     Public UserOutputCounterEdit As clsListEditVisuItems
-    Public RalravioStatEdit As clsListEditVisuItems
-    Public RalravioCounterEdit As clsListEditVisuItems
     Public MaxValueEdit As clsListEditVisuItems
     Public TimeCntEdit As clsListEditVisuItems
     Public OutputCounterEdit As clsListEditVisuItems
     Public OutputModulCounterEdit As clsListEditVisuItems
-    Public ProcessEdit As clsListEditVisuItems
 
-    Public K5Paras As clsListInfonumbers
+    ''' <summary>
+    ''' These lists stay in the base's fields, so that the base's StartReadParas, StartReadHistory,
+    ''' StartReadKdName, StartWriteKdName and GetKdName work on them; they are seen as the FDU list,
+    ''' whose 10-argument InitViewItem and ValidateUserData by position the form uses.
+    ''' </summary>
+    Public Shadows Property K5Paras As clsListInfonumbers
+        Get
+            Return MyBase.K5Paras
+        End Get
+        Set(value As clsListInfonumbers)
+            MyBase.K5Paras = value
+        End Set
+    End Property
+    Public Shadows Property K5History As clsListInfonumbers
+        Get
+            Return MyBase.K5History
+        End Get
+        Set(value As clsListInfonumbers)
+            MyBase.K5History = value
+        End Set
+    End Property
+    Public Shadows Property K5KundenName As clsListInfonumbers
+        Get
+            Return MyBase.K5KundenName
+        End Get
+        Set(value As clsListInfonumbers)
+            MyBase.K5KundenName = value
+        End Set
+    End Property
     Public K5InterfaceParas As clsListInfonumbers
     Public K5NfsParas As clsListInfonumbers
     Public K5TestBenchParas As clsListInfonumbers
     Public K5FeatureParas As clsListInfonumbers
-    Public K5UserStat As clsListInfonumbers
-    Public K5UserCounter As clsListInfonumbers
     Public K5UserMaxValue As clsListInfonumbers
     Public K5UserTimeCnt As clsListInfonumbers
     Public K5UserOutputCounter As clsListInfonumbers
-    Public K5Stat As clsListInfonumbers
-    Public K5StatCounter As clsListInfonumbers
     Public K5MaxValue As clsListInfonumbers
     Public K5TimeCnt As clsListInfonumbers
     Public K5OutputCounter As clsListInfonumbers
-    Public K5History As clsListInfonumbers
-    Public K5KundenName As clsListInfonumbers
-    Public K5PIN As clsListInfonumbers
-    Public K5HWParas As clsListInfonumbers
-    Public K5Identdata As clsListInfonumbers
+    Public Shadows K5PIN As clsListInfonumbers
+    Public Shadows K5HWParas As clsListInfonumbers
 
-    Public Const ID_K5_Paras As Integer = 1
-    Public Const ID_K5_UserStat As Integer = 2
-    Public Const ID_K5_Stat As Integer = 3
-    Public Const ID_K5_History As Integer = 4
-    Public Const ID_K5_KundenName As Integer = 6
-    Public Const ID_K5_PIN As Integer = 7
-    Public Const ID_K5_HWParas As Integer = 8
-    Public Const ID_K5_Identdata As Integer = 9
-    Public Const ID_K5_UserCounter As Integer = 10
-    Public Const ID_K5_StatCounter As Integer = 11
     Public Const ID_K5_InterfaceParas As Integer = 13
     Public Const ID_K5_NfsParas As Integer = 14
     Public Const ID_K5_TestBenchParas As Integer = 15
     Public Const ID_K5_FeatureParas As Integer = 16
-    Public Const ID_K5_Paras_CRC As Integer = 20
-    Public Const ID_K5_HWParas_CRC As Integer = 21
     Public Const ID_K5_MaxValue As Integer = 22
     Public Const ID_K5_TimeCnt As Integer = 23
     Public Const ID_K5_OutputCounter As Integer = 24
@@ -489,18 +198,10 @@ Public Class clsDeviceFDU500
     Public Const K8_FactoryReset As UInt16 = &HB70
     Public Const K8_FactoryUpgrade As UInt16 = &HB71
 
-    Public ProgMode_ON As Boolean
-    Public Device_AccessLevel As Byte
-    Public Need_ProgMode_ON As Boolean
-    Public Need_Accesslevel As Byte
-
-    Public DevicePin As UInt16 = 1234
-    Public bWrongPin As Boolean = False
     Public isWrongPinShowed As Boolean = False
     Public isProcessStarted As Boolean = False
     Public wrtParaActive As Boolean = False
     Public costumizeVariant As Integer
-    Dim AnzSetPin As UInt16 = 0
 
     ''' <summary>
     ''' Length of each K9 stream as ReadK9_0 reported it; a stream has ended when its last chunk
@@ -509,21 +210,7 @@ Public Class clsDeviceFDU500
     Dim StreamLen As New Dictionary(Of UInt16, UInt16)
     Dim StreamReady As New Dictionary(Of UInt16, Boolean)
 
-    Public Stat_stream As Boolean
-    Public CustomStat_stream As Boolean
-
-    Enum eStatePara
-        None = 0
-        Reading
-        Writing
-        Reset
-        Abort
-        ReadingReady
-        WritingReady
-        EthernetRequest
-        Ethernet_OK
-    End Enum
-    Enum eStateStat
+    Shadows Enum eStateStat
         None = 0
         StreamingCounter
         StreamingCounterReady
@@ -535,8 +222,6 @@ Public Class clsDeviceFDU500
         ReadingErrorsReady
         WritingReady
     End Enum
-    Public StateParaRW As eStatePara = eStatePara.None
-    Public MessageStateParaRW As String = ""
     Public StateParaInterfaceRW As eStatePara = eStatePara.None
     Public MessageStateParaInterfaceRW As String = ""
     Public StateParaNfsRW As eStatePara = eStatePara.None
@@ -545,15 +230,6 @@ Public Class clsDeviceFDU500
     Public MessageStateParaTestbenchRW As String = ""
     Public StateParaFeatureRW As eStatePara = eStatePara.None
     Public MessageStateParaFeatureRW As String = ""
-
-    Public StateHWParaRW As eStatePara = eStatePara.None
-    Public MessageStateHWParaRW As String = ""
-
-    Public StatePINRW As eStatePara = eStatePara.None
-    Public MessageStatePINRW As String = ""
-
-    Public StateKdNameRW As eStatePara = eStatePara.None
-    Public MessageStateKdNameRW As String = ""
 
     Public StatePassphraseRW As eStatePara = eStatePara.None
     Public MessageStatePassphraseRW As String = ""
@@ -565,18 +241,6 @@ Public Class clsDeviceFDU500
     ''' </summary>
     Public StateFirmwareRW As eStateStat = eStateStat.None
 
-    Public StateUserStatRW As eStatePara = eStatePara.None
-    Public MessageStateUserStaRW As String = ""
-    Public StateStatCompleteUserStat As eStateStat = eStateStat.None
-
-    Public StateStatRW As eStatePara = eStatePara.None
-    Public MessageStateStatRW As String = ""
-    Public StateStatCompleteRalravioStat As eStateStat = eStateStat.None
-
-    Public StateHistRW As eStatePara = eStatePara.None
-    Public MessageStateHistRW As String = ""
-
-    Public KdName As String
     Dim Passphrase As String = ""
 
     ''' <summary>
@@ -641,7 +305,7 @@ Public Class clsDeviceFDU500
     ''' The HW configuration text from the loaded hardware parameters, as ShowHWParas builds it
     ''' from the read ones: "FDU" and 3167, the firmware, the mains letter of 3826, "Kx".
     ''' </summary>
-    Public Function BuildHWConfigStr() As String
+    Public Overrides Function BuildHWConfigStr() As String
         Dim retstr As String = ""
         For i = 0 To K5HWParas.ViewItemInfonumber.Length - 1
             With K5HWParas.ViewItemInfonumber(i)
@@ -661,7 +325,7 @@ Public Class clsDeviceFDU500
     ''' Saves the value the dialog set for writing, else the device value when one has been read,
     ''' else the value loaded from file.
     ''' </summary>
-    Private Function GetContent(ByVal myList As clsListInfonumbers, ByVal ndx As Integer) As String
+    Private Shadows Function GetContent(ByVal myList As clsListInfonumbers, ByVal ndx As Integer) As String
         With myList.ViewItemInfonumber(ndx)
             If .Writedata <> CType(32768, UInt16) Then Return .InfoNumber.ToString & ";" & .Writedata.ToString
             If .Busdata <> CType(32768, UInt16) Then Return .InfoNumber.ToString & ";" & .Busdata.ToString
@@ -690,26 +354,6 @@ Public Class clsDeviceFDU500
         Return 1
     End Function
 
-    ''' <summary>
-    ''' Items never read from the device (Busdata 32768) are skipped. Any other item must equal the
-    ''' file value, and the first difference stops the check.
-    ''' </summary>
-    Private Sub CompareMyContent(ByVal myList As clsListInfonumbers, ByRef Ok As Boolean)
-        Dim i As Integer
-
-        If Not IsNothing(myList) Then
-            For i = 0 To myList.getanz - 1
-                If myList.ViewItemInfonumber(i).Busdata = CType(32768, UInt16) Then
-                Else
-                    If myList.ViewItemInfonumber(i).Busdata <> myList.ViewItemInfonumber(i).ProjectData Then
-                        Ok = False
-                        Exit For
-                    End If
-                End If
-            Next
-        End If
-    End Sub
-
     Public Overrides Function CompareContent() As Boolean
         Dim Ok As Boolean = True
         For Each kv In FileLists()
@@ -719,36 +363,21 @@ Public Class clsDeviceFDU500
     End Function
 
     ''' <summary>
-    ''' Replaces aList with a new list of anz empty slots. Gain 1, Offset 0 and limits 0 to 65535
-    ''' make Userdata equal the raw value until InitViewItem sets real scaling.
+    ''' Replaces aList with an FDU list that holds the base's anz empty slots (Gain 1, Offset 0,
+    ''' limits 0 to 65535, so Userdata equals the raw value until InitViewItem sets real scaling).
     ''' </summary>
-    Public Sub Init_ListInfonumbers(ByRef aList As clsListInfonumbers, ByVal anz As UInt16, ByVal LstTag As Listtag)
-        Dim i As Integer
-
+    Public Shadows Sub Init_ListInfonumbers(ByRef aList As clsListInfonumbers, ByVal anz As UInt16, ByVal LstTag As Listtag)
+        Dim slots As BCU560.clsDeviceBCU560.clsListInfonumbers = Nothing
+        MyBase.Init_ListInfonumbers(slots, anz, LstTag)
         aList = New clsListInfonumbers
-        ReDim aList.ViewItemInfonumber(anz - 1)
-        aList.tag = LstTag
-        For i = 0 To anz - 1
-            aList.ViewItemInfonumber(i) = New clsViewItemInfonumber
-            aList.ViewItemInfonumber(i).Busdata = 32768
-            aList.ViewItemInfonumber(i).Userdata = 32768
-            aList.ViewItemInfonumber(i).Offset = 0
-            aList.ViewItemInfonumber(i).Gain = 1
-            aList.ViewItemInfonumber(i).DataValid = False
-            aList.ViewItemInfonumber(i).DataType = 0
-            aList.ViewItemInfonumber(i).InfoNumber = 0
-            aList.ViewItemInfonumber(i).Writedata = 32768
-            aList.ViewItemInfonumber(i).Minlimit = 0
-            aList.ViewItemInfonumber(i).Maxlimit = 65535
-            aList.ViewItemInfonumber(i).VisuPara1 = 4
-            aList.ViewItemInfonumber(i).VisuPara2 = 0
-        Next
+        aList.ViewItemInfonumber = slots.ViewItemInfonumber
+        aList.tag = slots.tag
     End Sub
 
     ''' <summary>
     ''' True only when all 10 history records have arrived since the last clear.
     ''' </summary>
-    Public Function GetK9_Hist_Stream_Status() As Boolean
+    Public Overrides Function GetK9_Hist_Stream_Status() As Boolean
         Dim i As UInt16
         Dim bReady As Boolean = True
 
@@ -763,17 +392,6 @@ Public Class clsDeviceFDU500
 
     Sub New()
         Dim i As Byte
-        '-----------------K5-----------------------------
-        ' Fixed ident layout: 4009, 4011, 4012 in slots 0 to 2, 537 to 541 in slots 3 to 7, and
-        ' 3167 in slot 8, as read by CheckIdentdata.
-        Init_ListInfonumbers(K5Identdata, 9, Listtag.Idendata)
-        K5Identdata.InitViewItem(0, 4009, 2, 1, 0, 0, 65535, 4, 0)
-        K5Identdata.InitViewItem(1, 4011, 2, 1, 0, 0, 65535, 4, 0)
-        K5Identdata.InitViewItem(2, 4012, 2, 1, 0, 0, 65535, 4, 0)
-        For i = 0 To 4
-            K5Identdata.InitViewItem(i + 3, 537 + i, 2, 1, 0, 0, 65535, 4, 0)  'identdate (text SW)
-        Next
-        K5Identdata.InitViewItem(8, 3167, 2, 1, 0, 0, 65535, 4, 0)
 
         For i = 0 To K9_Hist_Stream.Length - 1
             If IsNothing(K9_Hist_Stream(i)) Then K9_Hist_Stream(i) = New clsK9_Hist_Stream
@@ -810,208 +428,7 @@ Public Class clsDeviceFDU500
     End Sub
 
     ''' <summary>
-    ''' All items are marked not valid before the request, so TransferReady waits for fresh answers.
-    ''' An empty Errorstr suppresses the message box.
-    ''' </summary>
-    Private Function StartReadInfoNrList(ByRef aList As clsListInfonumbers, ByRef aID As Integer, ByRef Errorstr As String) As Boolean
-        Dim i As Integer
-        Dim InfoNumberContents() As clsInfoNumberContent
-
-        Try
-            ReDim InfoNumberContents(aList.ViewItemInfonumber.Length - 1)
-            For i = 0 To InfoNumberContents.Length - 1
-                InfoNumberContents(i) = New clsInfoNumberContent
-                InfoNumberContents(i).Content = 32768
-                InfoNumberContents(i).Result = e_ErrorType.NORESULT
-                InfoNumberContents(i).InfoNumber = aList.ViewItemInfonumber(i).InfoNumber
-                aList.ViewItemInfonumber(i).DataValid = False
-            Next
-
-            myDataInterface.ReadInfoNumbers_ID(Me, aID, InfoNumberContents)
-        Catch Ex As Exception
-            If Errorstr <> "" Then MessageBox.Show(Errorstr)
-            Return False
-        End Try
-
-        Return True
-    End Function
-
-    ''' <summary>
-    ''' Checks that the connected device is the one whose data was read before. Serial number, the
-    ''' tmpYear/tmpKW pair, HWVariante and FWString must all match Identification.
-    ''' </summary>
-    Public Function CheckIdentdata() As Boolean
-        Dim tmpSerialNr As UInt32
-        Dim tmpYear As Byte
-        Dim tmpKW As Byte
-        Dim valid As Boolean
-        Dim tmpSWIdent, tmpHWVariant As String
-        Dim ndx As Integer
-
-        ' 4012 is the high word and 4011 the low word of the serial number. For example, 1 and 2
-        ' give 65538. A result of 0 is treated as 1.
-        tmpSerialNr = CType(K5Identdata.GetValue(4012), UInt32) * CType(2 ^ 16, UInt32) Or _
-                      CType(K5Identdata.GetValue(4011), UInt32)
-        If (tmpSerialNr = 0) Then tmpSerialNr = 1
-
-        ' 32768 is the "not read" value. The fallbacks year 12 and week 1 are
-        ' then used, and the same fallbacks apply when a byte is out of range.
-        If (K5Identdata.GetValue(4009) = CType(32768, UInt16)) Then
-            tmpYear = 12
-            tmpKW = 1
-        Else
-            ' High byte to tmpYear, low byte to tmpKW. For example, &H1705 = 5893 gives tmpKW 5
-            ' and tmpYear 23.
-            tmpKW = K5Identdata.GetValue(4009) Mod 256
-            tmpYear = K5Identdata.GetValue(4009) \ 256
-            If (tmpYear <= 0) Or (tmpYear > 99) Then
-                tmpYear = 12
-            End If
-            If (tmpKW < 1) Or (tmpKW > 52) Then tmpKW = 1
-        End If
-
-        valid = (Identification.SerialNr = tmpSerialNr) And _
-                (Identification.Jahr = tmpYear) And _
-                (Identification.KW = tmpKW)
-        tmpSWIdent = ""
-        ' Infonumbers 537 to 541 each hold two characters, high byte first, giving a 10-character
-        ' string.
-        For ndx = 537 To 541
-            tmpSWIdent = tmpSWIdent & ChrW(K5Identdata.GetValue(ndx) \ 256) & ChrW(K5Identdata.GetValue(ndx) Mod 256)
-        Next
-        ' tmpSerialNr is reused here for the value of 3167. Values above 100 keep only their last
-        ' two digits, so 560 gives "6" and "0" after the character from 540.
-        tmpSerialNr = K5Identdata.GetValue(3167)
-        If tmpSerialNr > 100 Then tmpSerialNr = tmpSerialNr Mod 100
-
-        tmpHWVariant = ChrW(K5Identdata.GetValue(540) \ 256)
-        tmpHWVariant = tmpHWVariant & tmpSerialNr \ 10 & tmpSerialNr Mod 10
-
-        valid = valid And (Identification.HWVariante = tmpHWVariant) And _
-                (Identification.FWString = tmpSWIdent)
-
-        Return valid
-    End Function
-
-    Public Function StartReadKdName() As Boolean
-        Dim retVal As Boolean = StartReadInfoNrList(K5KundenName, ID_K5_KundenName, "")
-        If retVal Then
-            StateKdNameRW = eStatePara.Reading
-        Else
-            StateKdNameRW = eStatePara.Abort
-            MessageStateKdNameRW = "Error in StartReadKdName"
-        End If
-        Return retVal
-    End Function
-
-    ''' <summary>
-    ''' The name is padded with spaces to two characters per slot, and characters beyond that are
-    ''' ignored. Each slot holds two characters, first in the high byte: "AB" gives 65 * 256 + 66 =
-    ''' 16706. A character code of 256 or more overflows the UInt16 word.
-    ''' </summary>
-    Public Function StartWriteKdName(ByRef aName As String) As Boolean
-        Dim i As Integer
-        Dim Name As String
-        Dim cont As UInt16
-
-        Name = aName
-        If Name.Length < (2 * K5KundenName.ViewItemInfonumber.Length) Then
-            For i = Name.Length To (2 * K5KundenName.ViewItemInfonumber.Length - 1)
-                Name = Name & " "
-            Next
-        End If
-        For i = 0 To K5KundenName.ViewItemInfonumber.Length - 1
-            cont = AscW(Name(2 * i))
-            cont = 256 * cont
-            cont = cont + AscW(Name(2 * i + 1))
-            K5KundenName.ViewItemInfonumber(i).Writedata = cont
-        Next
-        Need_ProgMode_ON = True
-        Need_Accesslevel = 10
-        If StartReadInfoNrList(K5Identdata, ID_K5_Identdata, "") Then
-            StateKdNameRW = eStatePara.Writing
-        Else
-            StateKdNameRW = eStatePara.Abort
-            MessageStateKdNameRW = "Error reading Ident-data"
-        End If
-
-    End Function
-
-    ''' <summary>
-    ''' Returns "??" until every slot has been read. A 0 byte is appended and ends the name. Bytes
-    ''' up to 20 or above 127 appear as their decimal number between spaces.
-    ''' </summary>
-    Public Function GetKdName() As String
-        Dim Char1, Char2 As Byte
-        Dim Bereit As Boolean
-        Dim tmpstr As String
-
-        KdName = ""
-        Try
-            Bereit = True
-            For i = 0 To K5KundenName.ViewItemInfonumber.Length - 1
-                If K5KundenName.ViewItemInfonumber(i).DataValid = False Then
-                    Bereit = False
-                    Exit For
-                End If
-            Next
-
-            If Bereit Then
-                For i = 0 To K5KundenName.ViewItemInfonumber.Length - 1
-                    If K5KundenName.ViewItemInfonumber(i).DataValid Then
-                        Char1 = K5KundenName.ViewItemInfonumber(i).Userdata \ 256
-                        If (Char1 <= 20) Or (Char1 > 127) Then
-                            If (Char1 = 0) Then
-                                KdName = KdName & ChrW(Char1)
-                                Exit For
-                            End If
-                            tmpstr = " " & Char1.ToString & " "
-                        Else
-                            tmpstr = ChrW(Char1)
-                        End If
-                        Char2 = K5KundenName.ViewItemInfonumber(i).Userdata Mod 256
-                        If (Char2 <= 20) Or (Char2 > 127) Then
-                            If Char2 = 0 Then
-                                KdName = KdName & tmpstr & ChrW(Char2)
-                                Exit For
-                            End If
-                            tmpstr = tmpstr & " " & Char2.ToString & " "
-                        Else
-                            tmpstr = tmpstr & ChrW(Char2)
-                        End If
-                        KdName = KdName & tmpstr
-
-
-                    Else
-
-                    End If
-                Next
-            Else
-                KdName = "??"
-            End If
-        Catch
-            MessageBox.Show("Fehler in GetKdName")
-        End Try
-        Return KdName
-    End Function
-    Public Function StartReadParas() As Boolean
-        Dim retVal As Boolean = StartReadInfoNrList(K5Paras, ID_K5_Paras, "")
-        If retVal Then
-            StateParaRW = eStatePara.Reading
-        Else
-            StateParaRW = eStatePara.Abort
-            MessageStateParaRW = "Error in StartReadParas"
-        End If
-        Return retVal
-    End Function
-
-    ''' <summary>
-    ''' Every write starts the same way: the ident data is read back first. The
-    ''' ReadInfoNumbers_ID_Result handler compares it with Identification and, on a match, sends a
-    ''' data exchange request. The next DataExchangeResult checks COM access and calls GetMode.
-    ''' GetModeResult then raises the access level and switches programming mode, and
-    ''' SetProgrammingModeResult finally sends the changed values. Need_ProgMode_ON and
-    ''' Need_Accesslevel must be set before this chain starts, because every later step reads them.
+    ''' Reads one list under aID: aState goes to Reading, or to Abort with aMessage.
     ''' </summary>
     Private Function StartRead(ByRef aList As clsListInfonumbers, ByVal aID As Integer, ByRef aState As eStatePara, ByRef aMessage As String) As Boolean
         Dim retVal As Boolean = StartReadInfoNrList(aList, aID, "")
@@ -1038,7 +455,7 @@ Public Class clsDeviceFDU500
     Public Function StartReadPinValues() As Boolean
         Return StartRead(K5PIN, ID_K5_PIN, StatePINRW, MessageStatePINRW)
     End Function
-    Public Function StartReadHWParas() As Boolean
+    Public Overrides Function StartReadHWParas() As Boolean
         Return StartRead(K5HWParas, ID_K5_HWParas, StateHWParaRW, MessageStateHWParaRW)
     End Function
 
@@ -1071,7 +488,7 @@ Public Class clsDeviceFDU500
     ''' Writes every parameter list (application, interface, diagnosis, feature) that has changes;
     ''' their states go to Writing. Returns False when nothing is to be written.
     ''' </summary>
-    Public Function StartWriteParas() As Boolean
+    Public Overrides Function StartWriteParas() As Boolean
         If HasChanges(K5Paras) Then StateParaRW = eStatePara.Writing
         If HasChanges(K5InterfaceParas) Then StateParaInterfaceRW = eStatePara.Writing
         If HasChanges(K5NfsParas) Then StateParaNfsRW = eStatePara.Writing
@@ -1092,7 +509,7 @@ Public Class clsDeviceFDU500
     ''' <summary>
     ''' The PIN is infonumber 3154 of the PIN list.
     ''' </summary>
-    Public Function StartWritePIN(ByRef iPIN As UInt16) As Boolean
+    Public Overrides Function StartWritePIN(ByRef iPIN As UInt16) As Boolean
         Dim ndx As Integer = K5PIN.GetIndex(3154)
         K5PIN.ViewItemInfonumber(ndx).Writedata = iPIN
         StatePINRW = eStatePara.Writing
@@ -1157,7 +574,7 @@ Public Class clsDeviceFDU500
     ''' <summary>
     ''' Ends every write in progress with aMessage.
     ''' </summary>
-    Private Sub AbortWriting(ByVal aMessage As String)
+    Protected Overrides Sub AbortWriting(ByVal aMessage As String)
         If StateParaRW = eStatePara.Writing Then StateParaRW = eStatePara.Abort : MessageStateParaRW = aMessage
         If StateParaInterfaceRW = eStatePara.Writing Then StateParaInterfaceRW = eStatePara.Abort : MessageStateParaInterfaceRW = aMessage
         If StateParaNfsRW = eStatePara.Writing Then StateParaNfsRW = eStatePara.Abort : MessageStateParaNfsRW = aMessage
@@ -1176,7 +593,7 @@ Public Class clsDeviceFDU500
     ''' statistics bits. A list whose stream has not been read yet streams first; its end in
     ''' ReadK9_1_ResponseResult starts the read.
     ''' </summary>
-    Public Function StartReadCompleteUserStat() As Boolean
+    Public Overrides Function StartReadCompleteUserStat() As Boolean
         StateUserStatRW = eStatePara.None
         StateStatCompleteUserStat = eStateStat.StreamingCounter
         Dim bOk As Boolean = ReadOrStream(e_StreamingIds.Kundenstati)
@@ -1184,7 +601,7 @@ Public Class clsDeviceFDU500
         If Not bOk Then StateStatCompleteUserStat = eStateStat.None
         Return bOk
     End Function
-    Public Function StartReadCompleteRalravioStat() As Boolean
+    Public Overrides Function StartReadCompleteRalravioStat() As Boolean
         StateStatRW = eStatePara.None
         StateStatCompleteRalravioStat = eStateStat.StreamingCounter
         Dim bOk As Boolean = ReadOrStream(e_StreamingIds.Kromstati)
@@ -1223,12 +640,12 @@ Public Class clsDeviceFDU500
         Return Ok
     End Function
 
-    Public Function StartReadUserStat() As Boolean
+    Public Overrides Function StartReadUserStat() As Boolean
         K5UserStat.ClearViewItems()
         CustomStat_stream = True
         Return myDataInterface.ReadK9_1(Me, e_StreamingIds.RelevanteFehler, 0, 20, 32) = e_ErrorType.SUCCESS
     End Function
-    Public Function StartReadStat() As Boolean
+    Public Overrides Function StartReadStat() As Boolean
         K5Stat.ClearViewItems()
         Stat_stream = True
         Return myDataInterface.ReadK9_1(Me, e_StreamingIds.RelevanteFehler, 0, 20, 32) = e_ErrorType.SUCCESS
@@ -1238,7 +655,7 @@ Public Class clsDeviceFDU500
     ''' The ready flag is cleared, so GetK9_Counter_Stream_Status reports False until the stream
     ''' has ended again. ReadK9_0 asks the length; its answer starts the chunks.
     ''' </summary>
-    Public Function StartStreamCounter(ByVal StreamID As UInt16) As Boolean
+    Public Overrides Function StartStreamCounter(ByVal StreamID As UInt16) As Boolean
         StreamReady(StreamID) = False
         Try
             Return myDataInterface.ReadK9_0(Me, StreamID) = e_ErrorType.SUCCESS
@@ -1246,7 +663,7 @@ Public Class clsDeviceFDU500
             Return False
         End Try
     End Function
-    Public Function GetK9_Counter_Stream_Status(ByVal StreamID As UInt16) As Boolean
+    Public Overrides Function GetK9_Counter_Stream_Status(ByVal StreamID As UInt16) As Boolean
         Return StreamReady.ContainsKey(StreamID) AndAlso StreamReady(StreamID)
     End Function
 
@@ -1254,7 +671,7 @@ Public Class clsDeviceFDU500
     ''' Resets need the access level but not programming mode. GetMode starts the login, and
     ''' SetProgrammingModeResult then sends the service command.
     ''' </summary>
-    Public Function StartResetUserStat() As Boolean
+    Public Overrides Function StartResetUserStat() As Boolean
         Need_ProgMode_ON = False
         StateUserStatRW = eStatePara.Writing
         Return myDataInterface.GetMode(Me) = e_ErrorType.SUCCESS
@@ -1264,107 +681,20 @@ Public Class clsDeviceFDU500
         StateStatRW = eStatePara.Writing
         Return myDataInterface.GetMode(Me) = e_ErrorType.SUCCESS
     End Function
-    Public Function StartResetHistory() As Boolean
+    Public Overrides Function StartResetHistory() As Boolean
         Need_ProgMode_ON = False
         StateHistRW = eStatePara.Writing
         Return myDataInterface.GetMode(Me) = e_ErrorType.SUCCESS
     End Function
 
-    Public Function StartReadHistory() As Boolean
-        Dim Ok As Boolean
-        Ok = StartReadInfoNrList(K5History, ID_K5_History, "Error in StartReadHistory")
-        If Ok Then
-            Ok = StartStreamHistory()
-            If Ok Then StateHistRW = eStatePara.Reading
-        End If
-        If Not Ok Then
-            StateHistRW = eStatePara.Abort
-            MessageStateHistRW = "Error in StartReadHistory"
-        End If
-        Return Ok
-    End Function
     ''' <summary>
     ''' Records are cleared before the request, so the ready check waits for fresh data.
     ''' </summary>
-    Public Function StartStreamHistory() As Boolean
+    Public Overrides Function StartStreamHistory() As Boolean
         For i = 0 To K9_Hist_Stream.Length - 1
             K9_Hist_Stream(i).clear()
         Next
         Return myDataInterface.ReadK9_1(Me, e_StreamingIds.Fehlerhistorie, 0, 24, 240) = e_ErrorType.SUCCESS
-    End Function
-
-    ''' <summary>
-    ''' Empty lists never count as ready. For a write, every item must be valid again. For a read, a
-    ''' list also counts as ready when its last item is valid, even if earlier ones are not.
-    ''' </summary>
-    Public Function TransferReady(ByRef ListInfonumbers As clsListInfonumbers, ByVal bWrite As Boolean) As Boolean
-        Dim i As Integer
-        Dim bready = True
-
-        If ListInfonumbers.ViewItemInfonumber.Length = 0 Then Return False
-        For i = 0 To ListInfonumbers.ViewItemInfonumber.Length - 1
-            bready = ListInfonumbers.ViewItemInfonumber(i).DataValid
-            If (bready = False) Then
-                Exit For
-            End If
-        Next
-        If (bready = False) And (bWrite = False) Then
-            bready = ListInfonumbers.ViewItemInfonumber(ListInfonumbers.ViewItemInfonumber.Length - 1).DataValid
-        End If
-        Return bready
-    End Function
-
-
-    ''' <summary>
-    ''' Runs the file values through the same decoding as a device read, so Busdata, Userdata and
-    ''' DataValid then reflect the file.
-    ''' </summary>
-    Public Function ConvertLoadedData(ByVal aList As clsListInfonumbers) As Boolean
-        Dim i As Integer = 0
-        Dim InfoNumberContents(aList.getanz - 1) As clsInfoNumberContent
-        For i = 0 To InfoNumberContents.Length - 1
-            InfoNumberContents(i) = New clsInfoNumberContent
-        Next
-        For i = 0 To InfoNumberContents.Length - 1
-            InfoNumberContents(i).InfoNumber = aList.ViewItemInfonumber(i).InfoNumber
-            InfoNumberContents(i).Content = aList.ViewItemInfonumber(i).ProjectData
-        Next
-
-        SetInfoNumberToList(aList, InfoNumberContents)
-        Return True
-    End Function
-    ''' <summary>
-    ''' Answers are matched by infonumber, so their order does not matter. Contents not in the list
-    ''' are ignored, and each match recomputes Userdata and sets DataValid.
-    ''' </summary>
-    Private Function SetInfoNumberToList(ByVal aList As clsListInfonumbers, ByVal InfoNumberContents() As clsInfoNumberContent) As Boolean
-        Dim i As Integer
-        Dim j As Integer
-        Dim ValueInt As Integer
-        If IsNothing(aList) Then Return False
-        If IsNothing(InfoNumberContents) Then Return False
-
-        Try
-
-            For i = 0 To aList.ViewItemInfonumber.Length - 1
-                For j = 0 To InfoNumberContents.Length - 1
-                    If (aList.ViewItemInfonumber(i).InfoNumber = InfoNumberContents(j).InfoNumber) Then
-
-                        aList.ViewItemInfonumber(i).Busdata = InfoNumberContents(j).Content
-
-                        With aList.ViewItemInfonumber(i)
-                            ValueInt = aList.ConvertDataType(.Busdata, .DataType)
-                            .Userdata = ValueInt * .Gain + .Offset
-                            .DataValid = True
-                        End With
-                        Exit For
-                    End If
-                Next
-            Next
-        Catch Except As Exception
-            MessageBox.Show("SetInfoNumberToList: " & InfoNumberContents(j).InfoNumber.ToString)
-        End Try
-        Return True
     End Function
 
     ''' <summary>
@@ -1418,51 +748,6 @@ Public Class clsDeviceFDU500
         K1Data.DataValid = True
         LogData.K1Data(0) = 1
     End Sub
-    ''' This pass runs twice over the list: once to count and once to fill, so the array has exactly
-    ''' one entry per item to send. An item is sent when Writedata differs from Busdata or when
-    ''' LoadProjectContent is set.
-    ''' </summary>
-    Private Sub prepareData(ByRef myINfoNr As clsListInfonumbers, ByRef numbers() As clsInfoNumberContent)
-        Dim j, i As Integer
-
-
-        j = 0
-        For i = 0 To myINfoNr.ViewItemInfonumber.Length - 1
-            If (myINfoNr.ViewItemInfonumber(i).Busdata <> myINfoNr.ViewItemInfonumber(i).Writedata) Or _
-                myINfoNr.ViewItemInfonumber(i).LoadProjectContent Then j += 1
-        Next
-
-        ReDim numbers(j - 1)
-
-        j = 0
-        For i = 0 To myINfoNr.ViewItemInfonumber.Length - 1
-            If (myINfoNr.ViewItemInfonumber(i).Busdata <> myINfoNr.ViewItemInfonumber(i).Writedata) Or _
-                myINfoNr.ViewItemInfonumber(i).LoadProjectContent Then
-                numbers(j) = New clsInfoNumberContent
-                numbers(j).Content = myINfoNr.ViewItemInfonumber(i).Writedata
-                numbers(j).Result = e_ErrorType.NORESULT
-                numbers(j).InfoNumber = myINfoNr.ViewItemInfonumber(i).InfoNumber
-                ' Clearing DataValid makes TransferReady wait for the device to confirm this item.
-                ' Clearing LoadProjectContent ensures a loaded project value is sent only once.
-                myINfoNr.ViewItemInfonumber(i).DataValid = False
-                myINfoNr.ViewItemInfonumber(i).LoadProjectContent = False
-                j += 1
-            End If
-        Next
-
-    End Sub
-    Private Sub prepareWriteData(ByRef myeStatePara As eStatePara, ByRef myInfoNr As clsListInfonumbers)
-        Dim i As Integer
-
-        If myeStatePara <> eStatePara.Writing Then Exit Sub
-
-        For i = 0 To myInfoNr.ViewItemInfonumber.Length - 1
-            If (myInfoNr.ViewItemInfonumber(i).Busdata <> myInfoNr.ViewItemInfonumber(i).Writedata) Then
-                myInfoNr.ViewItemInfonumber(i).Writedata = myInfoNr.ViewItemInfonumber(i).Busdata
-                myInfoNr.ViewItemInfonumber(i).DataValid = True
-            End If
-        Next
-    End Sub
 
     ''' <summary>
     ''' This method is called again after every RequestMode/ConfirmMode round, so it acts as the
@@ -1511,22 +796,6 @@ Public Class clsDeviceFDU500
 
         End If
 
-    End Sub
-    Public Overrides Sub RequestModeResult(ByVal Result As Types.e_ErrorType, ByVal ShortAck As Boolean, ByVal RandomValue As UInt16)
-
-        Dim pw As UInt16
-
-        ' A password is computed only when the device answers with a short acknowledgement and a
-        ' non-zero random value. Otherwise no ConfirmMode is sent, and the login waits for the
-        ' next GetMode.
-        If (ShortAck = True) And (RandomValue <> 0) Then
-            pw = clc_Random_pw(Need_Accesslevel, RandomValue)
-            myDataInterface.ConfirmMode(Me, pw)
-        Else
-        End If
-    End Sub
-    Public Overrides Sub ConfirmModeResult(ByVal Result As Types.e_ErrorType, ByVal Data As Byte)
-        myDataInterface.GetMode(Me)
     End Sub
 
     ''' <summary>
@@ -1901,12 +1170,5 @@ Public Class clsDeviceFDU500
         Need_Accesslevel = 0
         myDataInterface.SetProgrammingMode(Me, Need_ProgMode_ON)
     End Sub
-
-    ''' <summary>
-    ''' Little-endian: LB is the lowest byte and HHB the highest.
-    ''' </summary>
-    Public Function clc4ByteToUINT32(ByVal LB As Byte, ByVal MB As Byte, ByVal HB As Byte, ByVal HHB As Byte) As UInt32
-        Return (CUInt(HHB) << 24) + (CUInt(HB) << 16) + (CUInt(MB) << 8) + LB
-    End Function
 
 End Class
