@@ -1,6 +1,3 @@
-Imports PrideToInterfaces
-Imports PrideToInterfaces.Types
-
 Partial Public Class frmDeviceBCU460
 
 #Region "Form"
