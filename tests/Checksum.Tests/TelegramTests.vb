@@ -1,4 +1,5 @@
 Imports Checksum
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
 ''' The rules the jobs rest on, through clsDataInterfaceChipCom and clsSerializer as the program
