@@ -1,35 +1,20 @@
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
-''' Joins tool, device, DeviceLink and form as the example host does, and answers the dialogs the
-''' form opens: the PIN dialog gets Pin, every message box (and every exception in a callback) is
-''' recorded in Messages, and message boxes are answered Yes.
+''' Joins tool, device, DeviceLink and form as the example host does; HostBench answers the dialogs,
+''' and every exception in a callback is recorded in Messages too.
 ''' </summary>
 Public Class Bench
-    Implements IDisposable, iFrameworkCallback
+    Inherits HostBench
 
     Public ReadOnly Tool As New clsDeviceTool
-    Public ReadOnly Link As clsDeviceLink
     Public ReadOnly Dev As clsDeviceBCU560
     Public ReadOnly Frm As frmDeviceBCU560
-    Public ReadOnly Messages As New List(Of String)
-    Public ReadOnly HostCalls As New List(Of String)
-    Public Pin As String = "1234"
-    Private ReadOnly Answerer As New Timer With {.Interval = 20}
     Private ReadOnly Project As String = IO.Path.Combine(IO.Path.GetTempPath, "BCU560.Tests." & IO.Path.GetRandomFileName)
 
     Public Sub New(Optional extraStartLines As String = "", Optional role As Integer = e_UserRole.WS_Service, Optional online As Boolean = True)
-        Dim startFile = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "BCU560.txt")
+        MyBase.New("BCU560.txt", extraStartLines)
         IO.Directory.CreateDirectory(Project)
-        If extraStartLines <> "" Then
-            IO.File.WriteAllText(Project & ".txt", IO.File.ReadAllText(startFile) & extraStartLines & vbLf)
-            startFile = Project & ".txt"
-        End If
-        AddHandler Answerer.Tick, AddressOf AnswerDialogs
         AddHandler Application.ThreadException, AddressOf RecordException
-        Answerer.Start()
         Tool.ConnectedFramework = Me
-        Link = New clsDeviceLink(startFile)
         Dim found As iDeviceTool.s_Variant
         Dim device As iDevice = If(online, Tool.GetNewDeviceByIdent(Link.Ident, found), Tool.GetNewDevice(0))
         If online Then device.ConnectedDataInterface = Link
@@ -40,6 +25,7 @@ Public Class Bench
         device.Identification.BeOnline = online
         Dev = CType(device, clsDeviceBCU560)
         Frm = CType(Tool.GetNewForm("1", device), frmDeviceBCU560)
+        MainForm = Frm
         Frm.Show()
         If online Then
             device.SendMessage2Device(0, e_MessageId.OFFLINE_ONLINE_STATUS, 0, 0)
@@ -49,29 +35,11 @@ Public Class Bench
         Pump(300)
     End Sub
 
-    Public Shared Function Until(cond As Func(Of Boolean)) As Boolean
-        Return clsDeviceLink.WaitFor(cond, 10000)
-    End Function
-
-    ''' <summary>Waits until cond holds; fails with the requests and messages seen so far.</summary>
-    Public Sub Wait(cond As Func(Of Boolean))
-        Assert.True(Until(cond), String.Join(" | ", Link.Requests.Where(Function(r, i) i = 0 OrElse r <> Link.Requests(i - 1))) & " || " & String.Join(" | ", Messages))
-    End Sub
-
-    Public Shared Sub Pump(ms As Integer)
-        Dim t = Stopwatch.StartNew
-        clsDeviceLink.WaitFor(Function() t.ElapsedMilliseconds > ms, ms + 1000)
-    End Sub
-
-    Public Function Ctl(Of T As Control)(name As String) As T
-        Return DirectCast(Frm.Controls.Find(name, True)(0), T)
-    End Function
-
     ''' <summary>
     ''' Brings the button's tab pages to the front as a user does (which starts or stops their
     ''' traffic), lets answers still under way arrive, waits until the button is enabled and clicks it.
     ''' </summary>
-    Public Sub Click(button As String)
+    Public Overrides Sub Click(button As String)
         Dim btn = Ctl(Of Button)(button)
         Dim parent = btn.Parent
         Do Until parent Is Nothing
@@ -84,53 +52,17 @@ Public Class Bench
         GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(btn, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Clicks the button and waits until a message box with this text was answered.</summary>
-    Public Sub ClickAndWaitFor(button As String, message As String)
-        Click(button)
-        Wait(Function() Messages.Contains(message))
-    End Sub
-
-    Private Sub AnswerDialogs(sender As Object, e As EventArgs)
-        For Each f In Application.OpenForms.Cast(Of Form).ToList
-            If TypeOf f Is frmPasswordDlg Then
-                f.Controls.Find("tbPassword", True)(0).Text = Pin
-                CType(f.Controls.Find("cmdLogin", True)(0), Button).PerformClick()
-            ElseIf f.Modal Then
-                Dim text = f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
-                f.DialogResult = DialogResult.Yes
-            End If
-        Next
-    End Sub
-
     Private Sub RecordException(sender As Object, e As Threading.ThreadExceptionEventArgs)
         Messages.Add(e.Exception.ToString)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         RemoveHandler Application.ThreadException, AddressOf RecordException
-        Answerer.Stop()
-        Frm.Dispose()
+        MyBase.Dispose()
         ' Without MONO_IOMAP the form's "folder\file" paths name files beside the folder.
         For Each f In IO.Directory.GetFiles(IO.Path.GetTempPath, IO.Path.GetFileName(Project) & "*")
             IO.File.Delete(f)
         Next
         IO.Directory.Delete(Project, True)
-    End Sub
-
-    Public Sub frmClosing(ID As String) Implements iFrameworkCallback.frmClosing
-        HostCalls.Add("frmClosing " & ID)
-    End Sub
-    Public Sub frmGotFocus(ID As String) Implements iFrameworkCallback.frmGotFocus
-        HostCalls.Add("frmGotFocus " & ID)
-    End Sub
-    Public Sub LogbookEntry(Change As clsProjectChanges) Implements iFrameworkCallback.LogbookEntry
-    End Sub
-    Public Sub GlobalException(ex As Exception) Implements iFrameworkCallback.GlobalException
-    End Sub
-    Public Sub SendMessage2Framework(hndle As Integer, wMessage As Integer, wPara As Integer, lPara As Integer) Implements iFrameworkCallback.SendMessage2Framework
-        HostCalls.Add(CType(wMessage, e_MessageId).ToString)
-    End Sub
-    Public Sub SendRestartInterface(startorstop As Integer) Implements iFrameworkCallback.SendRestartInterface
     End Sub
 End Class
