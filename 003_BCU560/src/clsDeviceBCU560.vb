@@ -586,6 +586,19 @@ Public Class clsDeviceBCU560
     ''' Sum of AnzParas and AnzHWParas (45 + 8), the number of value lines a file can hold.
     ''' </summary>
     Public Const AnzMaxParas As Integer = 53
+    ''' <summary>
+    ''' The sizes LoadContent gives the parameter and HW lists; a device with other lists overrides them.
+    ''' </summary>
+    Protected Overridable ReadOnly Property ParaListSize As Integer
+        Get
+            Return AnzParas
+        End Get
+    End Property
+    Protected Overridable ReadOnly Property HWParaListSize As Integer
+        Get
+            Return AnzHWParas
+        End Get
+    End Property
 
     Public UserStatEdit As clsListEditVisuItems
     Public UserCounterEdit As clsListEditVisuItems
@@ -722,12 +735,12 @@ Public Class clsDeviceBCU560
             idxEnd = lines.IndexOf("[HWParas]")
 
             If IsNothing(K5Paras) Then
-                Init_ListInfonumbers(K5Paras, AnzParas, Listtag.Paras)
+                Init_ListInfonumbers(K5Paras, ParaListSize, Listtag.Paras)
             Else
                 ' Lists are cut or padded to their fixed size. Values go into slots by line
                 ' position, not by infonumber, and lines beyond the list size are skipped by
                 ' InitViewItem1.
-                ReDim Preserve K5Paras.ViewItemInfonumber(AnzParas - 1)
+                ReDim Preserve K5Paras.ViewItemInfonumber(ParaListSize - 1)
             End If
 
             For i = idxstart + 1 To idxEnd - 1
@@ -743,9 +756,9 @@ Public Class clsDeviceBCU560
             idxEnd = lines.IndexOf("[END]")
 
             If IsNothing(K5HWParas) Then
-                Init_ListInfonumbers(K5HWParas, AnzHWParas, Listtag.HWParas)
+                Init_ListInfonumbers(K5HWParas, HWParaListSize, Listtag.HWParas)
             Else
-                ReDim Preserve K5HWParas.ViewItemInfonumber(AnzHWParas - 1)
+                ReDim Preserve K5HWParas.ViewItemInfonumber(HWParaListSize - 1)
             End If
 
             For i = idxstart + 1 To idxEnd - 1

@@ -68,78 +68,16 @@ Public Class clsDeviceFCU500
     ''' </summary>
     Public Shadows Const AnzMaxParas As Integer = 56
 
-    ''' <summary>
-    ''' File layout: a "[Parameter]" line, then "infonumber;value" lines, then "[HWParas]" with its
-    ''' lines, then "[END]". Returns 1 on success and 0 on any error.
-    ''' </summary>
-    Public Overrides Function LoadContent(Filename As String) As e_ErrorType   'load data from file
-        Dim i As Integer
-        Dim idxstart As Integer
-        Dim idxEnd As Integer
-        Dim ParaLine As String
-        Dim ncontent() As String
-        Dim infonumber As UInt16
-        Dim busdata As UInt16
-
-        Dim lines As New List(Of String)
-        Try
-            Dim fStream As FileStream
-            Dim reader As StreamReader
-            fStream = New FileStream(Filename, FileMode.Open)
-            reader = New StreamReader(fStream)
-            While reader.Peek <> -1
-                lines.Add(reader.ReadLine)
-            End While
-            reader.Close()
-
-            idxstart = lines.IndexOf("[Parameter]")
-            idxEnd = lines.IndexOf("[HWParas]")
-
-            If IsNothing(K5Paras) Then
-                Init_ListInfonumbers(K5Paras, AnzParas, Listtag.Paras)
-            Else
-                ' Lists are cut or padded to their fixed size. Values go into slots by line
-                ' position, not by infonumber, and lines beyond the list size are skipped by
-                ' InitViewItem1.
-                ReDim Preserve K5Paras.ViewItemInfonumber(AnzParas - 1)
-            End If
-
-            For i = idxstart + 1 To idxEnd - 1
-                ParaLine = lines(i)
-                ncontent = Split(ParaLine, ";", 2)
-                infonumber = ncontent(0)
-                busdata = ncontent(1)
-                K5Paras.InitViewItem1(i - (idxstart + 1), infonumber, busdata)
-                K5Paras.ProjectdataLoaded = True
-            Next
-
-            idxstart = lines.IndexOf("[HWParas]")
-            idxEnd = lines.IndexOf("[END]")
-
-            If IsNothing(K5HWParas) Then
-                Init_ListInfonumbers(K5HWParas, AnzHWParas, Listtag.HWParas)
-            Else
-                ReDim Preserve K5HWParas.ViewItemInfonumber(AnzHWParas - 1)
-            End If
-
-            For i = idxstart + 1 To idxEnd - 1
-                ParaLine = lines(i)
-                ncontent = Split(ParaLine, ";", 2)
-                infonumber = ncontent(0)
-                busdata = ncontent(1)
-
-                K5HWParas.InitViewItem1(i - (idxstart + 1), infonumber, busdata)
-                K5HWParas.ProjectdataLoaded = True
-            Next
-            ' Called only after the hardware parameters are loaded, because the string is built
-            ' from their ProjectData.
-            Identification.HWConfigStr = BuildHWConfigStr()
-        Catch Except As Exception
-            MessageBox.Show("Error during loadcontent " & Except.Message)
-            Return 0
-        End Try
-        Return 1
-    End Function
+    Protected Overrides ReadOnly Property ParaListSize As Integer
+        Get
+            Return AnzParas
+        End Get
+    End Property
+    Protected Overrides ReadOnly Property HWParaListSize As Integer
+        Get
+            Return AnzHWParas
+        End Get
+    End Property
     ''' <summary>
     ''' Order matters: 3167 replaces the whole string and the other cases append to it, so 3167 must
     ''' come before them in the list.
