@@ -2279,7 +2279,7 @@ Public Class clsDeviceBCU560
     ''' value. A missing 3828 gives 32768 and so fails those tests, and with no hardware parameter
     ''' list at all the counter is kept.
     ''' </summary>
-    Protected Function DynamicCounter(ByVal Infonummer As UInt16) As Boolean
+    Protected Overridable Function DynamicCounter(ByVal Infonummer As UInt16) As Boolean
         DynamicCounter = True
         Select Case Infonummer
             Case 3472, 3473, 3772, 3773
