@@ -599,6 +599,12 @@ Public Class clsDeviceBCU560
             Return AnzHWParas
         End Get
     End Property
+    ''' <summary>
+    ''' The live status request that resumes a write after the identity check.
+    ''' </summary>
+    Protected Overridable Function K1Request() As Byte()
+        Return New Byte() {5, 1}
+    End Function
 
     Public UserStatEdit As clsListEditVisuItems
     Public UserCounterEdit As clsListEditVisuItems
@@ -2049,9 +2055,7 @@ Public Class clsDeviceBCU560
                         If bOK Then
                             Dim b(1) As Byte
 
-                            b = New Byte(1) {}
-                            b(0) = 5
-                            b(1) = &H1
+                            b = K1Request()
                             K1Data.DataValid = False
 
                             myDataInterface.DataExchangeRequest(Me, &H1, b)
