@@ -395,98 +395,28 @@ Public Class clsDeviceBCU500
     End Sub
 
     ''' <summary>
-    ''' This method is called again after every RequestMode/ConfirmMode round, so it acts as the
-    ''' retry loop of the login. AnzSetPin allows one RequestMode with DevicePin. On the second call
-    ''' that still finds the level too low, the login gives up and pending edits are dropped; the
-    ''' lists are not aborted here, the form reports bWrongPin.
+    ''' The BCU500 answers the status request {4, 1}; only the frame asked for here continues a login.
     ''' </summary>
-    Public Overrides Sub GetModeResult(ByVal Result As Types.e_ErrorType, ByVal Progmode As Boolean, ByVal AccessLevel As Byte, ByVal Testmode As Byte, ByVal Timeout As Byte)
-        ProgMode_ON = Progmode
-        Device_AccessLevel = AccessLevel
-        If Device_AccessLevel < Need_Accesslevel Then
-            AnzSetPin = AnzSetPin + 1
-            If AnzSetPin < 2 Then
-                ' With a needed level below 100, the PIN alone is expected to be enough, so the
-                ' level is re-queried straight away. For level 100 the re-query happens only after
-                ' RequestModeResult has answered the random challenge and ConfirmModeResult has
-                ' called GetMode.
-                myDataInterface.RequestMode(Me, Need_Accesslevel, &H0, DevicePin)
-                If Need_Accesslevel < 100 Then myDataInterface.GetMode(Me)
-            Else
-                bWrongPin = True
-                AnzSetPin = 0
-                ' prepareWriteData runs only for lists whose state is Writing. It copies Busdata
-                ' into Writedata and marks the item valid, so the rejected edits are discarded and
-                ' the list reads as complete.
-                prepareWriteData(StateKdNameRW, K5KundenName)
-                prepareWriteData(StatePINRW, K5PIN)
-                prepareWriteData(StateParaRW, K5Paras)
-                prepareWriteData(StateHWParaRW, K5HWParas)
-
-            End If
-        Else
-            AnzSetPin = 0
-            bWrongPin = False
-            If ProgMode_ON <> Need_ProgMode_ON Then
-                myDataInterface.SetProgrammingMode(Me, Need_ProgMode_ON)
-            Else
-                ' If the device is already in the wanted mode, no mode change is sent. The
-                ' acknowledgement handler is called directly with the same &H81 code a real answer
-                ' would carry.
-                SetProgrammingModeResult(e_ErrorType.SUCCESS, &H81)
-            End If
-
-        End If
-
-    End Sub
+    Protected Overrides Function K1Request() As Byte()
+        LoginFrameRequested = True
+        Return New Byte() {4, 1}
+    End Function
     ''' <summary>
-    ''' The history and the ident data are the BCU500's own; every other list is handled as in the
-    ''' BCU560. The history is plain info numbers and is ready once they are in. A matching ident
-    ''' asks for the status frame (command 4) that continues the write; a different device only
-    ''' shows its message.
+    ''' The history is the BCU500's own: plain info numbers, ready once they are in. Every other list
+    ''' is handled as in the BCU560.
     ''' </summary>
     Public Overrides Sub ReadInfoNumbers_ID_Result(ByVal Result As Types.e_ErrorType, ByVal ID As UInt16, ByRef Contents() As Types.clsInfoNumberContent)
-        If (ID <> ID_K5_History) And (ID <> ID_K5_Identdata) Then
+        If ID <> ID_K5_History Then
             MyBase.ReadInfoNumbers_ID_Result(Result, ID, Contents)
             Exit Sub
         End If
         If IsNothing(Contents) Then Exit Sub
         If Result <> e_ErrorType.SUCCESS Then Exit Sub
 
-        Select Case ID
-            Case ID_K5_History
-                SetInfoNumberToList(K5History, Contents)
-                If TransferReady(K5History, False) Then
-                    StateHistRW = eStatePara.ReadingReady
-                End If
-            Case ID_K5_Identdata
-                SetInfoNumberToList(K5Identdata, Contents)
-                If TransferReady(K5Identdata, False) Then
-                    Dim bOK As Boolean
-                    bOK = CheckIdentdata()
-                    If (StateKdNameRW = eStatePara.Writing) Or _
-                        (StateParaRW = eStatePara.Writing) Or _
-                        (StatePINRW = eStatePara.Writing) Or _
-                        (StateHWParaRW = eStatePara.Writing) Then
-                        If bOK = False Then
-                            MessageBox.Show("Different Device detected!" & vbLf & "Please read out data.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
-                        End If
-                        ' The data exchange request resumes the write. Its answer comes back
-                        ' through DataExchangeResult, which runs the COM access check. K1Data is
-                        ' marked invalid until that answer arrives.
-                        If bOK Then
-                            Dim b(1) As Byte
-
-                            b = New Byte(1) {}
-                            b(0) = 4
-                            b(1) = &H1
-                            K1Data.DataValid = False
-                            LoginFrameRequested = True
-                            myDataInterface.DataExchangeRequest(Me, &H1, b)
-                        End If
-                    End If
-                End If
-        End Select
+        SetInfoNumberToList(K5History, Contents)
+        If TransferReady(K5History, False) Then
+            StateHistRW = eStatePara.ReadingReady
+        End If
     End Sub
     Public Overrides Sub ServiceRequestResponseResult(ByVal Result As Types.e_ErrorType, ByVal TelType As Byte, ByVal Cmd As UInt16, ByVal Para1 As Byte, ByVal Para2 As Byte, ByVal Data1 As Byte, ByVal Data2 As Byte, ByVal Data3 As Byte)
         ' While the device is busy with the user statistics reset, the form waits in Write_OK
