@@ -397,10 +397,11 @@ Public Class clsDeviceBCU500
     ''' <summary>
     ''' The BCU500 answers the status request {4, 1}; only the frame asked for here continues a login.
     ''' </summary>
-    Protected Overrides Function K1Request() As Byte()
+    Protected Overrides Sub RequestStatusFrame()
+        K1Data.DataValid = False
         LoginFrameRequested = True
-        Return New Byte() {4, 1}
-    End Function
+        myDataInterface.DataExchangeRequest(Me, &H1, New Byte() {4, 1})
+    End Sub
     ''' <summary>
     ''' The history is the BCU500's own: plain info numbers, ready once they are in. Every other list
     ''' is handled as in the BCU560.

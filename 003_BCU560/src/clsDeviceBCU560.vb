@@ -600,11 +600,13 @@ Public Class clsDeviceBCU560
         End Get
     End Property
     ''' <summary>
-    ''' The live status request that resumes a write after the identity check.
+    ''' Asks for the live status frame that resumes a write after the identity check. K1Data is
+    ''' marked invalid until that answer arrives.
     ''' </summary>
-    Protected Overridable Function K1Request() As Byte()
-        Return New Byte() {5, 1}
-    End Function
+    Protected Overridable Sub RequestStatusFrame()
+        K1Data.DataValid = False
+        myDataInterface.DataExchangeRequest(Me, &H1, New Byte() {5, 1})
+    End Sub
 
     Public UserStatEdit As clsListEditVisuItems
     Public UserCounterEdit As clsListEditVisuItems
@@ -2050,16 +2052,8 @@ Public Class clsDeviceBCU560
                             AbortWriting("Different Device detected!")
                         End If
                         ' The data exchange request resumes the write. Its answer comes back
-                        ' through DataExchangeResult, which runs the COM access check. K1Data is
-                        ' marked invalid until that answer arrives.
-                        If bOK Then
-                            Dim b(1) As Byte
-
-                            b = K1Request()
-                            K1Data.DataValid = False
-
-                            myDataInterface.DataExchangeRequest(Me, &H1, b)
-                        End If
+                        ' through DataExchangeResult, which runs the COM access check.
+                        If bOK Then RequestStatusFrame()
                     End If
                 End If
             ' P40_Klappe is True only for the values 1 and 2.

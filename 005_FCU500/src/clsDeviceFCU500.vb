@@ -258,9 +258,10 @@ Public Class clsDeviceFCU500
         K1Data.DataValid = True
 
     End Sub
-    Protected Overrides Function K1Request() As Byte()
-        Return New Byte() {3, GetK1RequestSubIndex()}
-    End Function
+    Protected Overrides Sub RequestStatusFrame()
+        K1Data.DataValid = False
+        myDataInterface.DataExchangeRequest(Me, &H1, New Byte() {3, GetK1RequestSubIndex()})
+    End Sub
     ''' <summary>
     ''' Second byte of the K1 request {3, n}: the frame layout DataExchangeResult decodes.
     ''' </summary>
