@@ -179,80 +179,8 @@ Public Class clsDeviceBCU500
             Return AnzHWParas
         End Get
     End Property
-    ''' <summary>
-    ''' Order matters: 3167 replaces the whole string and the other cases append to it, so 3167 must
-    ''' come before them in the list.
-    ''' </summary>
-    Public Overrides Function BuildHWConfigStr() As String
-        Dim retstr As String = ""
-        Dim ValueInt, ValueInt1 As Integer
-        For i = 0 To K5HWParas.ViewItemInfonumber.Length - 1
-            If Not IsNothing(K5HWParas.ViewItemInfonumber(i)) Then
-                If K5HWParas.ViewItemInfonumber(i).DataValid Then
-                    ValueInt = K5HWParas.ViewItemInfonumber(i).InfoNumber
-                    Select Case ValueInt
-                        Case 3167
-                            retstr = Identification.FWString
-                            ' Drops two characters, then six more after the next two.
-                            ' "ABCDEFGHIJKL" becomes "CDKL", so FWString needs at least 8
-                            ' characters.
-                            retstr = retstr.Remove(0, 2)
-                            retstr = retstr.Remove(2, 6)
-                            retstr = "BCU" & K5HWParas.ViewItemInfonumber(i).ProjectData.ToString & " Fw-" & retstr & " "
-                        Case 3826
-                            ValueInt1 = K5HWParas.ViewItemInfonumber(i).ProjectData
-                            Select Case ValueInt1
-                                Case 0
-                                    retstr = retstr & "P "
-                                Case 1
-                                    retstr = retstr & "Q "
-                                Case 2
-                                    retstr = retstr & "Y "
-                                Case 3
-                                    retstr = retstr & "W "
-                                Case Else
-                                    retstr = retstr & "? "
-                            End Select
-                        Case 3827
-                            If K5HWParas.ViewItemInfonumber(i).ProjectData = 0 Then
-                                retstr = retstr & "C0 "
-                            Else
-                                retstr = retstr & "C1 "
-                            End If
-                        Case 3828
-                            If K5HWParas.ViewItemInfonumber(i).ProjectData = 0 Then
-                                retstr = retstr & "F0 "
-                            Else
-                                If K5HWParas.ViewItemInfonumber(i).ProjectData = 1 Then
-                                    retstr = retstr & "F1 "
-                                Else
-                                    retstr = retstr & "F2 "
-                                End If
-                            End If
-                        Case 4265
-                            If K5HWParas.ViewItemInfonumber(i).ProjectData = 0 Then
-                                retstr = retstr & "U0 "
-                            Else
-                                retstr = retstr & "U1 "
-                            End If
-                        Case 3165
-                            If K5HWParas.ViewItemInfonumber(i).ProjectData = 0 Then
-                                retstr = retstr & "H0 "
-                            Else
-                                retstr = retstr & "H1 "
-                            End If
-                        Case 3166
-                            retstr = retstr & "Kx"
-                            If K5HWParas.ViewItemInfonumber(i).ProjectData > 0 Then
-                                retstr = retstr & "Z" & K5HWParas.ViewItemInfonumber(i).ProjectData.ToString
-                            End If
-                            Identification.HWConfigStr = retstr
-
-                    End Select
-                End If
-            End If
-        Next
-        Return retstr
+    Protected Overrides Function HWConfigZ(value As UInt16) As String
+        Return "Z" & value.ToString
     End Function
 
     ''' <summary>

@@ -788,6 +788,23 @@ Public Class clsDeviceBCU560
         Return 1
     End Function
     ''' <summary>
+    ''' What BuildHWConfigStr writes that differs between device families: the name, the info
+    ''' number of the H flag and the Z part.
+    ''' </summary>
+    Protected Overridable ReadOnly Property HWConfigFamily As String
+        Get
+            Return "BCU"
+        End Get
+    End Property
+    Protected Overridable ReadOnly Property HWConfigHInfoNumber As UInt16
+        Get
+            Return 3165
+        End Get
+    End Property
+    Protected Overridable Function HWConfigZ(value As UInt16) As String
+        Return "Z0001"
+    End Function
+    ''' <summary>
     ''' Order matters: 3167 replaces the whole string and the other cases append to it, so 3167 must
     ''' come before them in the list.
     ''' </summary>
@@ -806,7 +823,7 @@ Public Class clsDeviceBCU560
                             ' characters.
                             retstr = retstr.Remove(0, 2)
                             retstr = retstr.Remove(2, 6)
-                            retstr = "BCU" & K5HWParas.ViewItemInfonumber(i).ProjectData.ToString & " Fw-" & retstr & " "
+                            retstr = HWConfigFamily & K5HWParas.ViewItemInfonumber(i).ProjectData.ToString & " Fw-" & retstr & " "
                         Case 3826
                             ValueInt1 = K5HWParas.ViewItemInfonumber(i).ProjectData
                             Select Case ValueInt1
@@ -843,7 +860,7 @@ Public Class clsDeviceBCU560
                             Else
                                 retstr = retstr & "U1 "
                             End If
-                        Case 3165
+                        Case HWConfigHInfoNumber
                             If K5HWParas.ViewItemInfonumber(i).ProjectData = 0 Then
                                 retstr = retstr & "H0 "
                             Else
@@ -852,7 +869,7 @@ Public Class clsDeviceBCU560
                         Case 3166
                             retstr = retstr & "Kx"
                             If K5HWParas.ViewItemInfonumber(i).ProjectData > 0 Then
-                                retstr = retstr & "Z0001"
+                                retstr = retstr & HWConfigZ(K5HWParas.ViewItemInfonumber(i).ProjectData)
                             End If
                             Identification.HWConfigStr = retstr
 
