@@ -1022,52 +1022,8 @@ Public Class clsDeviceBCU460
                 End If
             End If
         End If
-        If (ID = 3) Then
-            Dim startnr As Integer
-
-            Dim tmp1, tmp2 As Integer
-            Dim number As Integer
-            Dim anz As Integer
-
-            ' Every byte covers 8 infonumbers, so a chunk at byte offset 20 starts 160 numbers
-            ' further on. A set bit maps to base + 8 * offset + 8 * byte + bit + 1; at offset 0,
-            ' byte 1 bit 2 gives 3500 + 8 + 3 = 3511.
-            startnr = 8 * offset
-            ' Both statistics reads request stream 3 with the same arguments. Only these flags
-            ' decide which list receives the bits, and if both are set, both lists get them.
-            If CustomStat_stream = True Then
-                anz = Data.Length - 2
-                For tmp1 = 0 To anz
-                    For tmp2 = 0 To 7
-                        If Data(tmp1) And (1 << tmp2) Then
-                            number = 3500 + startnr + tmp1 * 8 + (tmp2 + 1)
-                            K5UserStat.AddViewItem(number, 2, 1, 0, 0, 65535, 5, 0)
-                        End If
-                    Next tmp2
-                Next tmp1
-                ' The bit stream ends from offset 20. The found infonumbers are then read in one
-                ' request, and nothing is read if no bit was set.
-                If (offset >= 20) Then
-                    CustomStat_stream = False
-                    If K5UserStat.getanz > 0 Then StartReadInfoNrList(K5UserStat, 2, "Error in StartReadUserStat")
-                End If
-            End If
-            If Stat_stream = True Then
-                anz = Data.Length - 2
-                For tmp1 = 0 To anz
-                    For tmp2 = 0 To 7
-                        If Data(tmp1) And (1 << tmp2) Then
-                            number = 3200 + startnr + tmp1 * 8 + (tmp2 + 1)
-                            K5Stat.AddViewItem(number, 2, 1, 0, 0, 65535, 5, 0)
-                        End If
-                    Next tmp2
-                Next tmp1
-                If (offset >= 20) Then
-                    Stat_stream = False
-                    If K5Stat.getanz > 0 Then StartReadInfoNrList(K5Stat, 3, "Error in StartReadStat")
-                End If
-            End If
-        End If
+        ' The statistics bit masks of stream 3 are read as in the BCU560.
+        If ID = 3 Then MyBase.ReadK9_1_ResponseResult(Result, ID, offset, Data)
     End Sub
 End Class
 
