@@ -1867,6 +1867,17 @@ Public Class clsDeviceBCU560
     End Sub
 
     ''' <summary>
+    ''' After a refused login: prepareWriteData runs only for lists whose state is Writing. It
+    ''' copies Busdata into Writedata and marks the item valid, so the rejected edits are discarded
+    ''' and the list reads as complete.
+    ''' </summary>
+    Protected Overridable Sub DropPendingEdits()
+        prepareWriteData(StateKdNameRW, K5KundenName)
+        prepareWriteData(StatePINRW, K5PIN)
+        prepareWriteData(StateParaRW, K5Paras)
+        prepareWriteData(StateHWParaRW, K5HWParas)
+    End Sub
+    ''' <summary>
     ''' This method is called again after every RequestMode/ConfirmMode round, so it acts as the
     ''' retry loop of the login. AnzSetPin allows one RequestMode with DevicePin. On the second call
     ''' that still finds the level too low, the login gives up and pending edits are dropped.
@@ -1886,13 +1897,7 @@ Public Class clsDeviceBCU560
             Else
                 bWrongPin = True
                 AnzSetPin = 0
-                ' prepareWriteData runs only for lists whose state is Writing. It copies Busdata
-                ' into Writedata and marks the item valid, so the rejected edits are discarded and
-                ' the list reads as complete.
-                prepareWriteData(StateKdNameRW, K5KundenName)
-                prepareWriteData(StatePINRW, K5PIN)
-                prepareWriteData(StateParaRW, K5Paras)
-                prepareWriteData(StateHWParaRW, K5HWParas)
+                DropPendingEdits()
                 AbortWriting("Wrong PIN")
 
             End If

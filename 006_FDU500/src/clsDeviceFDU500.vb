@@ -750,52 +750,16 @@ Public Class clsDeviceFDU500
     End Sub
 
     ''' <summary>
-    ''' This method is called again after every RequestMode/ConfirmMode round, so it acts as the
-    ''' retry loop of the login. AnzSetPin allows one RequestMode with DevicePin. On the second call
-    ''' that still finds the level too low, the login gives up and pending edits are dropped.
+    ''' After a refused login the FDU drops the edits of its parameter areas, name and PIN.
     ''' </summary>
-    Public Overrides Sub GetModeResult(ByVal Result As Types.e_ErrorType, ByVal Progmode As Boolean, ByVal AccessLevel As Byte, ByVal Testmode As Byte, ByVal Timeout As Byte)
-        ProgMode_ON = Progmode
-        Device_AccessLevel = AccessLevel
-        If Device_AccessLevel < Need_Accesslevel Then
-            AnzSetPin = AnzSetPin + 1
-            If AnzSetPin < 2 Then
-                ' With a needed level below 100, the PIN alone is expected to be enough, so the
-                ' level is re-queried straight away. For level 100 the re-query happens only after
-                ' RequestModeResult has answered the random challenge and ConfirmModeResult has
-                ' called GetMode.
-                myDataInterface.RequestMode(Me, Need_Accesslevel, &H0, DevicePin)
-                If Need_Accesslevel < 100 Then myDataInterface.GetMode(Me)
-            Else
-                bWrongPin = True
-                AnzSetPin = 0
-                ' prepareWriteData runs only for lists whose state is Writing. It copies Busdata
-                ' into Writedata and marks the item valid, so the rejected edits are discarded and
-                ' the list reads as complete.
-                prepareWriteData(StateKdNameRW, K5KundenName)
-                prepareWriteData(StatePINRW, K5PIN)
-                prepareWriteData(StateParaRW, K5Paras)
-                prepareWriteData(StateParaInterfaceRW, K5InterfaceParas)
-                prepareWriteData(StateParaNfsRW, K5NfsParas)
-                prepareWriteData(StateParaFeatureRW, K5FeatureParas)
-                prepareWriteData(StateParaTestbenchRW, K5TestBenchParas)
-                AbortWriting("Wrong PIN")
-
-            End If
-        Else
-            AnzSetPin = 0
-            bWrongPin = False
-            If ProgMode_ON <> Need_ProgMode_ON Then
-                myDataInterface.SetProgrammingMode(Me, Need_ProgMode_ON)
-            Else
-                ' If the device is already in the wanted mode, no mode change is sent. The
-                ' acknowledgement handler is called directly with the same &H81 code a real answer
-                ' would carry.
-                SetProgrammingModeResult(e_ErrorType.SUCCESS, &H81)
-            End If
-
-        End If
-
+    Protected Overrides Sub DropPendingEdits()
+        prepareWriteData(StateKdNameRW, K5KundenName)
+        prepareWriteData(StatePINRW, K5PIN)
+        prepareWriteData(StateParaRW, K5Paras)
+        prepareWriteData(StateParaInterfaceRW, K5InterfaceParas)
+        prepareWriteData(StateParaNfsRW, K5NfsParas)
+        prepareWriteData(StateParaFeatureRW, K5FeatureParas)
+        prepareWriteData(StateParaTestbenchRW, K5TestBenchParas)
     End Sub
 
     ''' <summary>
