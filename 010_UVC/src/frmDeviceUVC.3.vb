@@ -268,8 +268,6 @@ Partial Public Class frmDeviceUVC
                         Next
                     End If
                     showUserMaxValue()
-                    ' Relabel the group with myDevice.TempAnz.Unit once the values are shown.
-                    changeLabel(GrpBxUserMaxValue, myDevice.TempAnz.Unit)
                 End If
             End If
             If DataRW(9) Then
@@ -320,7 +318,6 @@ Partial Public Class frmDeviceUVC
                     End If
                     DataRW(StreamMaxValue) = False
                     ShowMaxValue()
-                    changeLabel(GrpBxMaxValue, myDevice.TempAnz.Unit)
                 End If
             End If
 

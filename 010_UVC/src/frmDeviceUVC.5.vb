@@ -248,9 +248,9 @@ Partial Public Class frmDeviceUVC
 
             BtnReadStat.Location = New System.Drawing.Point(PanelOffset, TbPgStat_ges.Height - PanelOffset - BtnReadUserStat.Height)
             BtnSaveStat.Location = New System.Drawing.Point(2 * PanelOffset + BtnReadStat.Width, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
-            btnResetStat.Location = New System.Drawing.Point(2 * PanelOffset + BtnReadStat.Width, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
-            ProgressBarStat.Location = New System.Drawing.Point(PanelOffset + BtnReadStat.Width + BtnSaveStat.Width, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
-            ProgressBarStat.Width = TbPgStat_ges.Width - 4 * PanelOffset - BtnReadStat.Width - BtnSaveStat.Width
+            btnResetStat.Location = New System.Drawing.Point(3 * PanelOffset + BtnReadStat.Width + BtnSaveStat.Width, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
+            ProgressBarStat.Location = New System.Drawing.Point(4 * PanelOffset + BtnReadStat.Width + BtnSaveStat.Width + btnResetStat.Width, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
+            ProgressBarStat.Width = TbPgStat_ges.Width - 5 * PanelOffset - BtnReadStat.Width - BtnSaveStat.Width - btnResetStat.Width
         End If
         Try
             If Not IsNothing(myDevice) Then

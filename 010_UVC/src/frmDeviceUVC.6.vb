@@ -76,8 +76,8 @@ Partial Public Class frmDeviceUVC
                 End If
                 If LoggerOpen() Then frmK1Logger.Disable_enable_buttons()
             Case e_MessageId.TEMPERATURE_DISPLAY_CHANGED
-                changeLabel(GrpBxUserMaxValue, 0)
-                changeLabel(GrpBxMaxValue, 0)
+                showUserMaxValue()
+                ShowMaxValue()
             Case Else
                 Disable_enable_buttons()
         End Select
@@ -241,11 +241,24 @@ Partial Public Class frmDeviceUVC
     End Sub
 
     Private Sub showUserMaxValue()
-        ShowList(myDevice.K5UserMaxValue, myDevice.UserMaxValueEdit, GrpBxUserMaxValue, AddressOf GetMaxValueText)
+        ShowMaxValues(myDevice.K5UserMaxValue, myDevice.UserMaxValueEdit, GrpBxUserMaxValue)
     End Sub
 
     Private Sub ShowMaxValue()
-        ShowList(myDevice.K5MaxValue, myDevice.MaxValueEdit, GrpBxMaxValue, AddressOf GetMaxValueText)
+        ShowMaxValues(myDevice.K5MaxValue, myDevice.MaxValueEdit, GrpBxMaxValue)
+    End Sub
+
+    ''' <summary>
+    ''' The device gives the extreme temperatures (texts "] ...") in °C: they are shown in TempAnz's unit
+    ''' through clc_temp, as the live temperature is, and the box is relabelled with that unit.
+    ''' </summary>
+    Private Sub ShowMaxValues(myList As clsDeviceUVC.clsListInfonumbers, edits As clsDeviceUVC.clsListEditVisuItems, box As Control)
+        ShowList(myList, edits, box, AddressOf GetMaxValueText)
+        For Each item As clsViewItemInfonumber In myList.ViewItemInfonumber
+            Dim tenthsOfKelvin As Integer = item.Userdata * 10 + 2732
+            If item.DataValid And GetMaxValueText(item.InfoNumber).StartsWith("]") Then edits.SetEdit(item.InfoNumber, myDevice.clc_temp(tenthsOfKelvin \ 256, tenthsOfKelvin Mod 256, False))
+        Next
+        changeLabel(box)
     End Sub
 
     Private Sub ShowUserTimeCnt()

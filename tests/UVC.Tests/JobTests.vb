@@ -205,6 +205,16 @@ Public Class JobTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub J17_InRole8SaveResetAndProgressSitSideBySide()
+        Using b As New Bench(role:=e_UserRole.DeveloperRole)
+            b.ShowTab("BtnSaveStat")
+            Assert.True(b.Ctl(Of Button)("btnResetStat").Visible)
+            Dim row = {"BtnReadStat", "BtnSaveStat", "btnResetStat", "ProgressBarStat"}.Select(Function(n) b.Ctl(Of Control)(n).Bounds).ToArray
+            Assert.All(row, Sub(r) Assert.Equal(1, row.Count(Function(o) o.IntersectsWith(r))))
+        End Using
+    End Sub
+
     Private Shared Function Edit(list As clsDeviceUVC.clsListEditVisuItems, infoNr As UShort) As String
         Dim ndx = list.GetItemNdx(infoNr)
         Return If(ndx < 0, Nothing, list.EditVisuItems(ndx).Edit.Text)

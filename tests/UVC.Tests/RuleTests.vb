@@ -148,7 +148,7 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub TemperatureUnit_RelabelsTheTemperaturesOnly()
+    Public Sub TemperatureUnit_ConvertsAndRelabelsTheExtremeTemperaturesOnly()
         Using b As New Bench
             b.Click("BtnReadUserStat")
             Dim label = Function(nr As UShort) b.Dev.UserMaxValueEdit.EditVisuItems(b.Dev.UserMaxValueEdit.GetItemNdx(nr)).Label.Text
@@ -157,6 +157,11 @@ Public Class RuleTests
             b.Dev.SendMessage2Device(0, e_MessageId.TEMPERATURE_DISPLAY_CHANGED, 0, 0)
             Assert.Equal("[°F] Maximale Temperatur", label(4393))
             Assert.Equal("[V] Maximale Spannung", label(4395))
+            Dim value = Function(nr As UShort) b.Dev.UserMaxValueEdit.EditVisuItems(b.Dev.UserMaxValueEdit.GetItemNdx(nr)).Edit.Text
+            Assert.Equal({"104", "59", "231"}, {value(4393), value(4394), value(4395)})
+            b.Dev.TempAnz.Unit = e_Temp_Unit.Kelvin
+            b.Dev.SendMessage2Device(0, e_MessageId.TEMPERATURE_DISPLAY_CHANGED, 0, 0)
+            Assert.Equal({"313", "288", "[K] Maximale Temperatur"}, {value(4393), value(4394), label(4393)})
         End Using
     End Sub
 End Class
