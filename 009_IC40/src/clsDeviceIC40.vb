@@ -32,6 +32,17 @@ Public Class clsDeviceIC40
     End Class
     Public IC40Data As New clsIC40Data
 
+    ''' <summary>
+    ''' K8 commands of the IC40 that the code names no number for (this project's own, telegram
+    ''' type 0 as the history reset): fault reset, one step of the null-position calibration (Para1
+    ''' 1 opens, 0 closes; Para2 the step in 0.01 %) and taking the position as the null position.
+    ''' </summary>
+    Public Const K8_ResetFault As UInt16 = &HB6E
+    Public Const K8_CalStep As UInt16 = &HB6F
+    Public Const K8_CalSetNullPos As UInt16 = &HB70
+    Public StateServiceRW As eStatePara = eStatePara.None
+    Private ServiceCmd() As UInt16 = {0, 0, 0}
+
     Sub New()
         MyBase.New()
         Init_ListInfonumbers(K5Paras, AnzParas)
@@ -79,16 +90,15 @@ Public Class clsDeviceIC40
             Select Case iNr
                 Case 4452 : dMin = 1 : dMax = 19           ' combo index of the operating behaviour
                 Case 4453, 4464, 4468 : dMax = 400
+                Case 4458 : dMin = 1 : dMax = 25.5
                 Case 4456 To 4461 : dMax = 25.5
-                Case 4458 : dMin = 1
                 Case 4462, 4466 : dMax = 9
                 Case 4463, 4467 : dMax = 2
                 Case 4470 To 4476 : dMax = 1
-                Case 4477 : dMax = 5
-                Case 4478 : dMax = 0.2
+                Case 4477 : dMax = 50
+                Case 4478 : dMax = 10
                 Case 4484, 4485 : dMax = 30
             End Select
-            If iNr = 4458 Then dMax = 25.5
             aList.InitViewItem(ndx, iNr, 2, 1, 0, dMin, dMax, 4, 0)
             ndx += 1
         Next
@@ -178,6 +188,29 @@ Public Class clsDeviceIC40
         Return myDataInterface.ReadInfoNumbers_ID(Me, ID_K5_Identdata, Content) = e_ErrorType.SUCCESS
     End Function
 
+    ''' <summary>
+    ''' Sends a K8 command the way the statistics and history resets go: access level checked (PIN
+    ''' login if needed), programming mode off, then the command (SetProgrammingModeResult).
+    ''' </summary>
+    Public Function StartServiceCommand(cmd As UInt16, Optional para1 As Byte = 0, Optional para2 As Byte = 0) As Boolean
+        ServiceCmd = {cmd, para1, para2}
+        Need_ProgMode_ON = False
+        Need_Accesslevel = ID_K5_UserCounter
+        StateServiceRW = eStatePara.Writing
+        Return myDataInterface.GetMode(Me) = e_ErrorType.SUCCESS
+    End Function
+
+    ''' <summary>A refused PIN drops the pending command too.</summary>
+    Public Overrides Sub GetModeResult(Result As e_ErrorType, Progmode As Boolean, AccessLevel As Byte, Testmode As Byte, Timeout As Byte)
+        MyBase.GetModeResult(Result, Progmode, AccessLevel, Testmode, Timeout)
+        If bWrongPin Then StateServiceRW = eStatePara.None
+    End Sub
+
+    Public Overrides Sub ServiceRequestResponseResult(Result As e_ErrorType, TelType As Byte, Cmd As UInt16, Para1 As Byte, Para2 As Byte, Data1 As Byte, Data2 As Byte, Data3 As Byte)
+        MyBase.ServiceRequestResponseResult(Result, TelType, Cmd, Para1, Para2, Data1, Data2, Data3)
+        If TelType = &H80 AndAlso Cmd = ServiceCmd(0) AndAlso Result = e_ErrorType.SUCCESS AndAlso Data1 = 0 Then StateServiceRW = eStatePara.WritingReady
+    End Sub
+
     Public Overrides Sub ReadInfoNumbers_ID_Result(Result As e_ErrorType, ID As UShort, ByRef Contents() As clsInfoNumberContent)
         MyBase.ReadInfoNumbers_ID_Result(Result, ID, Contents)
         If ID = ID_K5_Identdata AndAlso StateHWParaRW = eStatePara.Writing AndAlso TransferReady(K5Identdata, False) Then
@@ -191,6 +224,11 @@ Public Class clsDeviceIC40
     End Sub
 
     Public Overrides Sub SetProgrammingModeResult(Result As e_ErrorType, Data As Byte)
+        If Data = &H81 AndAlso Not Need_ProgMode_ON AndAlso StateServiceRW = eStatePara.Writing Then
+            ProgMode_ON = False
+            myDataInterface.ServiceK8Request(Me, &H0, ServiceCmd(0), CByte(ServiceCmd(1)), CByte(ServiceCmd(2)))
+            Exit Sub
+        End If
         If Data = &H81 AndAlso StateHWParaRW = eStatePara.Writing Then
             ProgMode_ON = Need_ProgMode_ON
             If ProgMode_ON Then

@@ -72,6 +72,7 @@ Partial Public Class frmDeviceIC40
         inf.Clear()
         If myDevice.StartReadParas Then
             DataRW(0) = True
+            aDataRead(0) = True
             TimerK5.Enabled = True
             ProgBarParas.Visible = False
             ProgBarParas.Value = 0

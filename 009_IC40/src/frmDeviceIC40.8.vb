@@ -38,6 +38,44 @@ Partial Public Class frmDeviceIC40
         RaiseEvent frmGotFocus(vId)
     End Sub
 
+    Private Sub frmDeviceIC40_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        Disable_enable_buttons()
+        frmDeviceIC40_Resize(Me, e)
+    End Sub
+
+    ''' <summary>
+    ''' The tab control takes the height above the online bar and the bottom buttons. The process
+    ''' page stacks the status, then position and outputs side by side, then the inputs; the
+    ''' commissioning group opens over the lower two rows.
+    ''' </summary>
+    Private Sub frmDeviceIC40_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+        Label4.Text = Me.Width
+        Label5.Text = Me.Height
+        If WindowState = FormWindowState.Minimized Then Exit Sub
+        btnReset.Location = New Point(0, ClientSize.Height - btnReset.Height - 5)
+        btnCommissioning.Location = New Point(ClientSize.Width - btnCommissioning.Width - 6, btnReset.Top)
+        TC.Height = btnReset.Top - PanelOnline.Height - 8
+        Dim y As Integer = grpBxStatus.Bottom + PanelOffset
+        grpBxPositon.Location = New Point(grpBxStatus.Left, y)
+        grpBxOut.SetBounds(grpBxPositon.Right + PanelOffset, y, ProcessValues.ClientSize.Width - grpBxPositon.Right - 2 * PanelOffset, grpBxOut.Height)
+        grpBxIn.Location = New Point(grpBxStatus.Left, grpBxPositon.Bottom + PanelOffset)
+        grpBxCommissioning.SetBounds(grpBxStatus.Left, y, grpBxOut.Right - grpBxStatus.Left, grpBxCommissioning.Height)
+    End Sub
+
+    ''' <summary>
+    ''' Two columns of three rows: digital and analog input, relays RO1 and RO2, warnings and limits.
+    ''' </summary>
+    Private Sub TbPgIO_Resize(sender As Object, e As EventArgs) Handles TbPgIO.Resize
+        Dim gwidth As Integer = (TbPgIO.ClientSize.Width - 3 * PanelOffset) \ 2
+        Dim gheight As Integer = (TbPgIO.ClientSize.Height - 4 * PanelOffset) \ 3
+        Dim grid As GroupBox(,) = {{grpBxIODigIn, grpBxIOAIn}, {grpBxIORelRO1, grpBxIORelRO2}, {grpBxIOWarnings, grpBxIOLimits}}
+        For r As Integer = 0 To 2
+            For c As Integer = 0 To 1
+                grid(r, c).SetBounds(PanelOffset + c * (gwidth + PanelOffset), PanelOffset + r * (gheight + PanelOffset), gwidth, gheight)
+            Next
+        Next
+    End Sub
+
     ''' <summary>
     ''' 1 online/offline, 2 login (user id, key type); see Types.e_MessageId.
     ''' </summary>
@@ -77,6 +115,7 @@ Partial Public Class frmDeviceIC40
         BtnResetUserStat.Enabled = bOnline And Not DataRW(RWUserStat)
         BtnReadStat.Enabled = bOnline And Not DataRW(RWStat)
         btnResetStat.Enabled = bOnline And Not DataRW(RWStat)
+        btnReset.Enabled = bOnline And Not DataRW(RWService)
     End Sub
 
     ''' <summary>
@@ -195,6 +234,10 @@ Partial Public Class frmDeviceIC40
         PollCounterSlot(StreamUserTimeCnt, myDevice.K5UserTimeCnt, myDevice.UserTimeCntEdit, GrpBxUserTimeCnt, AddressOf GetTimeCntText, True)
         PollCounterSlot(StreamMaxValue, myDevice.K5MaxValue, myDevice.MaxValueEdit, GrpBxMaxValue, AddressOf GetMaxValueText, False)
         PollCounterSlot(StreamTimeCnt, myDevice.K5TimeCnt, myDevice.TimeCntEdit, GrpBxTimeCnt, AddressOf GetTimeCntText, True)
+        If DataRW(RWService) AndAlso myDevice.StateServiceRW <> clsDeviceIC40.eStatePara.Writing Then
+            myDevice.StateServiceRW = clsDeviceIC40.eStatePara.None
+            DataRW(RWService) = False
+        End If
         If DataRW(RWWarnReset) Then
             If myDevice.StateUserStatRW <> clsDeviceIC40.eStatePara.Writing And myDevice.StateHistRW <> clsDeviceIC40.eStatePara.Writing Then
                 DataRW(RWWarnReset) = False
@@ -528,6 +571,38 @@ Partial Public Class frmDeviceIC40
                 myDevice.K5HWParas.ConvertToWritedata(item.InfoNumber, combos(item.InfoNumber).SelectedIndex)
             End If
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Fault reset and the null-position calibration go to the device as K8 commands; the live
+    ''' frame shows what they did. A step moves by flapSpeedLow, flapSpeedMed or flapSpeedFast.
+    ''' </summary>
+    Private Sub SendServiceCommand(cmd As UInt16, Optional para1 As Byte = 0, Optional para2 As Byte = 0)
+        If DataRW(RWService) Then Exit Sub
+        If myDevice.StartServiceCommand(cmd, para1, para2) Then
+            DataRW(RWService) = True
+            TimerK5.Enabled = True
+        End If
+    End Sub
+    Private Sub btnReset_Click(sender As Object, e As EventArgs) Handles btnReset.Click
+        SendServiceCommand(clsDeviceIC40.K8_ResetFault)
+    End Sub
+    Private Sub btnCalSetNullPos_Click(sender As Object, e As EventArgs) Handles btnCalSetNullPos.Click
+        SendServiceCommand(clsDeviceIC40.K8_CalSetNullPos)
+    End Sub
+    Private Sub btnCalPos_Click(sender As Object, e As EventArgs) Handles btnCalPosSlowDec.Click, btnCalPosSlowInc.Click, btnCalPosMedDec.Click, btnCalPosMedInc.Click, btnCalPosFastDec.Click, btnCalPosFastInc.Click
+        Dim sName As String = CType(sender, Button).Name
+        Dim dStep As Double = If(sName.Contains("Slow"), flapSpeedLow, If(sName.Contains("Med"), flapSpeedMed, flapSpeedFast))
+        SendServiceCommand(clsDeviceIC40.K8_CalStep, If(sName.EndsWith("Inc"), 1, 0), CByte(dStep * 100))
+    End Sub
+
+    ''' <summary>
+    ''' Takes the manual high, middle and low positions into the parameter page's positions.
+    ''' </summary>
+    Private Sub btnManPosSet_Click(sender As Object, e As EventArgs) Handles btnManPosSet.Click
+        txtBxHigh.Text = txtBxManHighPos.Text
+        txtBxMid.Text = txtBxManMidPos.Text
+        txtBxLow.Text = txtBxManLowPos.Text
     End Sub
 
     Private Sub BtnWriteHWParas_Click(sender As Object, e As EventArgs) Handles BtnWriteHWParas.Click

@@ -350,8 +350,8 @@ Partial Public Class frmDeviceIC40
     Private grpbxFlameIntenseOffset As UShort
 
     ''' <summary>
-    ''' Consecutive values 0 to 13 with no gaps, so anything indexed by them needs 14 slots, and a
-    ''' new kind at 14 raises that to 15. Each value must stay unique so two kinds of transfer never
+    ''' Consecutive values 0 to 14 with no gaps, so anything indexed by them needs 15 slots, and a
+    ''' new kind at 15 raises that to 16. Each value must stay unique so two kinds of transfer never
     ''' share an identifier.
     ''' </summary>
     Private Const RWParas As Integer = 0
@@ -368,6 +368,7 @@ Partial Public Class frmDeviceIC40
     Private Const StreamTimeCnt As Integer = 11
     Private Const RWWarnReset As Integer = 12
     Private Const BlockArrangeEdit As Integer = 13
+    Private Const RWService As Integer = 14
 
     '################################################## genutzte Double-Konstanten für Motrogeschwindigkeit
     Private Const flapSpeedLow As Double = 0.08

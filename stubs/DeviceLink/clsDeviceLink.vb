@@ -25,6 +25,8 @@ Public Class clsDeviceLink
     Private CrcCmd As UInt16 = &H8004
     ' "clear <cmd>/<para1> ...": clears only for that Para1.
     Private ReadOnly ClearInfosP As New Dictionary(Of String, List(Of UInt16))
+    ' "clear <cmd> frame <frame> <a>-<b>": zeroes those bytes of that live frame.
+    Private ReadOnly ClearFrames As New Dictionary(Of UInt16, KeyValuePair(Of Byte, List(Of UInt16)))
     Private PendingLevel As Byte, RandomValue As UInt16
     Private ReadOnly Rnd As New Random
     Private ReadOnly Poster As New Control
@@ -76,6 +78,7 @@ Public Class clsDeviceLink
                         ClearInfosP(Num(t(1).Split("/"c)(0)) & "/" & Num(t(1).Split("/"c)(1))) = l
                         Continue For
                     End If
+                    If t(2).ToLower = "frame" Then ClearFrames(CUShort(Num(t(1)))) = New KeyValuePair(Of Byte, List(Of UInt16))(CByte(Num(t(3))), Range(t(4))) : Continue For
                     If t(2).ToLower = "info" Then ClearInfos(CUShort(Num(t(1)))) = Range(t(3)) Else ClearStreams(CUShort(Num(t(1)))) = CUShort(Num(t(3)))
             End Select
         Next
@@ -246,6 +249,11 @@ Public Class clsDeviceLink
         If ClearInfos.ContainsKey(CommandCode) Then
             For Each n In ClearInfos(CommandCode)
                 If Info.ContainsKey(n) Then Info(n) = 0
+            Next
+        End If
+        If ClearFrames.ContainsKey(CommandCode) Then
+            For Each i In ClearFrames(CommandCode).Value
+                Frames(ClearFrames(CommandCode).Key)(i) = 0
             Next
         End If
         If ClearStreams.ContainsKey(CommandCode) AndAlso Streams.ContainsKey(ClearStreams(CommandCode)) Then

@@ -40,8 +40,8 @@ Public Class Bench
     End Sub
 
     ''' <summary>Calls a form handler whose control the designer hides (no user reaches it).</summary>
-    Public Sub CallHandler(name As String)
-        Frm.GetType.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Frm, {Frm, EventArgs.Empty})
+    Public Sub CallHandler(name As String, Optional sender As Object = Nothing)
+        Frm.GetType.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Frm, {If(sender, Frm), EventArgs.Empty})
     End Sub
 
     ''' <summary>Waits until the form has no transfer pending (its K5 poll is off).</summary>

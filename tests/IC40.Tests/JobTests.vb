@@ -208,6 +208,56 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub J29_ResetFault_ClearsTheFaultOnTheProcessPage()
+        Using b As New Bench
+            Assert.True(Bench.Until(Function() b.Ctl(Of TextBox)("TxtBxFCode").Text = "7"))
+            b.Click("btnReset")
+            Assert.True(Bench.Until(Function() b.Ctl(Of TextBox)("TxtBxFCode").Text = "0"))
+            Assert.Equal(0, b.Ctl(Of ComboBox)("cbBxBetriebsStatus").SelectedIndex)
+            b.WaitIdle()
+            Assert.Equal(clsDeviceIC40.eStatePara.None, b.Dev.StateServiceRW)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J30_ManualPositions_AreTakenIntoTheParameters()
+        Using b As New Bench(online:=False)
+            b.Ctl(Of TextBox)("txtBxManHighPos").Text = "90"
+            b.Ctl(Of TextBox)("txtBxManMidPos").Text = "40"
+            b.Ctl(Of TextBox)("txtBxManLowPos").Text = "5"
+            b.CallHandler("btnManPosSet_Click")
+            Assert.Equal({"90", "40", "5"}, {b.Ctl(Of TextBox)("txtBxHigh").Text, b.Ctl(Of TextBox)("txtBxMid").Text, b.Ctl(Of TextBox)("txtBxLow").Text})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J31_Calibration_StepsThePosition_AndSetsTheNullPosition()
+        Using b As New Bench
+            b.CallHandler("btnCalPos_Click", b.Ctl(Of Button)("btnCalPosMedInc"))
+            b.WaitIdle()
+            b.CallHandler("btnCalPos_Click", b.Ctl(Of Button)("btnCalPosSlowDec"))
+            b.WaitIdle()
+            b.CallHandler("btnCalSetNullPos_Click")
+            b.WaitIdle()
+            Assert.Equal({"K8 &HB6F 1 33", "K8 &HB6F 0 8", "K8 &HB70 0 0"}, b.Link.Requests.Where(Function(r) r.StartsWith("K8")).ToArray)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub J32_TheTabsFollowTheWindow_AndEveryGroupLiesOnItsPage()
+        Using b As New Bench(online:=False)
+            b.Frm.ClientSize = New Size(1000, 760)
+            Application.DoEvents()
+            Dim tc = b.Ctl(Of TabControl)("TC")
+            Assert.True(tc.Bottom < b.Ctl(Of Button)("btnReset").Top AndAlso tc.Bottom > 600)
+            For Each g In {"grpBxStatus", "grpBxPositon", "grpBxOut", "grpBxIn", "grpBxIODigIn", "grpBxIOAIn", "grpBxIORelRO2", "grpBxIOLimits"}
+                Dim grp = b.Ctl(Of GroupBox)(g)
+                Assert.True(New Rectangle(Point.Empty, grp.Parent.ClientSize).Contains(grp.Bounds), g & " " & grp.Bounds.ToString)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub J28_English_IsUsedForTheMessages()
         Using b As New Bench
             b.Click("BtnParasRead")

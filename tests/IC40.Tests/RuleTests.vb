@@ -19,6 +19,35 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub T3Below1s_IsRefused_FilterAndHysteresisGoUpTo50And10()
+        Using b As New Bench
+            b.Click("BtnParasRead")
+            b.WaitIdle()
+            b.Ctl(Of TextBox)("txtBx_t3").Text = "0,5"
+            b.ClickAndWaitFor("BtnParasWrite", "Ungültige Eingabe")
+            Assert.Contains("Value out of limits! [1...25.5]", b.Messages)
+            b.Ctl(Of TextBox)("txtBx_t3").Text = "1"
+            b.Ctl(Of TextBox)("txtBxIOFilter").Text = "50"
+            b.Ctl(Of TextBox)("txtBxIOHysterese").Text = "10"
+            b.ClickAndWaitFor("BtnParasWrite", "Daten übertragen")
+            Assert.Equal({10US, 500US, 500US}, {b.Link.Info(4458), b.Link.Info(4477), b.Link.Info(4478)})
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ParameterEdits_StayWhenAnotherParameterTabOpens()
+        Using b As New Bench
+            b.Click("BtnParasRead")
+            b.WaitIdle()
+            b.Ctl(Of ComboBox)("cbBxOpBehave").SelectedIndex = 17
+            b.Ctl(Of TabControl)("TCParameter").SelectedTab = b.Ctl(Of TabPage)("TbPgIO")
+            Bench.Pump(300)
+            Assert.Equal(17, b.Ctl(Of ComboBox)("cbBxOpBehave").SelectedIndex)
+            Assert.Single(b.Link.Requests, "K5R 1")
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub OperatingBehaviour21To27_IsWrittenAs21To27_AndReadBackToItsEntry()
         Using b As New Bench
             b.Click("BtnParasRead")
