@@ -51,7 +51,6 @@ Partial Public Class frmDeviceIC40
     Private Sub frmDeviceIC40_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         Label4.Text = Me.Width
         Label5.Text = Me.Height
-        If WindowState = FormWindowState.Minimized Then Exit Sub
         btnReset.Location = New Point(0, ClientSize.Height - btnReset.Height - 5)
         btnCommissioning.Location = New Point(ClientSize.Width - btnCommissioning.Width - 6, btnReset.Top)
         TC.Height = btnReset.Top - PanelOnline.Height - 8
