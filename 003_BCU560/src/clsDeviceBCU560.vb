@@ -203,9 +203,10 @@ Public Class clsDeviceBCU560
             Next
         End Sub
         ''' <summary>
-        ''' An infonumber not in the list passes validation.
+        ''' An infonumber not in the list passes validation. EntryUnit, if given, turns the limits
+        ''' into the unit of the entry for the message.
         ''' </summary>
-        Public Function ValidateUserData(ByVal aInfoNr As UInt16, ByVal value As Double) As Boolean
+        Public Function ValidateUserData(ByVal aInfoNr As UInt16, ByVal value As Double, Optional ByVal EntryUnit As Func(Of Double, Double) = Nothing) As Boolean
             Dim i As Integer
             Dim valid As Boolean = True
 
@@ -213,10 +214,11 @@ Public Class clsDeviceBCU560
                 With ViewItemInfonumber(i)
                     If (.InfoNumber = aInfoNr) Then
                         If (value < .Minlimit) Or (value > .Maxlimit) Then
+                            If IsNothing(EntryUnit) Then EntryUnit = Function(d) d
                             MessageBox.Show("Value out of limits! [" & _
-                                            .Minlimit.ToString & _
+                                            EntryUnit(.Minlimit).ToString & _
                                             "..." & _
-                                            .Maxlimit.ToString & _
+                                            EntryUnit(.Maxlimit).ToString & _
                                             "]")
                             valid = False
                         End If

@@ -43,8 +43,13 @@ Partial Public Class frmDeviceFCU500
             myDevice.K5Paras.InitViewItem(ndx, kv.Key, 0, 1, 0, 0, kv.Value.Items.Count - 1, 4, 0)
             ndx += 1
         Next
-        For Each nr As UShort In New UShort() {3143, 3807, 518, 3812, 3813, 3814, 3815, 3819, 3820, 3821, 3822, 4325, 3127, 3823, 3824}
-            myDevice.K5Paras.InitViewItem(ndx, nr, 2, 1, 0, 0, 65535, 4, 0)
+        ' Times are tenths of a second, shown in seconds (P47 in minutes), with BCU500's limits where
+        ' it has the same info number and the word's range elsewhere.
+        For Each kv As KeyValuePair(Of UShort, Double()) In New Dictionary(Of UShort, Double()) From {
+            {3143, {0, 6000}}, {3807, {0, 6000}}, {518, {0, 6000}}, {3812, {0, 250}}, {3813, {0, 250}}, {3814, {0, 6553.5}},
+            {3815, {0, 6553.5}}, {3819, {0, 6553.5}}, {3820, {3, 3600}}, {3821, {0, 6553.5}}, {3822, {2, 25}},
+            {4325, {0, 6553.5}}, {3127, {0, 3600}}, {3823, {0, 250}}, {3824, {0, 6553.5}}}
+            myDevice.K5Paras.InitViewItem(ndx, kv.Key, 2, 0.1, 0, kv.Value(0), kv.Value(1), 4, 0)
             ndx += 1
         Next
         myDevice.K5Paras.InitViewItem(ndx, 4215, 2, 0.1, 0, 0, 6553.5, 4, 1)
@@ -297,10 +302,24 @@ Partial Public Class frmDeviceFCU500
             Case e_Temp_Unit.Celsius
                 If Not bDelta Then t = t + 273.2
             Case e_Temp_Unit.Fahrenheit
-                t = (t * 100 + 45967) / 1800
+                t = (t * 100 + 45967) / 180
                 If bDelta Then t = t - 273.2
         End Select
         Return t
+    End Function
+
+    ''' <summary>
+    ''' A temperature in Kelvin in the display unit, the inverse of Temp2Kelvin.
+    ''' </summary>
+    Private Function Kelvin2Temp(t As Double, bDelta As Boolean) As Double
+        Select Case myDevice.TempAnz.Unit
+            Case e_Temp_Unit.Celsius
+                If Not bDelta Then t = t - 273.2
+            Case e_Temp_Unit.Fahrenheit
+                If bDelta Then t = t + 273.2
+                t = (t * 180 - 45967) / 100
+        End Select
+        Return Math.Round(t, 2)
     End Function
 
     ''' <summary>
@@ -315,11 +334,16 @@ Partial Public Class frmDeviceFCU500
         If aControl.CanFocus Then aControl.Focus()
     End Sub
 
-    Private Function ValidateTxtBx(iNr As UShort, aTextBox As TextBox, Optional bTemp As Boolean = False, Optional bDelta As Boolean = False) As Boolean
+    ''' <summary>
+    ''' Checks the entry against the limits of iNr; dScale turns the entry into the list's unit
+    ''' (P47: minutes into seconds). The limits are reported in the entry's unit.
+    ''' </summary>
+    Private Function ValidateTxtBx(iNr As UShort, aTextBox As TextBox, Optional bTemp As Boolean = False, Optional bDelta As Boolean = False, Optional dScale As Double = 1) As Boolean
         aTextBox.ForeColor = Color.Black
         Dim bValid As Boolean = IsNumeric(aTextBox.Text)
         If bValid Then
-            bValid = myDevice.K5Paras.ValidateUserData(iNr, If(bTemp, Temp2Kelvin(aTextBox.Text, bDelta), CDbl(aTextBox.Text)))
+            bValid = myDevice.K5Paras.ValidateUserData(iNr, If(bTemp, Temp2Kelvin(aTextBox.Text, bDelta), CDbl(aTextBox.Text) * dScale),
+                                                       Function(v) If(bTemp, Kelvin2Temp(v, bDelta), v / dScale))
         End If
         If Not bValid Then
             ' An empty field gets the "??" marker; other invalid text is kept and turned red.
@@ -352,10 +376,11 @@ Partial Public Class frmDeviceFCU500
         Next
         For Each kv As KeyValuePair(Of UShort, TextBox) In New Dictionary(Of UShort, TextBox) From {
             {3143, TxtBxP30}, {3807, TxtBxP34}, {518, TxtBxP37}, {3812, TxtBxP42}, {3813, TxtBxP44}, {3814, TxtBxP45},
-            {3815, TxtBxP47}, {3819, ParamTextBox55}, {3820, ParamTextBox56}, {3821, ParamTextBox57}, {3822, ParamTextBox59},
+            {3819, ParamTextBox55}, {3820, ParamTextBox56}, {3821, ParamTextBox57}, {3822, ParamTextBox59},
             {4325, TxtBxP60}, {3127, ParamTextBox62}, {3823, ParamTextBox63}, {3824, ParamTextBox65}}
             If Not ValidateTxtBx(kv.Key, kv.Value) Then Return False
         Next
+        If Not ValidateTxtBx(3815, TxtBxP47, dScale:=60) Then Return False
         If Not ValidateTxtBx(4215, TxtBxP23, True, True) Then Return False
         If Not ValidateTxtBx(4098, TxtBxP24, True) Then Return False
         If Not ValidateTxtBx(4097, TxtBxP25, True) Then Return False

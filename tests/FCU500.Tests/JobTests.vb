@@ -59,7 +59,7 @@ Public Class JobTests
     '''<summary>Opens the parameter tab (which reads the parameters) and waits until they are shown.</summary>
     Friend Shared Sub OpenParameters(b As Bench)
         b.Ctl(Of TabControl)("TC").SelectedIndex = 1
-        Assert.True(Bench.Until(Function() b.Ctl(Of TextBox)("TxtBxP34").Text = "6000" And b.Dev.StateParaRW = clsDeviceFCU500.eStatePara.None))
+        Assert.True(Bench.Until(Function() b.Ctl(Of TextBox)("TxtBxP34").Text = "6" And b.Dev.StateParaRW = clsDeviceFCU500.eStatePara.None))
     End Sub
 
     <Fact>
@@ -129,9 +129,9 @@ Public Class JobTests
     Public Sub J7_WriteParameters_WritesTheChangeAndItsChecksum()
         Using b As New Bench
             OpenParameters(b)
-            b.Ctl(Of TextBox)("TxtBxP34").Text = "5000"
+            b.Ctl(Of TextBox)("TxtBxP34").Text = "5"
             b.ClickAndWaitFor("BtnParasWrite", "Die Daten wurden übertragen.")
-            Assert.Equal(CUShort(5000), b.Link.Info(3807))
+            Assert.Equal(CUShort(50), b.Link.Info(3807))
             Assert.NotEqual(CUShort(0), b.Link.Info(3153))
             Assert.False(b.Link.ProgMode)
         End Using
@@ -144,10 +144,10 @@ Public Class JobTests
             b.Link.InterfaceType = e_Interface_Typ.Ethernet
             b.Link.Frames(1)(19) = 4
             OpenParameters(b)
-            b.Ctl(Of TextBox)("TxtBxP37").Text = "5000"
+            b.Ctl(Of TextBox)("TxtBxP37").Text = "5"
             b.ClickAndWaitFor("BtnParasWrite", "Die Daten wurden übertragen.")
             Assert.Contains("Selected Device is in Progmode?", b.Messages)
-            Assert.Equal(CUShort(5000), b.Link.Info(518))
+            Assert.Equal(CUShort(50), b.Link.Info(518))
         End Using
     End Sub
 
@@ -158,11 +158,11 @@ Public Class JobTests
             b.ClickAndWaitFor("BtnSave", "Die Daten wurden im Projekt gespeichert.")
             Dim lines = IO.File.ReadAllLines(b.Dev.Identification.sProjectFolder & "\dev1.dev")
             Assert.Equal("[Parameter]", lines(0))
-            Assert.Contains("3807;6000", lines)
+            Assert.Contains("3807;60", lines)
             Assert.Contains("[HWParas]", lines)
             b.Ctl(Of TextBox)("TxtBxP34").Text = "1"
             b.Click("BtnLoad")
-            Assert.Equal("6000", b.Ctl(Of TextBox)("TxtBxP34").Text)
+            Assert.Equal("6", b.Ctl(Of TextBox)("TxtBxP34").Text)
         End Using
     End Sub
 
@@ -260,7 +260,7 @@ Public Class JobTests
             OpenParameters(b)
             b.Click("BtnSaveStat")
             Assert.Contains("SAVE_PROTOCOL_FILE", b.HostCalls)
-            Assert.Contains(b.Dev.ParameterContent, Function(l) l.EndsWith(": 6000"))
+            Assert.Contains(b.Dev.ParameterContent, Function(l) l.EndsWith(": 6"))
             Assert.Contains(b.Dev.ParameterContent, Function(l) l.StartsWith("*") And l.Contains("P40"))
             Assert.Contains(b.Dev.StatisticsContent, Function(l) l.StartsWith("History0;"))
         End Using

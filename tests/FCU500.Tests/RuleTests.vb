@@ -6,7 +6,7 @@ Public Class RuleTests
         Using b As New Bench
             JobTests.OpenParameters(b)
             b.ClickAndWaitFor("BtnParasWrite", "Es wurden keine Daten geändert.")
-            b.Ctl(Of TextBox)("TxtBxP34").Text = "5000"
+            b.Ctl(Of TextBox)("TxtBxP34").Text = "5"
             b.Pin = "9999"
             b.ClickAndWaitFor("BtnParasWrite", "Falsche PIN")
             b.Pin = "1234"
@@ -16,7 +16,7 @@ Public Class RuleTests
             b.Link.Info(4011) = 999
             b.ClickAndWaitFor("BtnParasWrite", "Different Device detected!" & vbLf & "Please read out data.")
             Bench.Pump(500)
-            Assert.Equal(CUShort(6000), b.Link.Info(3807))
+            Assert.Equal(CUShort(60), b.Link.Info(3807))
             Assert.False(b.Link.ProgMode)
         End Using
     End Sub
@@ -50,15 +50,37 @@ Public Class RuleTests
         End Using
     End Sub
 
+    '''<summary>Enters the text into the box and validates, waiting for the message.</summary>
+    Private Shared Sub EnterAndValidate(b As Bench, box As String, text As String, message As String)
+        b.Ctl(Of TextBox)(box).Text = text
+        b.ClickAndWaitFor("BtnValidateParas", message)
+    End Sub
+
     <Fact>
-    Public Sub Validate_TemperatureLimitsAreInKelvin()
+    Public Sub Validate_TimesAreTenthsOfASecond_WithBCU500sLimits()
         Using b As New Bench
             JobTests.OpenParameters(b)
-            ' 1000 °C = 1273.2 K is above the type K limit of 1273 K; 999 °C is within it.
-            b.Ctl(Of TextBox)("TxtBxP24").Text = "1000"
-            b.ClickAndWaitFor("BtnValidateParas", "Value out of limits! [923...1273]")
+            ' P34 (3807) shows its 60 tenths as 6 s and takes 0 to 6000 s; P59 (3822) 2 to 25 s.
+            EnterAndValidate(b, "TxtBxP34", "6001", "Value out of limits! [0...6000]")
+            b.Ctl(Of TextBox)("TxtBxP34").Text = "6000"
+            EnterAndValidate(b, "TxtBxP59", "1", "Value out of limits! [2...25]")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Validate_ReportsTheLimitsInTheEntrysUnit()
+        Using b As New Bench
+            JobTests.OpenParameters(b)
+            ' The type K limits of P24, 923 to 1273 K, in °C; 1000 °C = 1273.2 K is above them.
+            EnterAndValidate(b, "TxtBxP24", "1000", "Value out of limits! [649.8...999.8]")
             b.Ctl(Of TextBox)("TxtBxP24").Text = "999"
-            b.ClickAndWaitFor("BtnValidateParas", "Parameter OK!")
+            ' P47 is entered in minutes: its 6553.5 s are 109.225 min.
+            EnterAndValidate(b, "TxtBxP47", "110", "Value out of limits! [0...109.225]")
+            b.Ctl(Of TextBox)("TxtBxP47").Text = "109"
+            b.Dev.TempAnz.Unit = e_Temp_Unit.Fahrenheit
+            b.Dev.SendMessage2Device(0, e_MessageId.TEMPERATURE_DISPLAY_CHANGED, 0, 0)
+            EnterAndValidate(b, "TxtBxP24", "1832", "Value out of limits! [1201.73...1831.73]")
+            EnterAndValidate(b, "TxtBxP24", "1831", "Parameter OK!")
         End Using
     End Sub
 
