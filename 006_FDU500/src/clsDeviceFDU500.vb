@@ -197,6 +197,14 @@ Public Class clsDeviceFDU500
     Public Const K8_ResetHistory As UInt16 = &HB65
     Public Const K8_FactoryReset As UInt16 = &HB70
     Public Const K8_FactoryUpgrade As UInt16 = &HB71
+    ''' <summary>
+    ''' The Dev page's switches for the test-bench mode and the K3 output: Para1 1 switches on, 0 off;
+    ''' the device's answer sets TestbenchOn or K3On.
+    ''' </summary>
+    Public Const K8_Testbench As UInt16 = &HB72
+    Public Const K8_K3 As UInt16 = &HB73
+    Public TestbenchOn As Boolean = False
+    Public K3On As Boolean = False
 
     Public isWrongPinShowed As Boolean = False
     Public isProcessStarted As Boolean = False
@@ -221,6 +229,7 @@ Public Class clsDeviceFDU500
         ReadingErrors
         ReadingErrorsReady
         WritingReady
+        Written
     End Enum
     Public StateParaInterfaceRW As eStatePara = eStatePara.None
     Public MessageStateParaInterfaceRW As String = ""
@@ -237,7 +246,8 @@ Public Class clsDeviceFDU500
     Public StateFResetW As eStatePara = eStatePara.None
     Public StateFUpgradeW As eStatePara = eStatePara.None
     ''' <summary>
-    ''' WritingReady once the device is in programming mode for the firmware images.
+    ''' WritingReady once the device is in programming mode for the firmware images, Written once
+    ''' they are sent and programming mode is off again.
     ''' </summary>
     Public StateFirmwareRW As eStateStat = eStateStat.None
 
@@ -548,6 +558,14 @@ Public Class clsDeviceFDU500
         Dim id As UInt16 = If(aPart = "B", ID_K10_FirmwareB, ID_K10_FirmwareA)
         Return myDataInterface.WriteK10_1_bytes(Me, id, 0, CUShort(Math.Min(aImage.Length, 65535)), aImage, CUShort(Math.Min(aImage.Length, 65535))) = e_ErrorType.SUCCESS
     End Function
+    ''' <summary>
+    ''' A refused image ends the update: programming mode goes off again.
+    ''' </summary>
+    Public Sub StopUpdateFirmware()
+        StateFirmwareRW = eStateStat.None
+        Need_ProgMode_ON = False
+        myDataInterface.SetProgrammingMode(Me, Need_ProgMode_ON)
+    End Sub
 
     Public Function StartFactoryReset() As Boolean
         StateFResetW = eStatePara.Writing
@@ -560,6 +578,9 @@ Public Class clsDeviceFDU500
         If StartWriteChain(255) Then Return True
         StateFUpgradeW = eStatePara.Abort
         Return False
+    End Function
+    Public Function StartTestbenchSwitch(ByVal aCmd As UInt16, ByVal aOn As Boolean) As Boolean
+        Return myDataInterface.ServiceK8Request(Me, &H0, aCmd, CByte(If(aOn, 1, 0)), &H0) = e_ErrorType.SUCCESS
     End Function
 
     Private Function IsParaWriting() As Boolean
@@ -799,7 +820,7 @@ Public Class clsDeviceFDU500
                 If StatePassphraseRW = eStatePara.Writing Then StatePassphraseRW = eStatePara.WritingReady
                 If StateFResetW = eStatePara.Writing Then StateFResetW = eStatePara.WritingReady
                 If StateFUpgradeW = eStatePara.Writing Then StateFUpgradeW = eStatePara.WritingReady
-                If StateFirmwareRW = eStateStat.WritingReady Then StateFirmwareRW = eStateStat.None
+                If StateFirmwareRW = eStateStat.WritingReady Then StateFirmwareRW = eStateStat.Written
             End If
             Exit Sub
         End If
@@ -1013,6 +1034,10 @@ Public Class clsDeviceFDU500
                 Need_ProgMode_ON = False
                 Need_Accesslevel = 0
                 myDataInterface.SetProgrammingMode(Me, Need_ProgMode_ON)
+            Case K8_Testbench
+                TestbenchOn = (Para1 = 1)
+            Case K8_K3
+                K3On = (Para1 = 1)
             Case K8_ResetUserStat
                 StateUserStatRW = eStatePara.WritingReady
                 MessageStateUserStaRW = "Reset Statistics successfull"

@@ -210,6 +210,7 @@ Partial Public Class frmDeviceFDU500
         TC_Parameter.TabPages.Add(TbPgPara_Comm)
         If Not myDevice.Identification.FWString.Contains("2000105114") Then TC_Parameter.TabPages.Add(TbPgPara_Feature)
         TC_Parameter.TabPages.Add(TbPgExtras2)
+        If myDevice.CurrentUserRole >= 7 Then TC_Parameter.TabPages.Add(TbPgDev)
 
         ShowHWParas()
         ProgBarParas.Visible = False
@@ -438,6 +439,24 @@ Partial Public Class frmDeviceFDU500
             DataRW(RWTestBenchParas) = True
             TimerK5.Enabled = True
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Testbench and K3 switch the device's test-bench mode and its K3 output; Disable_enable_buttons
+    ''' shows what the device answered. K3 goes off again after TimerK3's 5 s.
+    ''' </summary>
+    Private Sub btnTB_Click(sender As Object, e As EventArgs) Handles btnTB.Click
+        If myDevice.StartTestbenchSwitch(clsDeviceFDU500.K8_Testbench, Not myDevice.TestbenchOn) Then TimerK5.Enabled = True
+    End Sub
+    Private Sub btnK3_Click(sender As Object, e As EventArgs) Handles btnK3.Click
+        k3selected = Not myDevice.K3On
+        TimerK3.Enabled = k3selected
+        If myDevice.StartTestbenchSwitch(clsDeviceFDU500.K8_K3, k3selected) Then TimerK5.Enabled = True
+    End Sub
+    Private Sub TimerK3_Tick(sender As Object, e As EventArgs) Handles TimerK3.Tick
+        TimerK3.Enabled = False
+        k3selected = False
+        myDevice.StartTestbenchSwitch(clsDeviceFDU500.K8_K3, k3selected)
     End Sub
 #End Region
 

@@ -368,6 +368,10 @@ Partial Public Class frmDeviceFDU500
         CbBxHWPara8.Enabled = myDevice.CurrentUserRole >= 7
         TxtBxHWParaVisu.Visible = myDevice.CurrentUserRole <= 7
         BtnResetUserStat.Visible = True
+        btnTB.Enabled = online
+        btnTB.Text = If(myDevice.TestbenchOn, "Testbench - Off", "Testbench")
+        btnK3.Enabled = online
+        btnK3.Text = If(myDevice.K3On, "K3 - Off", "K3 - On")
 
         'Fehlerhistorie nur anzeigen, wenn der User oder grösser ist
         If (myDevice.CurrentUserRole >= 7) Then

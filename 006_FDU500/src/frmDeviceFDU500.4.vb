@@ -439,10 +439,10 @@ Partial Public Class frmDeviceFDU500
             GrpBxErrors1.Width = TbPgStat_ges.Width - 2 * PanelOffset
 
             BtnReadStat.Location = New Point(PanelOffset, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
-            ' Save and Reset share the slot to the right of Read. The progress bar is placed after
-            ' the Save button's position.
+            ' Save sits to the right of Read and Reset to the right of Save. The progress bar is
+            ' placed after the Save button's position.
             BtnSaveStat.Location = New Point(BtnReadStat.Location.X + PanelOffset + BtnReadStat.Width, BtnReadStat.Location.Y)
-            btnResetStat.Location = New Point(BtnReadStat.Location.X + PanelOffset + BtnReadStat.Width, BtnReadStat.Location.Y)
+            btnResetStat.Location = New Point(BtnSaveStat.Location.X + PanelOffset + BtnSaveStat.Width, BtnReadStat.Location.Y)
             ProgressBarStat.Location = New Point(PanelOffset + BtnSaveStat.Width + BtnSaveStat.Location.X, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
             ProgressBarStat.Width = TbPgStat_ges.Width - 4 * PanelOffset - BtnReadStat.Width - BtnSaveStat.Width
         End If

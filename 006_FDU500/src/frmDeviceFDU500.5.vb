@@ -413,6 +413,8 @@ Partial Public Class frmDeviceFDU500
 
                 Try
                     If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath.ToString() & "\" & "checksum.exe") = False Then
+                        ' Shown once: the flag stops later ticks in status 12 from asking again.
+                        myDevice.isProcessStarted = True
                         MessageBox.Show(msg("msgInstallCorrupted"))
 
                     Else

@@ -281,17 +281,15 @@ Partial Public Class frmDeviceFDU500
                 executed = True
                 If (IO.File.Exists(fpath(0))) AndAlso (fpath(0).Length > 0) Then
                     Dim fs As IO.FileStream = IO.File.Open(fpath(0), IO.FileMode.Open, IO.FileAccess.Read)
-                    ' In VB the array bound is the upper index, so the buffer holds the file
-                    ' length + 1 bytes. A 4096-byte file gives a 4097-byte buffer whose last byte
-                    ' stays 0, and that whole buffer is checked and sent.
-                    Dim mybyte(fs.Length) As Byte
+                    ' In VB the array bound is the upper index: the buffer holds the file's bytes.
+                    Dim mybyte(fs.Length - 1) As Byte
                     If fs.Length > 0 Then
-                        fs.Read(mybyte, 0, fs.Length + 1)
+                        fs.Read(mybyte, 0, fs.Length)
                         fs.Close()
                         fs = Nothing
-                        ' A same-or-older image resets the latch and the state so the user can try
-                        ' again. Exit Sub skips image B, the tab re-enable and the reset of cs for
-                        ' this tick.
+                        ' A same-or-older image resets the latch, the state and programming mode so the
+                        ' user can try again. Exit Sub skips image B, the tab re-enable and the reset
+                        ' of cs for this tick.
                         If isNewVersion(mybyte) Then
 
                             myDevice.UpdateFirmware(mybyte, "A")   '' no application check
@@ -300,7 +298,7 @@ Partial Public Class frmDeviceFDU500
                             MessageBox.Show("Same/old version found in device, Please try with upgraded version")
                             'reset command
                             executed = False
-                            myDevice.StateFirmwareRW = clsDeviceFDU500.eStateStat.None
+                            myDevice.StopUpdateFirmware()
                             Exit Sub
                         End If
                     End If
@@ -311,9 +309,9 @@ Partial Public Class frmDeviceFDU500
                 ' missing.
                 If (IO.File.Exists(fpath(1))) AndAlso (fpath(1).Length > 0) Then
                     Dim fs As IO.FileStream = IO.File.Open(fpath(1), IO.FileMode.Open, IO.FileAccess.Read)
-                    Dim mybyte(fs.Length) As Byte
+                    Dim mybyte(fs.Length - 1) As Byte
                     If fs.Length > 0 Then
-                        fs.Read(mybyte, 0, fs.Length + 1)
+                        fs.Read(mybyte, 0, fs.Length)
                         fs.Close()
                         fs = Nothing
                         If isNewVersion(mybyte) Then
@@ -322,7 +320,7 @@ Partial Public Class frmDeviceFDU500
                             MessageBox.Show("Same/old version found in device, Please try with upgraded version")
                             'reset command
                             executed = False
-                            myDevice.StateFirmwareRW = clsDeviceFDU500.eStateStat.None
+                            myDevice.StopUpdateFirmware()
                             Exit Sub
                         End If
 
@@ -330,6 +328,10 @@ Partial Public Class frmDeviceFDU500
 
                 End If
 
+            End If
+            If myDevice.StateFirmwareRW = clsDeviceFDU500.eStateStat.Written Then
+                myDevice.StateFirmwareRW = clsDeviceFDU500.eStateStat.None
+                sendParaWriteFinDialog(1)
             End If
             'Activation Control
             If (myDevice.wrtParaActive = False) And (DataRW(0) = False) And (Not isUserStatStreaming()) And (Not isStatStreaming()) Then

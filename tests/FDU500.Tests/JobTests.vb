@@ -146,8 +146,9 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J14_SaveProtocol_HandsParametersAndStatisticsToTheHost()
-        Using b As New Bench
+    Public Sub J14_SaveProtocol_HandsParametersAndStatisticsToTheHost_AlsoInRole8()
+        Using b As New Bench(role:=e_UserRole.DeveloperRole)
+            Assert.False(b.Ctl(Of Button)("BtnSaveStat").Bounds.IntersectsWith(b.Ctl(Of Button)("btnResetStat").Bounds))
             b.Click("BtnSaveStat")
             Assert.Contains("SAVE_PROTOCOL_FILE", b.HostCalls)
             Assert.Contains(b.Dev.ParameterContent, Function(l) l.StartsWith("I058 Kontakt Mode 2. Relais:"))
@@ -156,6 +157,15 @@ Public Class JobTests
     End Sub
 
     Private Const FrameStatus12 As String = "frame 1 01 00 00 00 00 00 00 00 00 E6 00 19 00 00 00 00 00 00 00 00 00 00 00 0C 00 0B 00 2E E0"
+
+    <Fact>
+    Public Sub J3_MissingChecksumExe_IsReportedOnce()
+        Using b As New Bench(FrameStatus12)
+            b.WaitForMessage("Installation fehlerhaft: checksum.exe fehlt.")
+            Bench.Pump(1500)
+            Assert.Single(b.Messages, Function(m) m.StartsWith("Installation fehlerhaft"))
+        End Using
+    End Sub
 
     <Fact>
     Public Sub J3_SafetyValidation_StartsChecksumExe_AndRestartsTheInterface()
@@ -184,9 +194,9 @@ Public Class JobTests
             Dim image = IO.Path.GetTempFileName
             IO.File.WriteAllText(image, "header KS01AA511C body")
             SetField(b.Frm, "fpath", New String() {image, Nothing, Nothing})
-            b.Click("BtnUpdate")
-            Assert.True(Bench.Until(Function() b.Link.Streams.ContainsKey(clsDeviceFDU500.ID_K10_FirmwareA) And Not b.Link.ProgMode))
-            Assert.Contains("KS01AA511C", Text.Encoding.ASCII.GetString(b.Link.Streams(clsDeviceFDU500.ID_K10_FirmwareA).ToArray))
+            b.ClickAndWaitFor("BtnUpdate", "Daten erfolgreich übertragen.")
+            Assert.False(b.Link.ProgMode)
+            Assert.Equal("header KS01AA511C body", Text.Encoding.ASCII.GetString(b.Link.Streams(clsDeviceFDU500.ID_K10_FirmwareA).ToArray))
         End Using
     End Sub
 
@@ -211,6 +221,21 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub J16_TestbenchAndK3_FollowTheDevice_K3GoesOffAfterFiveSeconds()
+        Using b As New Bench(role:=e_UserRole.EKSD_Service)
+            b.Click("btnTB")
+            Assert.True(Bench.Until(Function() b.Ctl(Of Button)("btnTB").Text = "Testbench - Off"))
+            b.Click("btnK3")
+            Assert.True(Bench.Until(Function() b.Ctl(Of Button)("btnK3").Text = "K3 - Off"))
+            Assert.Contains("K8 &HB73 1 0", b.Link.Requests)
+            Assert.True(Bench.Until(Function() b.Ctl(Of Button)("btnK3").Text = "K3 - On"))
+            Assert.Contains("K8 &HB73 0 0", b.Link.Requests)
+            b.Click("btnTB")
+            Assert.True(Bench.Until(Function() b.Ctl(Of Button)("btnTB").Text = "Testbench"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub J17_PassphraseIsWritten()
         Using b As New Bench
             b.Ctl(Of TextBox)("txtBxPassphrase").Text = "sesam-oeffne-dich"
@@ -223,8 +248,8 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub J18_CatalogueDevice_GetsItsHardwareConfiguration()
-        Using b As New Bench(online:=False)
+    Public Sub J18_CatalogueDevice_GetsItsHardwareConfiguration_AndRole8ItsDevPage()
+        Using b As New Bench(online:=False, role:=e_UserRole.DeveloperRole)
             b.WaitForMessage("Please select Hardware-configuration.")
             Assert.Equal(1, b.Ctl(Of TabControl)("TC").TabPages.Count)
             b.Ctl(Of ComboBox)("CbBxHWPara3").SelectedIndex = 3
@@ -232,6 +257,7 @@ Public Class JobTests
             Assert.Equal(3, b.Ctl(Of TabControl)("TC").TabPages.Count)
             Assert.Contains("W", b.Dev.Identification.HWConfigStr)
             Assert.Equal("2", b.Ctl(Of TextBox)("txtBxA001").Text)
+            Assert.Contains(b.Ctl(Of TabControl)("TC_Parameter").TabPages.Cast(Of TabPage), Function(p) p.Name = "TbPgDev")
         End Using
     End Sub
 

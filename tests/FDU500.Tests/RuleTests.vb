@@ -86,13 +86,14 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub OlderFirmwareImage_IsNotSent()
+    Public Sub OlderFirmwareImage_IsNotSent_AndProgrammingModeGoesOff()
         Using b As New Bench
             Dim image = IO.Path.GetTempFileName
             IO.File.WriteAllText(image, "header KS01AA510B body")
             b.Frm.GetType.GetField("fpath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(b.Frm, New String() {image, Nothing, Nothing})
             b.ClickAndWaitFor("BtnUpdate", "Same/old version found in device, Please try with upgraded version")
             Assert.False(b.Link.Streams.ContainsKey(clsDeviceFDU500.ID_K10_FirmwareA))
+            Assert.True(Bench.Until(Function() Not b.Link.ProgMode))
         End Using
     End Sub
 
