@@ -369,7 +369,7 @@ Partial Public Class frmDeviceFDU500
         TxtBxHWParaVisu.Visible = myDevice.CurrentUserRole <= 7
         BtnResetUserStat.Visible = True
         btnTB.Enabled = online
-        btnTB.Text = If(myDevice.TestbenchOn, "Testbench - Off", "Testbench")
+        btnTB.Text = If(myDevice.TestbenchOn, "TB - Off", "Testbench")
         btnK3.Enabled = online
         btnK3.Text = If(myDevice.K3On, "K3 - Off", "K3 - On")
 

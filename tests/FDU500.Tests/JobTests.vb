@@ -224,7 +224,7 @@ Public Class JobTests
     Public Sub J16_TestbenchAndK3_FollowTheDevice_K3GoesOffAfterFiveSeconds()
         Using b As New Bench(role:=e_UserRole.EKSD_Service)
             b.Click("btnTB")
-            Assert.True(Bench.Until(Function() b.Ctl(Of Button)("btnTB").Text = "Testbench - Off"))
+            Assert.True(Bench.Until(Function() b.Ctl(Of Button)("btnTB").Text = "TB - Off"))
             b.Click("btnK3")
             Assert.True(Bench.Until(Function() b.Ctl(Of Button)("btnK3").Text = "K3 - Off"))
             Assert.Contains("K8 &HB73 1 0", b.Link.Requests)
