@@ -193,6 +193,10 @@ Public Class clsDeviceBCU460
     Public Const ID_K5_OutputModulParas As Integer = 22
     Public Const ID_K5_InterfaceParas As Integer = 23
     Public Const ID_K5_FeatureParas As Integer = 24
+    ''' <summary>
+    ''' The K10 write stream of the passphrase.
+    ''' </summary>
+    Public Const ID_K10_Passphrase As Integer = 1
 
     Dim K9StreamLen As New Dictionary(Of UInt16, UInt16)
     Dim K9StreamReady As New Dictionary(Of UInt16, Boolean)
@@ -239,6 +243,7 @@ Public Class clsDeviceBCU460
     Public wrtParaActive As Boolean = False
     Public costumizeVariant As Integer
     Public K9_Passphrase() As Char = New Char() {}
+    Dim Passphrase As String = ""
 
     ''' <summary>
     ''' File layout: a "[Parameter]" line, then "infonumber;value" lines, then "[HWParas]" with its
@@ -279,8 +284,9 @@ Public Class clsDeviceBCU460
         Return 1
     End Function
     ''' <summary>
-    ''' Lists are cut or padded to their fixed size. Values go into slots by line position, not by
-    ''' infonumber, and lines beyond the list size are skipped by InitViewItem1.
+    ''' A list that the form has made keeps its size (57 or 58 application parameters, by
+    ''' firmware); a missing one is made with anz slots. Values go into slots by line position, not
+    ''' by infonumber, and lines beyond the list size are skipped by InitViewItem1.
     ''' </summary>
     Private Sub LoadArea(ByVal lines As List(Of String), ByVal head As String, ByVal nextHead As String, ByRef aList As clsListInfonumbers, ByVal anz As Integer, ByVal tag As Listtag)
         Dim ncontent() As String
@@ -288,8 +294,6 @@ Public Class clsDeviceBCU460
         Dim idxEnd As Integer = lines.IndexOf(nextHead)
         If IsNothing(aList) Then
             Init_ListInfonumbers(aList, anz, tag)
-        Else
-            ReDim Preserve aList.ViewItemInfonumber(Math.Max(anz, aList.getanz) - 1)
         End If
         For i As Integer = idxstart + 1 To idxEnd - 1
             ncontent = Split(lines(i), ";", 2)
@@ -330,7 +334,8 @@ Public Class clsDeviceBCU460
     End Function
     ''' <summary>
     ''' strCont always ends in one free slot. Each value is written into it and the array then grows
-    ''' by one, and SaveContent puts "[END]" into the last free slot.
+    ''' by one, and SaveContent puts "[END]" into the last free slot. The value is the one the
+    ''' dialog set for writing, else the base's (the device value, else the file value).
     ''' </summary>
     Private Sub WriteDEVvalue(ByVal K5Data As clsListInfonumbers, ByRef strCont() As String, ByVal paraArea As String)
         ' AnzMaxParas 95 plus five section headers plus "[END]" gives 101 lines. A header is added
@@ -343,7 +348,9 @@ Public Class clsDeviceBCU460
         If Not IsNothing(K5Data) Then
             For i = 0 To K5Data.ViewItemInfonumber.Length - 1
                 If K5Data.ViewItemInfonumber(i).DataValid Then
-                    strCont(strCont.Length - 1) = GetContent(K5Data, i)
+                    With K5Data.ViewItemInfonumber(i)
+                        strCont(strCont.Length - 1) = If(.Writedata = CType(32768, UInt16), GetContent(K5Data, i), .InfoNumber & ";" & .Writedata)
+                    End With
                     ReDim Preserve strCont(strCont.Length)
                 End If
             Next
@@ -391,6 +398,21 @@ Public Class clsDeviceBCU460
         End If
         MessageStateParaRW = "Error reading Ident-data"
         Return eStatePara.Abort
+    End Function
+
+    ''' <summary>
+    ''' The passphrase goes to K10 stream ID_K10_Passphrase, at the access level the caller set.
+    ''' </summary>
+    Public Function Startwritepassphrase(ByVal aPassphrase As String) As Boolean
+        Passphrase = aPassphrase
+        Need_ProgMode_ON = True
+        If StartReadInfoNrList(K5Identdata, ID_K5_Identdata, "") Then
+            StatePassphraseRW = eStatePara.Writing
+            Return True
+        End If
+        StatePassphraseRW = eStatePara.Abort
+        MessageStatePassphraseRW = "Error reading Ident-data"
+        Return False
     End Function
 
     Public Function StartReadOutputModulParas() As Boolean
@@ -658,13 +680,13 @@ Public Class clsDeviceBCU460
     ''' <summary>
     ''' The base decodes the frame and goes on with (or aborts) the name, PIN, parameter and
     ''' hardware writes. Here the temperature is added, and the parameter areas that wait for
-    ''' their write are resumed or aborted on the same COM access check.
+    ''' their write and the passphrase write are resumed or aborted on the same COM access check.
     ''' </summary>
     Public Overrides Sub DataExchangeResult(ByVal Result As Types.e_ErrorType, ByVal Data() As Byte)
         Dim tmp As String = "COM-Access to Device denied!"
         Dim baseWrites As Boolean = (StateKdNameRW = eStatePara.Writing) Or (StateParaRW = eStatePara.Writing) Or _
                 (StatePINRW = eStatePara.Writing) Or (StateHWParaRW = eStatePara.Writing)
-        Dim areaWrites As Boolean = AreaWaiting()
+        Dim areaWrites As Boolean = AreaWaiting() Or (StatePassphraseRW = eStatePara.Writing)
 
         MyBase.DataExchangeResult(Result, Data)
         If Not K1Data.DataValid Then Exit Sub
@@ -707,6 +729,7 @@ Public Class clsDeviceBCU460
                         If StateHWParaRW = eStatePara.Writing Then StateHWParaRW = eStatePara.WritingReady
                         If StatePINRW = eStatePara.Writing Then StatePINRW = eStatePara.WritingReady
                         If StateKdNameRW = eStatePara.Writing Then StateKdNameRW = eStatePara.WritingReady
+                        If StatePassphraseRW = eStatePara.Writing Then StatePassphraseRW = eStatePara.WritingReady
                     End If
 
                 End If
@@ -722,8 +745,8 @@ Public Class clsDeviceBCU460
 
 
                 ' Only one list is written per acknowledgement, in the priority name, PIN,
-                ' parameters, hardware parameters. A list with no changes leaves programming mode
-                ' immediately, which ends that write.
+                ' parameters, hardware parameters, passphrase. A list with no changes leaves
+                ' programming mode immediately, which ends that write.
                 If StateKdNameRW = eStatePara.Writing Then
                     prepareData(K5KundenName, numbers)
                     If numbers.Length > 0 Then
@@ -763,8 +786,8 @@ Public Class clsDeviceBCU460
                                     Need_ProgMode_ON = False
                                     myDataInterface.SetProgrammingMode(Me, Need_ProgMode_ON)
                                 End If
-                            Else
-
+                            ElseIf StatePassphraseRW = eStatePara.Writing Then
+                                myDataInterface.WriteK10_1(Me, ID_K10_Passphrase, 0, CUShort(Passphrase.Length), Passphrase, 16)
                             End If
 
                         End If
@@ -824,13 +847,15 @@ Public Class clsDeviceBCU460
     End Function
 
     ''' <summary>
-    ''' Ends every parameter area write that has not finished, with the reason for the form.
+    ''' Ends every parameter area write and the passphrase write that has not finished, with the
+    ''' reason for the form.
     ''' </summary>
     Protected Overrides Sub AbortWriting(message As String)
         If StateParaRW = eStatePara.WaitForWriting Or StateParaRW = eStatePara.Writing Then StateParaRW = eStatePara.Abort : MessageStateParaRW = message
         If StateParaInterfaceRW = eStatePara.WaitForWriting Or StateParaInterfaceRW = eStatePara.Writing Then StateParaInterfaceRW = eStatePara.Abort : MessageStateParaInterfaceRW = message
         If StateParaOutputModulRW = eStatePara.WaitForWriting Or StateParaOutputModulRW = eStatePara.Writing Then StateParaOutputModulRW = eStatePara.Abort : MessageStateParaOutputModulRW = message
         If StateParaFeatureRW = eStatePara.WaitForWriting Or StateParaFeatureRW = eStatePara.Writing Then StateParaFeatureRW = eStatePara.Abort : MessageStateParaFeatureRW = message
+        If StatePassphraseRW = eStatePara.Writing Then StatePassphraseRW = eStatePara.Abort : MessageStatePassphraseRW = message
         wrtParaActive = False
     End Sub
 
@@ -873,7 +898,8 @@ Public Class clsDeviceBCU460
                     If (StateKdNameRW = eStatePara.Writing) Or _
                         AreaWaiting() Or _
                         (StatePINRW = eStatePara.Writing) Or _
-                        (StateHWParaRW = eStatePara.Writing) Then
+                        (StateHWParaRW = eStatePara.Writing) Or _
+                        (StatePassphraseRW = eStatePara.Writing) Then
                         If bOK = False Then
                             MessageBox.Show("Different Device detected!" & vbLf & "Please read out data.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                             AbortWriting("Different Device detected!")
@@ -956,6 +982,15 @@ Public Class clsDeviceBCU460
         Else
             MyBase.ServiceRequestResponseResult(Result, TelType, Cmd, Para1, Para2, Data1, Data2, Data3)
         End If
+    End Sub
+    ''' <summary>
+    ''' The passphrase has been written and is held as the device's; programming mode is left.
+    ''' </summary>
+    Public Overrides Sub WriteK10_1_FSOE_Result(ByVal Result As Types.e_ErrorType, ByVal ID As UInt16, ByVal offset As UInt16, ByVal Anz As Byte)
+        If Result <> e_ErrorType.SUCCESS Then AbortWriting("Error Tel: " & Result.ToString) Else K9_Passphrase = Passphrase.ToCharArray
+        Need_ProgMode_ON = False
+        Need_Accesslevel = 0
+        myDataInterface.SetProgrammingMode(Me, Need_ProgMode_ON)
     End Sub
     Public Overrides Function GetK9_Counter_Stream_Status(ByVal StreamID As UInt16) As Boolean
         Return K9StreamReady.ContainsKey(StreamID) AndAlso K9StreamReady(StreamID)

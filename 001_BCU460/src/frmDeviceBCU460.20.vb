@@ -689,6 +689,27 @@ Partial Public Class frmDeviceBCU460
     Private Sub txtBxPassphrase_TextChanged(sender As Object, e As EventArgs) Handles txtBxPassphrase.TextChanged
         btnWritePassphrase.Enabled = txtBxPassphrase.Text <> "" And myDevice.Identification.BeOnline
     End Sub
+
+    ''' <summary>
+    ''' Writes the passphrase at access level 11 (customised version 4) or 255; TimerK5 waits for
+    ''' its end under RWPassphrase.
+    ''' </summary>
+    Private Sub btnWritePassphrase_Click(sender As Object, e As EventArgs) Handles btnWritePassphrase.Click
+        If CbBxHWPara8.SelectedIndex = 4 Then
+            myDevice.Need_Accesslevel = 11
+        Else
+            myDevice.Need_Accesslevel = 255
+        End If
+        Dim pwDlg As New frmPasswordDlg
+        pwDlg.Version = myDevice.Identification.FWString
+        pwDlg.ShowDialog()
+        If pwDlg.Match > 0 Then
+            myDevice.DevicePin = CUShort(pwDlg.Password)
+            myDevice.Startwritepassphrase(txtBxPassphrase.Text)
+            DataRW(RWPassphrase) = True
+            TimerK5.Enabled = True
+        End If
+    End Sub
 #End Region
 
 End Class

@@ -287,8 +287,8 @@ Partial Public Class frmDeviceBCU460
         Dim i As Integer
 
         ' Users from the Service role upward skip this check. Below it, a wrong PIN stops the
-        ' timer, drops every pending flag so nothing restarts it, resets the progress bar and
-        ' returns before any state is processed.
+        ' timer, drops every pending flag so nothing restarts it, resets the progress bar, unlocks
+        ' the tabs and returns before any state is processed.
         If myDevice.bWrongPin = True And myDevice.CurrentUserRole < e_UserRole.EK_Service Then
             TimerK5.Enabled = False
             myDevice.bWrongPin = False
@@ -299,6 +299,7 @@ Partial Public Class frmDeviceBCU460
             Me.Cursor = Cursors.Default
             ProgressBarUserStat.Value = 0
             ProgressBarUserStat.Visible = False
+            TC.Enabled = True
             MessageBox.Show(msg("WrongPin"))
             Exit Sub
         End If

@@ -150,6 +150,17 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub J14_Passphrase_IsWrittenToItsStream()
+        Using b As New Bench
+            b.Ctl(Of TextBox)("txtBxPassphrase").Text = "sesam-oeffne"
+            b.Click("btnWritePassphrase")
+            Assert.True(Bench.Until(Function() b.Link.Streams.ContainsKey(clsDeviceBCU460.ID_K10_Passphrase) And Not b.Link.ProgMode And b.Dev.StatePassphraseRW = clsDeviceBCU460.eStatePara.None))
+            Assert.Equal("sesam-oeffne", Text.Encoding.ASCII.GetString(b.Link.Streams(clsDeviceBCU460.ID_K10_Passphrase).ToArray))
+            Assert.Equal("sesam-oeffne", New String(b.Dev.K9_Passphrase))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub J15_ManualMode_SwitchesTheDeviceIntoManualModeAndBack()
         Using b As New Bench
             Assert.True(Bench.Until(Function() b.Ctl(Of Button)("BtnActivateHB").Enabled))
@@ -162,18 +173,31 @@ Public Class JobTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub J16_ProjectFile_SaveAndLoad()
-        Using b As New Bench
-            b.Ctl(Of TabControl)("TC").SelectedIndex = 1
-            b.Click("BtnParasRead")
-            Assert.True(Bench.Until(Function() b.Ctl(Of TextBox)("txtBxA001").Text = "50" And b.Dev.StateParaRW = clsDeviceBCU460.eStatePara.None))
+    <Theory>
+    <InlineData(True)>
+    <InlineData(False)>
+    Public Sub J16_ProjectFile_SavesTheEditedValues_AndLoadsThemBackIntoEveryArea(online As Boolean)
+        Using b As New Bench(online:=online)
+            If online Then
+                b.Ctl(Of TabControl)("TC").SelectedIndex = 1
+                b.Click("BtnParasRead")
+                Assert.True(Bench.Until(Function() b.Ctl(Of TextBox)("txtBxA001").Text = "50" And b.Dev.StateParaInterfaceRW = clsDeviceBCU460.eStatePara.None))
+            Else
+                b.Ctl(Of ComboBox)("CbBxHWPara3").SelectedIndex = 1
+                b.Click("BtnHWConfig")
+            End If
+            b.Ctl(Of TextBox)("txtBxA001").Text = "42"
+            b.Ctl(Of ComboBox)("CbBxParaIOI004").SelectedIndex = 1
             b.Click("BtnSave")
-            Dim file = IO.Path.Combine(b.Dev.Identification.sProjectFolder, "dev1.dev")
-            Assert.Contains("3110;50", IO.File.ReadAllLines(file))
+            Dim file = IO.File.ReadAllLines(IO.Path.Combine(b.Dev.Identification.sProjectFolder, "dev1.dev"))
+            Assert.Contains("3110;42", file)
+            Assert.Contains("4246;1", file)
             b.Ctl(Of TextBox)("txtBxA001").Text = "1"
+            b.Ctl(Of ComboBox)("CbBxParaIOI004").SelectedIndex = 0
             b.Click("BtnLoad")
-            Assert.Equal("50", b.Ctl(Of TextBox)("txtBxA001").Text)
+            Assert.Equal("42", b.Ctl(Of TextBox)("txtBxA001").Text)
+            Assert.Equal(1, b.Ctl(Of ComboBox)("CbBxParaIOI004").SelectedIndex)
+            Assert.DoesNotContain("Parameterdatei fehlerhaft.", b.Messages)
         End Using
     End Sub
 

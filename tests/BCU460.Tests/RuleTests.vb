@@ -16,6 +16,7 @@ Public Class RuleTests
             ChangeA001AndWrite(b)
             Assert.True(Bench.Until(Function() b.Messages.Contains("Falsche PIN!")))
             Assert.False(b.Dev.wrtParaActive)
+            Assert.True(b.Ctl(Of TabControl)("TC").Enabled)
         End Using
         Using b As New Bench
             b.Link.Info(4011) = 999
