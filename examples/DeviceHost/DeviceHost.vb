@@ -1,9 +1,10 @@
 ' Example host, not the real host application: it does the host's part for one device plug-in.
-' DeviceHost.exe <plug-in dll> [variant] [user role]
+' DeviceHost.exe <plug-in dll> [variant] [user role] [language de|en] [temperature unit K|C|F]
 ' It loads the plug-in, connects the DeviceLink stand-in with the start file named like the
 ' plug-in (BCU560.dll: BCU560.txt beside this program), gets the device by the stand-in's
-' identification (GetNewDevice(variant) when that finds none or there is no start file), opens
-' the plug-in's form and sends the online and login messages. It reports no dongle key.
+' identification (GetNewDevice(variant) when that finds none or there is no start file), hands it
+' the temperature unit, opens the plug-in's form, sets its language and sends the online and login
+' messages. It reports no dongle key.
 
 Module DeviceHost
     ''' <summary>Prints each call the plug-in makes into the host.</summary>
@@ -38,6 +39,8 @@ Module DeviceHost
         Console.WriteLine("Plug-in " & info.Name & ", " & info.Variants.Length & " variants")
         Dim variantNr = If(args.Length > 1, CInt(args(1)), 0)
         Dim role = If(args.Length > 2, CInt(args(2)), e_UserRole.WS_Service)
+        Dim lang = If(args.Length > 3 AndAlso args(3) = "en", clsDLLMLSupport.eLanguage.en, clsDLLMLSupport.eLanguage.Deutsch)
+        Dim unit = If(args.Length > 4, "KCF".IndexOf(args(4)), e_Temp_Unit.Celsius)
 
         Dim startFile = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Path.GetFileNameWithoutExtension(args(0)) & ".txt")
         Dim link As DeviceLink.clsDeviceLink = Nothing
@@ -57,13 +60,14 @@ Module DeviceHost
             dev.InterfaceTyp = link.GetInterfaceType
         End If
         dev.CurrentUserRole = role
-        dev.TempAnz = New clsTempAnz With {.Unit = e_Temp_Unit.Celsius, .UnitText = "°C"}
+        dev.TempAnz = New clsTempAnz With {.Unit = unit, .UnitText = {"K", "°C", "°F"}(unit)}
         dev.Identification.sProjectFolder = project
         dev.Identification.sDeviceKey = found.key
         dev.Identification.BeOnline = link IsNot Nothing
 
         Dim frm = tool.GetNewForm("1", dev)
         frm.Show()
+        CType(frm, iSetLanguage).SetLanguage(lang)
         dev.SendMessage2Device(0, e_MessageId.OFFLINE_ONLINE_STATUS, 0, 0)
         dev.SendMessage2Device(0, e_MessageId.LOGIN_CHANGED, 0, e_Key_Typ.none)
         Application.Run(frm)
