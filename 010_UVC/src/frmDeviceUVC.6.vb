@@ -320,6 +320,7 @@ Partial Public Class frmDeviceUVC
                 column += 1
             End If
         Next
+        changeLabel(aGroupBox)
     End Sub
 
     ''' <summary>

@@ -162,6 +162,8 @@ Public Class RuleTests
             b.Dev.TempAnz.Unit = e_Temp_Unit.Kelvin
             b.Dev.SendMessage2Device(0, e_MessageId.TEMPERATURE_DISPLAY_CHANGED, 0, 0)
             Assert.Equal({"313", "288", "[K] Maximale Temperatur"}, {value(4393), value(4394), label(4393)})
+            b.Frm.Width += 40
+            Assert.Equal("[K] Maximale Temperatur", label(4393))
         End Using
     End Sub
 End Class
