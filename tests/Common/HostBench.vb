@@ -31,6 +31,9 @@ Public MustInherit Class HostBench
             IO.File.WriteAllText(tmp, IO.File.ReadAllText(startFile) & extraStartLines & vbLf)
             startFile = tmp
         End If
+        ' Mono's file dialog falls back to the desktop folder when its last folder (a deleted test folder) is
+        ' gone, and warns in a message box of its own, in which the dialog then hangs, when that is missing.
+        IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         AddHandler Answerer.Tick, AddressOf AnswerDialogs
         Answerer.Start()
         Link = New clsDeviceLink(startFile)
