@@ -226,6 +226,7 @@ Public Class clsDeviceFCU500
                 ' 2982 - 2732 = 250, which becomes 25.
                 If Not bDelta Then temperature = temperature - 2732
                 result_temperature = temperature \ 10
+                If Math.Abs(temperature) Mod 10 >= 5 Then result_temperature += Math.Sign(temperature)
             Case e_Temp_Unit.Fahrenheit
                 ' A difference is taken from 0 °C. The result is in hundredths: 2982 * 18 - 45967 =
                 ' 7709, which rounds to 77.

@@ -439,12 +439,12 @@ Partial Public Class frmDeviceFDU500
             GrpBxErrors1.Width = TbPgStat_ges.Width - 2 * PanelOffset
 
             BtnReadStat.Location = New Point(PanelOffset, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
-            ' Save sits to the right of Read and Reset to the right of Save. The progress bar is
-            ' placed after the Save button's position.
+            ' Save sits to the right of Read, Reset to the right of Save and the progress bar to the
+            ' right of Reset.
             BtnSaveStat.Location = New Point(BtnReadStat.Location.X + PanelOffset + BtnReadStat.Width, BtnReadStat.Location.Y)
             btnResetStat.Location = New Point(BtnSaveStat.Location.X + PanelOffset + BtnSaveStat.Width, BtnReadStat.Location.Y)
-            ProgressBarStat.Location = New Point(PanelOffset + BtnSaveStat.Width + BtnSaveStat.Location.X, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
-            ProgressBarStat.Width = TbPgStat_ges.Width - 4 * PanelOffset - BtnReadStat.Width - BtnSaveStat.Width
+            ProgressBarStat.Location = New Point(PanelOffset + btnResetStat.Width + btnResetStat.Location.X, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
+            ProgressBarStat.Width = TbPgStat_ges.Width - 5 * PanelOffset - BtnReadStat.Width - BtnSaveStat.Width - btnResetStat.Width
         End If
         Try
             If Not IsNothing(myDevice) Then

@@ -2354,6 +2354,7 @@ Public Class clsDeviceUVC
                         temperature = (temperature - (2732))
                     End If
 
+                    result_temperature = Math.Abs(temperature) Mod 10
                     If result_temperature >= 5 Then
                         result_temperature = 1
                     Else

@@ -250,13 +250,14 @@ Partial Public Class frmDeviceUVC
 
     ''' <summary>
     ''' The device gives the extreme temperatures (texts "] ...") in °C: they are shown in TempAnz's unit
-    ''' through clc_temp, as the live temperature is, and the box is relabelled with that unit.
+    ''' through clc_temp, as the live temperature is, and the box is relabelled with that unit. A value
+    ''' outside clc_temp's raw range (such as the no-value marker 32768) is shown as the list gives it.
     ''' </summary>
     Private Sub ShowMaxValues(myList As clsDeviceUVC.clsListInfonumbers, edits As clsDeviceUVC.clsListEditVisuItems, box As Control)
         ShowList(myList, edits, box, AddressOf GetMaxValueText)
         For Each item As clsViewItemInfonumber In myList.ViewItemInfonumber
             Dim tenthsOfKelvin As Integer = item.Userdata * 10 + 2732
-            If item.DataValid And GetMaxValueText(item.InfoNumber).StartsWith("]") Then edits.SetEdit(item.InfoNumber, myDevice.clc_temp(tenthsOfKelvin \ 256, tenthsOfKelvin Mod 256, False))
+            If item.DataValid And tenthsOfKelvin >= 0 And tenthsOfKelvin <= UInt16.MaxValue And GetMaxValueText(item.InfoNumber).StartsWith("]") Then edits.SetEdit(item.InfoNumber, myDevice.clc_temp(tenthsOfKelvin \ 256, tenthsOfKelvin Mod 256, False))
         Next
         changeLabel(box)
     End Sub

@@ -49,6 +49,9 @@ Public Class JobTests
             Assert.True(b.Dev.K1Data.EingangStart And b.Dev.K1Data.EingangGasMin And b.Dev.K1Data.AusgangReglerfreigabe)
             Assert.Equal("08", b.Ctl(Of RichTextBox)("RTBxAnzeige").Text)
             Assert.Equal("800", b.Ctl(Of RichTextBox)("RTBxTemp").Text)
+            ' 10737 tenths of a Kelvin are 800.5 °C, rounded to 801.
+            b.Link.Frames(1)(21) = &HF1
+            Assert.True(Bench.Until(Function() b.Ctl(Of RichTextBox)("RTBxTemp").Text = "801"))
             ' Bus input SPS (bit 8) lights its lamp beside the flame signal.
             b.Link.Frames(1)(22) = 8
             Dim lamp = Function() CType(b.Ctl(Of PictureBox)("PictureBox2").Image, Bitmap).GetPixel(229 + 28 + 7, 187 + 7).ToArgb

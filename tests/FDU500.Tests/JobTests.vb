@@ -149,6 +149,7 @@ Public Class JobTests
     Public Sub J14_SaveProtocol_HandsParametersAndStatisticsToTheHost_AlsoInRole8()
         Using b As New Bench(role:=e_UserRole.DeveloperRole)
             Assert.False(b.Ctl(Of Button)("BtnSaveStat").Bounds.IntersectsWith(b.Ctl(Of Button)("btnResetStat").Bounds))
+            Assert.True(b.Ctl(Of ProgressBar)("ProgressBarStat").Left >= b.Ctl(Of Button)("btnResetStat").Right)
             b.Click("BtnSaveStat")
             Assert.Contains("SAVE_PROTOCOL_FILE", b.HostCalls)
             Assert.Contains(b.Dev.ParameterContent, Function(l) l.StartsWith("I058 Kontakt Mode 2. Relais:"))

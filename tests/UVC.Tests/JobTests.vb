@@ -28,7 +28,7 @@ Public Class JobTests
             Assert.Equal(11, b.Ctl(Of ComboBox)("cbBxBetriebsStatus").SelectedIndex)
             Assert.Equal("3", b.Ctl(Of ComboBox)("CbbxGeraeteStatus").Text)
             Assert.Equal(230, b.Dev.K1Data.Netzspannung)
-            Assert.Equal(22, b.Dev.K1Data.Temperature)
+            Assert.Equal(23, b.Dev.K1Data.Temperature)
         End Using
     End Sub
 
@@ -185,7 +185,7 @@ Public Class JobTests
             b.FileName = IO.Path.Combine(b.Dev.Identification.sProjectFolder, "log.csv")
             btn("btnSave").PerformClick()
             Assert.True(Bench.Until(Function() IO.File.Exists(b.FileName) AndAlso IO.File.ReadAllLines(b.FileName).Length > 2))
-            Assert.EndsWith(";230;3;11;22;0;1;1;75;70;1;1;0;", IO.File.ReadAllLines(b.FileName)(1))
+            Assert.EndsWith(";230;3;11;23;0;1;1;75;70;1;1;0;", IO.File.ReadAllLines(b.FileName)(1))
             btn("btnLoad").PerformClick()
             Assert.True(Bench.Until(Function() live.Series("UV-Signal (Sensor)").Points.Count > 0))
             Assert.Equal(75.0, live.Series("Stromsignal (out)").Points(0).YValues(0))

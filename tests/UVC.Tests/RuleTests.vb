@@ -96,8 +96,9 @@ Public Class RuleTests
     Public Sub Temperature_TenthsOfKelvinInTheChosenUnit()
         Dim dev = CType(New clsDeviceTool().GetNewDevice(0), clsDeviceUVC)
         dev.TempAnz.Unit = e_Temp_Unit.Celsius
-        Assert.Equal(22S, dev.clc_temp(&HB, &H8E, False))
-        Assert.Equal(-10S, dev.clc_temp(&HA, &H48, False))
+        ' °C rounds half away from zero: 2958 gives 22.6 °C, 2627 gives -10.5 °C.
+        Assert.Equal(23S, dev.clc_temp(&HB, &H8E, False))
+        Assert.Equal(-11S, dev.clc_temp(&HA, &H43, False))
         dev.TempAnz.Unit = e_Temp_Unit.Fahrenheit
         Assert.Equal(77S, dev.clc_temp(&HB, &HA6, False))
         dev.TempAnz.Unit = e_Temp_Unit.Kelvin
@@ -150,6 +151,8 @@ Public Class RuleTests
     <Fact>
     Public Sub TemperatureUnit_ConvertsAndRelabelsTheExtremeTemperaturesOnly()
         Using b As New Bench
+            ' A refused info number keeps the list's no-value marker, which has no temperature.
+            b.Link.Info.Remove(4394)
             b.Click("BtnReadUserStat")
             Dim label = Function(nr As UShort) b.Dev.UserMaxValueEdit.EditVisuItems(b.Dev.UserMaxValueEdit.GetItemNdx(nr)).Label.Text
             Assert.True(Bench.Until(Function() b.Dev.UserMaxValueEdit.GetItemNdx(4395) >= 0 AndAlso label(4393) = "[°C] Maximale Temperatur"))
@@ -158,10 +161,10 @@ Public Class RuleTests
             Assert.Equal("[°F] Maximale Temperatur", label(4393))
             Assert.Equal("[V] Maximale Spannung", label(4395))
             Dim value = Function(nr As UShort) b.Dev.UserMaxValueEdit.EditVisuItems(b.Dev.UserMaxValueEdit.GetItemNdx(nr)).Edit.Text
-            Assert.Equal({"104", "59", "231"}, {value(4393), value(4394), value(4395)})
+            Assert.Equal({"104", "32768", "231"}, {value(4393), value(4394), value(4395)})
             b.Dev.TempAnz.Unit = e_Temp_Unit.Kelvin
             b.Dev.SendMessage2Device(0, e_MessageId.TEMPERATURE_DISPLAY_CHANGED, 0, 0)
-            Assert.Equal({"313", "288", "[K] Maximale Temperatur"}, {value(4393), value(4394), label(4393)})
+            Assert.Equal({"313", "32768", "[K] Maximale Temperatur"}, {value(4393), value(4394), label(4393)})
             b.Frm.Width += 40
             Assert.Equal("[K] Maximale Temperatur", label(4393))
         End Using
