@@ -79,7 +79,11 @@ Public Class Rig
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each p As Process In Started
-            If Not p.HasExited Then p.Kill()
+            ' A process may end between the check and the kill; Mono then throws.
+            Try
+                If Not p.HasExited Then p.Kill()
+            Catch ex As ComponentModel.Win32Exception
+            End Try
             p.WaitForExit(5000)
         Next
     End Sub
