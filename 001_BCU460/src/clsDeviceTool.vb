@@ -98,9 +98,9 @@ Public Class clsDeviceTool
                 myDevice.Identification.NetzwerkName = ""
             Case 4
                 myDevice.Identification.HWVariante = "460"
-                ' Type and subtype are written as plain numbers here. A nonzero subtype is
+                ' The subtype is written as a plain number here. A nonzero subtype is
                 ' what GetNewDeviceByIdent maps back to slot 4, 9 or 14.
-                myDevice.Identification.Geraetetyp = 1
+                myDevice.Identification.Geraetetyp = clsDeviceBCU460.e_Geraeteart.Bo
                 myDevice.Identification.GeraeteSubtyp = 1
                 myDevice.Identification.InternalName = ""
                 myDevice.Identification.DefaultName = "BCU460"
@@ -187,9 +187,9 @@ Public Class clsDeviceTool
                 ' These tests are not exclusive. If the hardware string contains more than one
                 ' of the markers, the last matching one decides the slot. If it contains none,
                 ' variantInfo is left as the caller passed it, but a device is still returned.
-                If IdentData.HWVariante.Contains("460") Then variantInfo = vDeviceToolInfo.Variants(_v)
-                If IdentData.HWVariante.Contains("465") Then variantInfo = vDeviceToolInfo.Variants(5 + _v)
-                If IdentData.HWVariante.Contains("480") Then variantInfo = vDeviceToolInfo.Variants(10 + _v)
+                If Not IsNothing(IdentData.HWVariante) AndAlso IdentData.HWVariante.Contains("460") Then variantInfo = vDeviceToolInfo.Variants(_v)
+                If Not IsNothing(IdentData.HWVariante) AndAlso IdentData.HWVariante.Contains("465") Then variantInfo = vDeviceToolInfo.Variants(5 + _v)
+                If Not IsNothing(IdentData.HWVariante) AndAlso IdentData.HWVariante.Contains("480") Then variantInfo = vDeviceToolInfo.Variants(10 + _v)
                 ' The device takes the caller's identification object as given rather than the
                 ' preset values.
                 myDevice.Identification = IdentData
