@@ -17,11 +17,11 @@ Partial Public Class frmDeviceBCU460
             CbBxA101.SelectedIndex < 57 Then
             ' If any listed F001/F003 row accepts the output index, nothing happens; otherwise the
             ' user is asked to reset the output to 0.
-            If (CbBxF001.SelectedIndex = 0 And cbbxA10x.SelectedIndex < 48 And cbbxA10x.SelectedIndex > 53) Or
+            If (CbBxF001.SelectedIndex = 0 And (cbbxA10x.SelectedIndex < 48 Or cbbxA10x.SelectedIndex > 53)) Or
                 (CbBxF003.SelectedIndex = 0 And cbbxA10x.SelectedIndex > 37 And cbbxA10x.SelectedIndex < 54) Or
-                (CbBxF001.SelectedIndex = 0 And cbbxA10x.SelectedIndex < 48 And cbbxA10x.SelectedIndex > 53) Or (CbBxF003.SelectedIndex = 1 And cbbxA10x.SelectedIndex < 54) Or
-                (CbBxF001.SelectedIndex = 0 And cbbxA10x.SelectedIndex < 48 And cbbxA10x.SelectedIndex > 53) Or (CbBxF003.SelectedIndex = 2 And (cbbxA10x.SelectedIndex = 0 Or cbbxA10x.SelectedIndex > 37)) Or
-                (CbBxF001.SelectedIndex = 0 And cbbxA10x.SelectedIndex < 48 And cbbxA10x.SelectedIndex > 53) Or (CbBxF003.SelectedIndex = 3 And cbbxA10x.SelectedIndex < 57) Or
+                (CbBxF001.SelectedIndex = 0 And (cbbxA10x.SelectedIndex < 48 Or cbbxA10x.SelectedIndex > 53)) Or (CbBxF003.SelectedIndex = 1 And cbbxA10x.SelectedIndex < 54) Or
+                (CbBxF001.SelectedIndex = 0 And (cbbxA10x.SelectedIndex < 48 Or cbbxA10x.SelectedIndex > 53)) Or (CbBxF003.SelectedIndex = 2 And (cbbxA10x.SelectedIndex = 0 Or cbbxA10x.SelectedIndex > 37)) Or
+                (CbBxF001.SelectedIndex = 0 And (cbbxA10x.SelectedIndex < 48 Or cbbxA10x.SelectedIndex > 53)) Or (CbBxF003.SelectedIndex = 3 And cbbxA10x.SelectedIndex < 57) Or
                 (CbBxF001.SelectedIndex = 1 And cbbxA10x.SelectedIndex < 57) Or
                 (CbBxF003.SelectedIndex = 0 And cbbxA10x.SelectedIndex > 37 And cbbxA10x.SelectedIndex < 54) Or
                 (CbBxF001.SelectedIndex = 1 And cbbxA10x.SelectedIndex < 57) Or (CbBxF003.SelectedIndex = 1 And cbbxA10x.SelectedIndex < 54) Or
@@ -32,11 +32,11 @@ Partial Public Class frmDeviceBCU460
                 (CbBxF001.SelectedIndex = 2 And cbbxA10x.SelectedIndex <> 53) Or (CbBxF003.SelectedIndex = 1 And cbbxA10x.SelectedIndex < 54) Or
                 (CbBxF001.SelectedIndex = 2 And cbbxA10x.SelectedIndex <> 53) Or (CbBxF003.SelectedIndex = 2 And (cbbxA10x.SelectedIndex = 0 Or cbbxA10x.SelectedIndex > 37)) Or
                 (CbBxF001.SelectedIndex = 2 And cbbxA10x.SelectedIndex <> 53) Or (CbBxF003.SelectedIndex = 3 And cbbxA10x.SelectedIndex < 57) Or
-                (CbBxF001.SelectedIndex = 3 And cbbxA10x.SelectedIndex < 48 And cbbxA10x.SelectedIndex > 52) Or
+                (CbBxF001.SelectedIndex = 3 And (cbbxA10x.SelectedIndex < 48 Or cbbxA10x.SelectedIndex > 52)) Or
                 (CbBxF003.SelectedIndex = 0 And cbbxA10x.SelectedIndex > 37 And cbbxA10x.SelectedIndex < 54) Or
-                (CbBxF001.SelectedIndex = 3 And cbbxA10x.SelectedIndex < 48 And cbbxA10x.SelectedIndex > 52) Or (CbBxF003.SelectedIndex = 1 And cbbxA10x.SelectedIndex < 54) Or
-                (CbBxF001.SelectedIndex = 3 And cbbxA10x.SelectedIndex < 48 And cbbxA10x.SelectedIndex > 52) Or (CbBxF003.SelectedIndex = 2 And (cbbxA10x.SelectedIndex = 0 Or cbbxA10x.SelectedIndex > 37)) Or
-                (CbBxF001.SelectedIndex = 3 And cbbxA10x.SelectedIndex < 48 And cbbxA10x.SelectedIndex > 52) Or (CbBxF003.SelectedIndex = 3 And cbbxA10x.SelectedIndex < 57) Then
+                (CbBxF001.SelectedIndex = 3 And (cbbxA10x.SelectedIndex < 48 Or cbbxA10x.SelectedIndex > 52)) Or (CbBxF003.SelectedIndex = 1 And cbbxA10x.SelectedIndex < 54) Or
+                (CbBxF001.SelectedIndex = 3 And (cbbxA10x.SelectedIndex < 48 Or cbbxA10x.SelectedIndex > 52)) Or (CbBxF003.SelectedIndex = 2 And (cbbxA10x.SelectedIndex = 0 Or cbbxA10x.SelectedIndex > 37)) Or
+                (CbBxF001.SelectedIndex = 3 And (cbbxA10x.SelectedIndex < 48 Or cbbxA10x.SelectedIndex > 52)) Or (CbBxF003.SelectedIndex = 3 And cbbxA10x.SelectedIndex < 57) Then
 
             ElseIf showMessageResult("F001: " & CbBxF001.Text & ",     F003: " & CbBxF003.Text, "Error: " & lblA10x.Text & " = " & cbbxA10x.Text, lblA10x.Text & " will be modified to " & 0 & ".", Nothing) Then
                 SetIndex(cbbxA10x, 0)
