@@ -148,6 +148,7 @@ Partial Public Class frmDeviceBCU460
                 ' With dongle access the dialog was never shown, yet its Password is still
                 ' assigned to DevicePin.
                 myDevice.DevicePin = thePasswordDlg.Password
+                thePasswordDlg.Dispose()
 
                 DataRW(0) = prepareParasToWrite(myDevice.K5Paras)
                 DataRW(17) = prepareParasToWrite(myDevice.K5InterfaceParas)
@@ -219,6 +220,8 @@ Partial Public Class frmDeviceBCU460
                         myDevice.K5FeatureParas.ViewItemInfonumber(i).DataValid = True 'reset
                     End If
                 Next
+                thePasswordDlg.Dispose()
+                Exit Sub
             End If
         End If
 
@@ -497,6 +500,7 @@ Partial Public Class frmDeviceBCU460
             DataRW(2) = True
             TimerK5.Enabled = True
         End If
+        thePasswordDlg.Dispose()
     End Sub
     Private Sub btnResetStat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnResetStat.Click
         If DataRW(3) Then Exit Sub
@@ -555,6 +559,7 @@ Partial Public Class frmDeviceBCU460
             DataRW(4) = True
             TimerK5.Enabled = True
         End If
+        thePasswordDlg.Dispose()
     End Sub
 #End Region
 #Region "MenuItem: Hardwareparameter"
