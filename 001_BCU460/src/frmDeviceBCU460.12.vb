@@ -38,7 +38,7 @@ Partial Public Class frmDeviceBCU460
             lblA066.Visible = False
             lblA066b.Visible = False
             If CbBxHWPara8.SelectedIndex <> 4 And (CbbxA006.SelectedIndex = 2 Or CbbxA006.SelectedIndex = 3 Or CbbxA006.SelectedIndex = 6) Then
-                If CDbl(txtBxA066.Text) <= 250 Then
+                If IsNumeric(txtBxA066.Text) AndAlso CDbl(txtBxA066.Text) <= 250 Then
                     txtBxA066.Visible = True
                     lblA066.Visible = True
                     lblA066b.Visible = True
@@ -144,9 +144,9 @@ Partial Public Class frmDeviceBCU460
             Exit Sub
         ElseIf CbbxA041.SelectedIndex = 1 Then
             Exit Sub
-        ElseIf CbbxA049.SelectedIndex <> 1 Then
+        ElseIf CbbxA041.SelectedIndex <> 1 Then
             If showMessageResult("I020: " & CbBxParaIOI020.Text, "Error: " & LblA041.Text & " = " & CbbxA041.Text, LblA041.Text & " will be modified to " & 1 & ".", Nothing) Then
-                CbbxA049.SelectedIndex = 1
+                CbbxA041.SelectedIndex = 1
             End If
         End If
     End Sub
@@ -330,6 +330,7 @@ Partial Public Class frmDeviceBCU460
             cbbxP78_SelectedIndexChanged_1(Me, System.EventArgs.Empty)
 
         Catch ex As Exception
+            MessageBox.Show("updateA078: " & ex.Message)
         End Try
     End Sub
 
@@ -572,6 +573,7 @@ Partial Public Class frmDeviceBCU460
             ' This reselects the current A074 value in the rebuilt list and runs A074_changed.
             cbbxA074_SelectedIndexChanged_1(Me, System.EventArgs.Empty)
         Catch ex As Exception
+            MessageBox.Show("updateA074: " & ex.Message)
         End Try
     End Sub
     Private Sub cbbxA074_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbbxA074_dyn.SelectedIndexChanged
