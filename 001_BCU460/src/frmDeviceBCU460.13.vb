@@ -50,7 +50,7 @@ Partial Public Class frmDeviceBCU460
                 lblA139.Visible = True
                 lblA139b.Visible = True
             Else
-                txtBxA139.Enabled = False
+                txtBxA139.Visible = False
                 lblA139.Visible = False
                 lblA139b.Visible = False
             End If
