@@ -245,14 +245,22 @@ Partial Public Class frmDeviceBCU460
         Dim result As Boolean = True
         ' All four sets are always validated. Messages appear only for CurrentUserRole 8 or
         ' higher, and result stays False once any set fails.
-        If Not validate_Paras(Me.myDevice.K5Paras) Then result = False
-        If result = False And Me.myDevice.CurrentUserRole >= 8 Then MessageBox.Show("Parameter not OK! Check application parameter.")
-        If Not validate_Paras(Me.myDevice.K5InterfaceParas) Then result = False
-        If result = False And Me.myDevice.CurrentUserRole >= 8 Then MessageBox.Show("Parameter not OK! Check interface parameter.")
-        If Not validate_Paras(Me.myDevice.K5FeatureParas) Then result = False
-        If result = False And Me.myDevice.CurrentUserRole >= 8 Then MessageBox.Show("Parameter not OK! Check feature parameter.")
-        If Not validate_Paras(Me.myDevice.K5OutputModulParas) Then result = False
-        If result = False And Me.myDevice.CurrentUserRole >= 8 Then MessageBox.Show("Parameter not OK! Check outputmodule parameter.")
+        If Not validate_Paras(Me.myDevice.K5Paras) Then
+            result = False
+            If Me.myDevice.CurrentUserRole >= 8 Then MessageBox.Show("Parameter not OK! Check application parameter.")
+        End If
+        If Not validate_Paras(Me.myDevice.K5InterfaceParas) Then
+            result = False
+            If Me.myDevice.CurrentUserRole >= 8 Then MessageBox.Show("Parameter not OK! Check interface parameter.")
+        End If
+        If Not validate_Paras(Me.myDevice.K5FeatureParas) Then
+            result = False
+            If Me.myDevice.CurrentUserRole >= 8 Then MessageBox.Show("Parameter not OK! Check feature parameter.")
+        End If
+        If Not validate_Paras(Me.myDevice.K5OutputModulParas) Then
+            result = False
+            If Me.myDevice.CurrentUserRole >= 8 Then MessageBox.Show("Parameter not OK! Check outputmodule parameter.")
+        End If
 
 
         Return result
@@ -506,20 +514,19 @@ Partial Public Class frmDeviceBCU460
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles BtnLoad.Click
         ClearParameter()
         Dim myFolder As String = Me.myDevice.Identification.sProjectFolder
+        ' Flags are cleared before the folder check and LoadContent, so afterwards they show which
+        ' sets came from the file.
+        Me.myDevice.K5Paras.ProjectdataLoaded = False
+        Me.myDevice.K5InterfaceParas.ProjectdataLoaded = False
+        Me.myDevice.K5FeatureParas.ProjectdataLoaded = False
+        Me.myDevice.K5OutputModulParas.ProjectdataLoaded = False
         If My.Computer.FileSystem.DirectoryExists(myFolder) Then
 
             Dim myFile As String = myFolder + "\" + Me.myDevice.Identification.sDeviceKey + ".dev"
-            ' Flags are cleared before LoadContent, so afterwards they show which sets came from
-            ' the file. When the folder does not exist they keep their earlier values for the
-            ' check further down.
-            Me.myDevice.K5Paras.ProjectdataLoaded = False
-            Me.myDevice.K5InterfaceParas.ProjectdataLoaded = False
-            Me.myDevice.K5FeatureParas.ProjectdataLoaded = False
-            Me.myDevice.K5OutputModulParas.ProjectdataLoaded = False
             Me.myDevice.LoadContent(myFile)
             Try
-                ' The hardware set is prepared first. Any exception in these steps aborts the rest
-                ' and shows the corrupt-file message.
+                ' The hardware set is prepared first. Any exception in these steps aborts the rest,
+                ' shows the corrupt-file message and clears the flags.
                 Me.prepareDatafromFile(myDevice.K5HWParas)
                 Me.prepareDatafromFile(myDevice.K5InterfaceParas)
                 Me.prepareDatafromFile(myDevice.K5Paras)
@@ -534,6 +541,10 @@ Partial Public Class frmDeviceBCU460
 
             Catch ex As Exception
                 MessageBox.Show(msg("msgcorParaFile"))
+                Me.myDevice.K5Paras.ProjectdataLoaded = False
+                Me.myDevice.K5InterfaceParas.ProjectdataLoaded = False
+                Me.myDevice.K5FeatureParas.ProjectdataLoaded = False
+                Me.myDevice.K5OutputModulParas.ProjectdataLoaded = False
             End Try
 
         End If
