@@ -61,8 +61,9 @@ Partial Public Class frmDeviceBCU460
             pctBxMain.Image = My.Resources.Rentafen_Logo_farbig_PPT_Web
             pctBxMain.Width = 200
             pctBxMain.Height = 62
-            ' The x value depends only on the logo width: 200+15 = 215.
-            pctBxMain.Location = New Point(pctBxMain.Width + PanelOffset, PanelOffset)
+            ' Right-aligned by the status panel width. With a width of 385 this gives x =
+            ' 385-200-15 = 170.
+            pctBxMain.Location = New Point(grpBxPrStatus2.Width - pctBxMain.Width - PanelOffset, PanelOffset)
             pctBxMain.Visible = True
         End If
 
