@@ -140,8 +140,8 @@ Partial Public Class frmDeviceBCU460
             ' applies when the hardware text holds more than one of "460", "465" and "480". For
             ' 460 the allowed A006 indices are 0, 3 and 6 whatever I004 is. Hardware text that
             ' matches none of the three allows only 0.
-            If Me.TxtBxHWPara1.Text.Contains("460") And Me.CbbxA006.SelectedIndex <> 0 And Me.CbbxA006.SelectedIndex <> 3 And Me.CbbxA006.SelectedIndex <> 6 Then
-                If Me.CbbxA006.SelectedIndex <> 0 Then
+            If Me.TxtBxHWPara1.Text.Contains("460") Then
+                If Me.CbbxA006.SelectedIndex <> 0 And Me.CbbxA006.SelectedIndex <> 3 And Me.CbbxA006.SelectedIndex <> 6 Then
                     If showMessageResult("BCU" & Me.TxtBxHWPara1.Text.ToString, "Error: " & Me.LblA006.Text & " = " & Me.CbbxA006.Text, Me.LblA006.Text & " will be modified to " & 0 & ".") Then Me.SetIndex(Me.CbbxA006, 0)
                 End If
             ElseIf Me.TxtBxHWPara1.Text.Contains("465") Then
@@ -223,7 +223,7 @@ Partial Public Class frmDeviceBCU460
         ' Returning when both combos already show the same text stops the two handlers from
         ' calling each other. The full combo's handler sets the dyn index, which fires this
         ' handler again, and this test ends the chain here.
-        If (CbBxParaIOI040.SelectedItem.ToString = CbBxParaIOI040_dyn.SelectedItem.ToString) Then Exit Sub
+        If Not IsNothing(CbBxParaIOI040.SelectedItem) AndAlso (CbBxParaIOI040.SelectedItem.ToString = CbBxParaIOI040_dyn.SelectedItem.ToString) Then Exit Sub
         Dim sItem As String = CbBxParaIOI040_dyn.SelectedItem.ToString
         ' Mapping back is by text. If there is no match, the full combo keeps its value.
         For i As Integer = 0 To Me.CbBxParaIOI040.Items.Count - 1
@@ -328,7 +328,7 @@ Partial Public Class frmDeviceBCU460
     Private Sub CbBxParaIOI020_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CbBxParaIOI020_dyn.SelectedIndexChanged
         If IsNothing(CbBxParaIOI020_dyn.SelectedItem) Then Exit Sub
 
-        If (CbBxParaIOI020.SelectedItem.ToString = CbBxParaIOI020_dyn.SelectedItem.ToString) Then Exit Sub
+        If Not IsNothing(CbBxParaIOI020.SelectedItem) AndAlso (CbBxParaIOI020.SelectedItem.ToString = CbBxParaIOI020_dyn.SelectedItem.ToString) Then Exit Sub
         Dim sItem As String = CbBxParaIOI020_dyn.SelectedItem.ToString
         For i As Integer = 0 To Me.CbBxParaIOI020.Items.Count - 1
             If CbBxParaIOI020.Items(i).ToString = sItem Then
