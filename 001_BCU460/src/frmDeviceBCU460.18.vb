@@ -20,7 +20,7 @@ Partial Public Class frmDeviceBCU460
         ' exactly as they were.
         If (CbBxParaIOI020.SelectedIndex = -1 Or CbBxF001.SelectedIndex = -1 Or CbBxF002.SelectedIndex = -1 _
              Or CbBxF004.SelectedIndex = -1 Or CbBxF006.SelectedIndex = -1 Or CbBxF003.SelectedIndex = -1 _
-             Or CbBxHWPara8.SelectedIndex = -1) Then Exit Sub
+             Or CbBxHWPara8.SelectedIndex = -1 Or CbBxF005.SelectedIndex = -1) Then Exit Sub
 
         ' Clearing drops each _dyn selection to -1. The handler calls at the end put it back.
         CbBxParaIOI061_dyn.Items.Clear()
