@@ -356,8 +356,8 @@ Partial Public Class frmDeviceBCU460
                 End If
 
             ' The test order assumes these list lengths: the fifth and sixth lists are no longer
-            ' than the third, the third is no longer than the terminal inputs (14), and the
-            ' terminal inputs are no longer than the fourth. A branch indexes a list at row i only
+            ' than the third, and the third is no longer than the terminal inputs (14). The fourth
+            ' is checked against its own count on the terminal-input rows. A branch indexes a list at row i only
             ' after a shorter list has run out, so changing the relative lengths makes an index go
             ' out of range.
             Case 5
@@ -369,7 +369,7 @@ Partial Public Class frmDeviceBCU460
                     ElseIf i < strListIN2.Count Then
                         dgvProccessValue.Rows.Add(strListTerminIN(i), strListTerminOut(i), strListIN2(i), strListOut2(i), "", "")
                     ElseIf i < strListTerminIN.Count Then
-                        dgvProccessValue.Rows.Add(strListTerminIN(i), strListTerminOut(i), "", strListOut2(i), "", "")
+                        dgvProccessValue.Rows.Add(strListTerminIN(i), strListTerminOut(i), "", If(i < strListOut2.Count, strListOut2(i), ""), "", "")
                     ElseIf i < strListOut2.Count Then
                         dgvProccessValue.Rows.Add("", strListTerminOut(i), "", strListOut2(i), "", "")
                     Else
@@ -484,24 +484,23 @@ Partial Public Class frmDeviceBCU460
     End Sub
 
     ''' <summary>
-    ''' This is the same grid as the user statistics page, but without the zero-size guards. The
-    ''' height must be at least PanelOffset * 5 plus the button height, or the UInt16 conversion
-    ''' throws OverflowException.
+    ''' This is the same grid as the user statistics page, but without the zero-size guards. A
+    ''' height below PanelOffset * 5 plus the button height gives group boxes of height 0.
     ''' </summary>
     Private Sub TbPgStat_ges_Resize(sender As Object, e As EventArgs) Handles TbPgStat_ges.Resize
 
 
         Dim lHeightGroupBoxes As UInt16
-        lHeightGroupBoxes = (TbPgStat_ges.Height - PanelOffset * 5 - BtnReadStat.Height) / 3
+        lHeightGroupBoxes = Math.Max(0, (TbPgStat_ges.Height - PanelOffset * 5 - BtnReadStat.Height) / 3)
         Dim lWidthGroupBoxTotal As UInt16
-        lWidthGroupBoxTotal = TbPgStat_ges.Width - PanelOffset * 2
+        lWidthGroupBoxTotal = Math.Max(0, TbPgStat_ges.Width - PanelOffset * 2)
         Dim lWidthGroupBoxHalf As UInt16
-        lWidthGroupBoxHalf = lWidthGroupBoxTotal / 2 - PanelOffset
+        lWidthGroupBoxHalf = Math.Max(0, lWidthGroupBoxTotal / 2 - PanelOffset)
         Dim lxPostionGroupBox2Half As UInt16
         lxPostionGroupBox2Half = PanelOffset * 3 + lWidthGroupBoxHalf
         If Not PanelOffset = 0 Then
             ' This repeats the height from the first calculation above. Both must stay identical.
-            lHeightGroupBoxes = (TbPgStat_ges.Height - PanelOffset * 5 - BtnReadStat.Height) / 3
+            lHeightGroupBoxes = Math.Max(0, (TbPgStat_ges.Height - PanelOffset * 5 - BtnReadStat.Height) / 3)
 
             GrpBxCounter1.Height = lHeightGroupBoxes
             GrpBxCounter1.Width = lWidthGroupBoxHalf
@@ -527,9 +526,9 @@ Partial Public Class frmDeviceBCU460
             BtnSaveStat.Location = New Point(BtnReadStat.Location.X + PanelOffset + BtnReadStat.Width, BtnReadStat.Location.Y)
             btnResetStat.Location = New Point(BtnSaveStat.Location.X + PanelOffset + BtnSaveStat.Width, BtnReadStat.Location.Y)
 
-            ' The x position is computed from the Save button's position and width.
-            ProgressBarStat.Location = New Point(PanelOffset + BtnSaveStat.Width + BtnSaveStat.Location.X, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
-            ProgressBarStat.Width = TbPgStat_ges.Width - (PanelOffset * 4) - BtnReadStat.Width - BtnSaveStat.Width
+            ' The x position is computed from the Reset button's position and width.
+            ProgressBarStat.Location = New Point(PanelOffset + btnResetStat.Width + btnResetStat.Location.X, TbPgStat_ges.Height - PanelOffset - BtnReadStat.Height)
+            ProgressBarStat.Width = TbPgStat_ges.Width - (PanelOffset * 5) - BtnReadStat.Width - BtnSaveStat.Width - btnResetStat.Width
         End If
         Try
             If Not IsNothing(myDevice) Then 'In simulation an hex file must be imported. In that case no object is generated
