@@ -365,8 +365,8 @@ Partial Public Class frmDeviceBCU460
         End Select
     End Function
     ''' <summary>
-    ''' VB Select Case does not fall through. Cases 11, 12 and 14..19 have empty bodies, so they
-    ''' leave the Select and return -1, not 4. Any unlisted value also returns -1.
+    ''' Values 0, 8, 9 and 10 map to 0..3, values 11 to 22 map to 4, and 23 and 24 map to 1 and
+    ''' 2. Any unlisted value returns -1.
     ''' </summary>
     Private Function clc_index_ParaKlemmeXy(ByVal ParaVal As Integer)
         Select Case ParaVal
@@ -374,15 +374,15 @@ Partial Public Class frmDeviceBCU460
             Case 8 : Return 1
             Case 9 : Return 2
             Case 10 : Return 3
-            Case 11
-            Case 12
+            Case 11 : Return 4
+            Case 12 : Return 4
             Case 13 : Return 4
-            Case 14
-            Case 15
-            Case 16
-            Case 17
-            Case 18
-            Case 19
+            Case 14 : Return 4
+            Case 15 : Return 4
+            Case 16 : Return 4
+            Case 17 : Return 4
+            Case 18 : Return 4
+            Case 19 : Return 4
             Case 20 : Return 4
             Case 21 : Return 4
             Case 22 : Return 4
