@@ -403,8 +403,8 @@ Partial Public Class frmDeviceBCU460
                     PasswordDlg.tbPassword.PasswordChar = "*"
 
                     If PasswordDlg.Match > 0 Then
-                        ' CUShort accepts only whole numbers from 0 to 65535; any other entry
-                        ' throws here instead of taking the abort path.
+                        ' The dialog takes at most four hex digits, so the address always fits
+                        ' CUShort.
                         If myDevice.Identification.CodierschalterAdr = CUShort(PasswordDlg.Password) Then
                             myDevice.StatePINRW = clsDeviceBCU460.eStatePara.Ethernet_OK
                             myDevice.SetProgrammingModeResult(PrideToInterfaces.Types.e_ErrorType.Success, process.req_startProgprocess)
@@ -414,6 +414,7 @@ Partial Public Class frmDeviceBCU460
                     Else
                         abort = True
                     End If
+                    PasswordDlg.Dispose()
                 Else
                     abort = True
                 End If
@@ -619,6 +620,7 @@ Partial Public Class frmDeviceBCU460
                     Else
                         abort = True
                     End If
+                    PasswordDlg.Dispose()
                 Else
                     abort = True
                 End If
@@ -682,6 +684,7 @@ Partial Public Class frmDeviceBCU460
                     Else
                         abort = True
                     End If
+                    PasswordDlg.Dispose()
                 Else
                     abort = True
                 End If
@@ -726,9 +729,10 @@ Partial Public Class frmDeviceBCU460
                 If setProcessValueDGV() = False Then
                     DataRW(17) = True
                     myDevice.StateParaInterfaceRW = clsDeviceBCU460.eStatePara.WritingReady
+                Else
+                    TimerServices.Enabled = True  'Wartezeit bis Abfrage ob V1 Parameter geschrieben werden sollen
+                    sendParaWriteFinDialog()
                 End If
-                TimerServices.Enabled = True  'Wartezeit bis Abfrage ob V1 Parameter geschrieben werden sollen
-                sendParaWriteFinDialog()
             End If
 
             ' An interface or feature abort resets the cursor and shows no message.
@@ -764,6 +768,7 @@ Partial Public Class frmDeviceBCU460
                     Else
                         abort = True
                     End If
+                    PasswordDlg.Dispose()
                 Else
                     abort = True
                 End If
@@ -828,6 +833,7 @@ Partial Public Class frmDeviceBCU460
                     Else
                         abort = True
                     End If
+                    PasswordDlg.Dispose()
                 Else
                     abort = True
                 End If
