@@ -312,7 +312,7 @@ Partial Public Class frmDeviceBCU500
             End If
         Next
 
-        AnzBytes = myDevice.RalravioCounterEdit.GetAnz - 1
+        AnzBytes = myDevice.RalravioCounterEdit.GetAnz
         For i = AnzBytes To AnzBytes + myDevice.RalravioStatEdit.GetAnz - 1
             If Not IsNothing(myDevice.RalravioStatEdit.EditVisuItems(i - AnzBytes)) Then
                 myDevice.K5Stat.InitViewItem(i, myDevice.RalravioStatEdit.EditVisuItems(i - AnzBytes).Infonumber, 2, 1, 0.0#, 0, 65535, 5, 0)
@@ -459,7 +459,7 @@ Partial Public Class frmDeviceBCU500
             End If
         Next
 
-        AnzBytes = myDevice.UserCounterEdit.GetAnz - 1
+        AnzBytes = myDevice.UserCounterEdit.GetAnz
         For i = AnzBytes To AnzBytes + myDevice.UserStatEdit.GetAnz - 1
             If Not IsNothing(myDevice.UserStatEdit.EditVisuItems(i - AnzBytes)) Then
                 myDevice.K5UserStat.InitViewItem(i, myDevice.UserStatEdit.EditVisuItems(i - AnzBytes).Infonumber, 2, 1, 0.0#, 0, 65535, 5, 0)
@@ -587,19 +587,19 @@ Partial Public Class frmDeviceBCU500
             myDevice.K5PowerModulStat.InitViewItem(i, 3896 + i, 2, 1, 0.0#, 0, 65535, 5, 0) 'Historie
         Next
         For i = 0 To 1
-            myDevice.K5PowerModulStat.InitViewItem(i, 4255 + i, 2, 1, 0.0#, 0, 65535, 5, 0) 'Historie
+            myDevice.K5PowerModulStat.InitViewItem(i + 6, 4255 + i, 2, 1, 0.0#, 0, 65535, 5, 0) 'Historie
         Next
 
         For i = 0 To 1
-            myDevice.K5PowerModulStat.InitViewItem(i, 4263 + i, 2, 1, 0.0#, 0, 65535, 5, 0) 'Historie
+            myDevice.K5PowerModulStat.InitViewItem(i + 8, 4263 + i, 2, 1, 0.0#, 0, 65535, 5, 0) 'Historie
         Next
 
         For i = 0 To 1
-            myDevice.K5PowerModulStat.InitViewItem(i, 3908 + i, 2, 1, 0.0#, 0, 65535, 5, 0) 'Historie
+            myDevice.K5PowerModulStat.InitViewItem(i + 10, 3908 + i, 2, 1, 0.0#, 0, 65535, 5, 0) 'Historie
         Next
 
         For i = 0 To 11
-            myDevice.K5PowerModulStat.InitViewItem(i, 3914 + i, 2, 1, 0.0#, 0, 65535, 5, 0) 'Historie
+            myDevice.K5PowerModulStat.InitViewItem(i + 12, 3914 + i, 2, 1, 0.0#, 0, 65535, 5, 0) 'Historie
         Next
 
         ArrangeEdits(myDevice.PowerModulCounterEdit, GrpBxPowerModul)
@@ -609,7 +609,7 @@ Partial Public Class frmDeviceBCU500
             myDevice.Init_ListInfonumbers(myDevice.K5KundenName, 10)
         End If
 
-        For i = 0 To 10
+        For i = 0 To 9
             myDevice.K5KundenName.InitViewItem(i, 3886 + i, 2, 1, 0.0#, 0, 65535, 5, 0) 'Kundenname
         Next
 
