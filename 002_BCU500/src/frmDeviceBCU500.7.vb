@@ -331,8 +331,14 @@ Partial Public Class frmDeviceBCU500
             objGraphics.FillEllipse(System.Drawing.Brushes.White, GetLeftPos("K1Data.AusgangKlappeZu"), GetTopPos("K1Data.AusgangKlappeZu"), 16, 16)
             objGraphics.FillEllipse(System.Drawing.Brushes.White, GetLeftPos("K1Data.AusgangKlappeZuend"), GetTopPos("K1Data.AusgangKlappeZuend"), 16, 16)
 
+            objGraphics.Dispose()
+
             ' PictureBox1 keeps the base picture, and the painted copy goes to PictureBox2.
+            Dim oldImage As System.Drawing.Image = PictureBox2.Image
             PictureBox2.Image = bmp
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBox1.Image Then
+                oldImage.Dispose()
+            End If
 
         End If
 
