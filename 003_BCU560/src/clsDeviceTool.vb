@@ -244,15 +244,15 @@ Public Class clsDeviceTool
                 ' exclusive, so if HWVariante contains more than one of the numbers, the last
                 ' match wins. If none match, variantInfo is left as passed in, but the device is
                 ' still returned.
-                If IdentData.HWVariante.Contains("560") Then
+                If Not IsNothing(IdentData.HWVariante) AndAlso IdentData.HWVariante.Contains("560") Then
                     variantInfo = Me.vDeviceToolInfo.Variants(IdentData.Geraetetyp)
                 End If
 
-                If IdentData.HWVariante.Contains("565") Then
+                If Not IsNothing(IdentData.HWVariante) AndAlso IdentData.HWVariante.Contains("565") Then
                     variantInfo = Me.vDeviceToolInfo.Variants(4 + IdentData.Geraetetyp)
                 End If
 
-                If IdentData.HWVariante.Contains("580") Then
+                If Not IsNothing(IdentData.HWVariante) AndAlso IdentData.HWVariante.Contains("580") Then
                     variantInfo = Me.vDeviceToolInfo.Variants(8 + IdentData.Geraetetyp)
                 End If
 
