@@ -149,7 +149,7 @@ Partial Public Class frmDeviceBCU560
         aTextBox.ForeColor = Color.Black
         ' "??" is the marker this function writes into an empty field. A field still holding it
         ' fails again until the user types a value. The And here evaluates both sides.
-        ValidateTxtBx = (aTextBox.Text <> "" And aTextBox.Text <> "??")
+        ValidateTxtBx = (aTextBox.Text <> "" And aTextBox.Text <> "??") AndAlso IsNumeric(aTextBox.Text)
         If (ValidateTxtBx) Then
             ValidateTxtBx = myDevice.K5Paras.ValidateUserData(iNr, CDbl(aTextBox.Text))
         End If
