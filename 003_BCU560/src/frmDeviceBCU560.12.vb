@@ -87,15 +87,19 @@ Partial Public Class frmDeviceBCU560
         If Not CbbxP80.Enabled Then CbbxP80.SelectedIndex = 1
     End Sub
     ''' <summary>
-    ''' Empty text returns False without a message. Non-numeric text makes CInt throw instead of
-    ''' returning False. Decimals are rounded, e.g. "2.5" becomes 2.
+    ''' Empty text returns False without a message. Non-numeric text also returns False without a
+    ''' message. Decimals are rounded, e.g. "2.5" becomes 2.
     ''' </summary>
     Private Function Check_textBox(ByRef aBox As TextBox) As Boolean
         Dim number As Integer
         Check_textBox = False
         If aBox.Text <> "" Then
             Check_textBox = True
-            number = CInt(aBox.Text)
+            Try
+                number = CInt(aBox.Text)
+            Catch ex As InvalidCastException
+                Return False
+            End Try
             ' Only negative values are rejected. The box gets focus so the user can correct it.
             If number < 0 Then
                 MessageBox.Show("Parametervalue is missing")
