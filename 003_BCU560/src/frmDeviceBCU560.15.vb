@@ -549,7 +549,7 @@ Partial Public Class frmDeviceBCU560
         ' Breaks the loop between the two handlers. Setting cbbxP78.SelectedIndex below raises
         ' cbbxP78_SelectedIndexChanged_1, which selects the same text here, and this check then
         ' returns.
-        If cbbxP78.SelectedItem.ToString = cbbxP78_dyn.SelectedItem.ToString Then Exit Sub
+        If Not IsNothing(cbbxP78.SelectedItem) AndAlso cbbxP78.SelectedItem.ToString = cbbxP78_dyn.SelectedItem.ToString Then Exit Sub
 
         Dim myDevType As String = cbbxP78_dyn.SelectedItem.ToString
         Dim i As Integer
