@@ -14,6 +14,7 @@ Partial Public Class frmDeviceBCU560
     Private Sub BtnHBOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnHBOK.Click
 
         IncHBCnt()
+        CurrentHBCmd = 0
         If GrpBxHBModeSoll.Enabled Then
             BtnHBBack.Tag = 0
             If RBtnAnlaufAnsteuern.Checked Then
@@ -32,9 +33,10 @@ Partial Public Class frmDeviceBCU560
                 myDevice.myDataInterface.ServiceK8EnhancedRequest(myDevice, 10, &H8002, 5, &H1, HBMasterAdr, HBCounter, 4, 0, 0, 0, 0, 0, 0) 'request START
             End If
         End If
-        ' No IncHBCnt runs between the request above and the one below, so both carry the same
-        ' HBCounter value.
+        ' After a request above, IncHBCnt runs again before the request below, so it carries
+        ' its own HBCounter value.
         If RBtnKlappeJustieren.Checked And CbBxKlappeJust.Enabled Then
+            If GrpBxHBModeSoll.Enabled Then IncHBCnt()
             ' Tag 1 tells BtnHBBack_Click that the next Back click ends the damper adjustment
             ' (command 8 or 3, then re-enables the combo) instead of restoring the mode group.
             BtnHBBack.Tag = 1
@@ -58,7 +60,6 @@ Partial Public Class frmDeviceBCU560
             End Select
 
         End If
-        CurrentHBCmd = 0
 
     End Sub
 
@@ -696,23 +697,25 @@ Partial Public Class frmDeviceBCU560
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnLoad.Click
         Dim akt_ProjPath As String = myDevice.Identification.sProjectFolder
 
+        myDevice.K5Paras.ProjectdataLoaded = False
         If My.Computer.FileSystem.DirectoryExists(akt_ProjPath) Then
             ClearParameter()
             ' The file is <project folder>\<device key>.dev.
             akt_ProjPath = akt_ProjPath & "\" & myDevice.Identification.sDeviceKey & ".dev"
 
-            ' Cleared before loading so the check below reflects only this load. If the folder is
-            ' missing, this step is skipped along with the load.
+            ' Cleared before loading so the check below reflects only this load. It is also
+            ' cleared before the folder check, so a missing folder leaves it unset.
             myDevice.K5Paras.ProjectdataLoaded = False
             myDevice.LoadContent(akt_ProjPath)
 
-            ' Hardware parameters are prepared before K5Paras. A parse error only shows a message;
-            ' the loaded flag still decides what follows.
+            ' Hardware parameters are prepared before K5Paras. A parse error shows a message and
+            ' clears the loaded flag, which decides what follows.
             Try
                 prepareDatafromFile(myDevice.K5HWParas)
                 prepareDatafromFile(myDevice.K5Paras)
             Catch ex As Exception
                 MessageBox.Show(msg("msgcorParaFile"))
+                myDevice.K5Paras.ProjectdataLoaded = False
             End Try
 
 
