@@ -217,7 +217,7 @@ Partial Public Class frmDeviceBCU560
         ArrangeEdits(myDevice.PowerModulCounterEdit, GrpBxPowerModul)
 
         If (IsNothing(myDevice.K5KundenName)) Then myDevice.Init_ListInfonumbers(myDevice.K5KundenName, 10, clsDeviceBCU560.Listtag.KdName)
-        For index = 0 To 10
+        For index = 0 To 9
             myDevice.K5KundenName.InitViewItem(index, 3886 + index, 2, 1, 0, 0, 65535, 5, 0)
         Next
 
