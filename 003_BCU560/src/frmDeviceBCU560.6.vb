@@ -127,7 +127,7 @@ Partial Public Class frmDeviceBCU560
             If ChckBxMenoxHB.Checked Then Return Brushes.Aqua
         End If
         If aName = "K1Data.BusMenox" Then
-            If (myDevice.K1Data.Bus_Eingang_0 And &H20) = &H20 Then Return Brushes.Lime
+            If (myDevice.K1Data.Bus_Eingang_0 And &H20) = &H20 Then Return Brushes.LimeGreen
             If ChckBxMenoxHB.Checked Then Return Brushes.Aqua
         End If
         If aName = "K1Data.BusKlappeAUF" Then
