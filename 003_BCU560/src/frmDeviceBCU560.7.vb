@@ -387,7 +387,10 @@ Partial Public Class frmDeviceBCU560
             g.FillEllipse(Brushes.White, GetLeftPos("K1Data.AusgangKlappeZu"), GetTopPos("K1Data.AusgangKlappeZu"), 16.0F, 16.0F)
             g.FillEllipse(Brushes.White, GetLeftPos("K1Data.AusgangKlappeZuend"), GetTopPos("K1Data.AusgangKlappeZuend"), 16.0F, 16.0F)
 
+            g.Dispose()
+            Dim oldImage As Image = PictureBox2.Image
             PictureBox2.Image = bmp
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBox1.Image Then oldImage.Dispose()
         End If
 
     End Sub
