@@ -22,11 +22,11 @@ Partial Public Class frmDeviceBCU560
                     End If
 
                     val_global = myList.ViewItemInfonumber(i).Userdata
+                    val_act = 0
                     If val_global >= 0 Then
                         ' A negative Userdata does not reach val_act, so that entry is shown with
-                        ' the value left from the previous entry, or 0 for the first. A value
-                        ' above 65535 throws an OverflowException here, and the Catch then ends
-                        ' the whole pass.
+                        ' 0, not with the value of another entry. A value above 65535 throws an
+                        ' OverflowException here, and the Catch then ends the whole pass.
                         val_act = val_global
                     End If
 
