@@ -105,6 +105,13 @@ Public Class ClsMonitorSerial
                 Me.myDataInterface.CommInterface.CommInterface = Me.myComInterface
                 If Not Me.myComInterface.Open = e_ErrorType.True Then
                     'HERE no error erase if open problem 
+                    MessageBox.Show("Error opening serial port")
+                    Exit Sub
+                End If
+            ElseIf Me.MonitorState = eMonitorState.MONITOR_STOP Then
+                If Not Me.myComInterface.Open = e_ErrorType.True Then
+                    MessageBox.Show("Error opening serial port")
+                    Exit Sub
                 End If
             End If
             ' From FOUND the idle loop is still running, so only the state is reset, without a
@@ -127,7 +134,7 @@ Public Class ClsMonitorSerial
         End If
     End Sub
     ''' <summary>
-    ''' Only closes the port. MonitorState is not changed here.
+    ''' Closes the port and sets MonitorState to STOP.
     ''' </summary>
     Public Sub StopMonitor() Implements iConnectionMonitor.StopMonitor
         If Not IsNothing(Me.myDataInterface) Then
@@ -135,6 +142,7 @@ Public Class ClsMonitorSerial
                 Case eMonitorState.MONITOR_STOP
                 Case Else
                     Me.myDataInterface.CommInterface.CommInterface.Close()
+                    Me.MonitorState = eMonitorState.MONITOR_STOP
             End Select
         End If
     End Sub
@@ -575,6 +583,11 @@ Public Class ClsMonitorSerial
                             Me.myDataInterface.SetProgrammingMode(Me, False)
                         End If
 
+                    Else
+                        MessageBox.Show("Error during Transfer (Devicename)")
+                        Me.ChangeSerialDevState = eChangeSerialDevState.ChangeSerialDev_NONE
+                        Me.ChangeSerialDevTarget.Geraetename = Me.ChangeSerialDevTarget.Geraetename_copy
+                        Me.myDataInterface.SetProgrammingMode(Me, False)
                     End If
                 End If
 
@@ -642,12 +655,15 @@ Public Class ClsMonitorSerial
                     Next
 
                     ' The reply arrives in WriteInfoNumbers_ID_Result. If the call fails at once,
-                    ' the parameters are restored from CommParameters_copy.
+                    ' the parameters are restored from CommParameters_copy and the flow ends.
                     If Me.myDataInterface.WriteInfoNumbers_ID(Me, Me.ID_NetParas, sndContents) = e_ErrorType.True Then
                     Else
                         For NetParaIdx As Integer = 0 To Me.ChangeSerialDevTarget.CommParameters.Length - 1
                             Me.ChangeSerialDevTarget.CommParameters(NetParaIdx) = Me.ChangeSerialDevTarget.CommParameters_copy(NetParaIdx)
                         Next
+                        MessageBox.Show("Error during Transfer (Infonumbers)")
+                        Me.ChangeNetworkParasState = eChangeNetworkParasState.ChangeNetworkParas_NONE
+                        Me.myDataInterface.SetProgrammingMode(Me, False)
 
                     End If
                 Else
@@ -705,7 +721,7 @@ Public Class ClsMonitorSerial
                         ' Cuts the vbNullChar padding at the first Chr(0), so ActualIdentification
                         ' gets the bare name.
                         Dim Index As Integer = Me.ChangeSerialDevTarget.NetzwerkName.IndexOf(Chr(0))
-                        Me.ChangeSerialDevTarget.NetzwerkName = Me.ChangeSerialDevTarget.NetzwerkName.Remove(Index, Me.ChangeSerialDevTarget.NetzwerkName.Length - Index)
+                        If Index >= 0 Then Me.ChangeSerialDevTarget.NetzwerkName = Me.ChangeSerialDevTarget.NetzwerkName.Remove(Index, Me.ChangeSerialDevTarget.NetzwerkName.Length - Index)
 
                         Me.ActualIdentification.NetzwerkName = Me.ChangeSerialDevTarget.NetzwerkName
 
