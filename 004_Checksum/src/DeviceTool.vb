@@ -176,12 +176,14 @@ Public Class clsDeviceTools
                 If variantNumber = -1 Then
                     Return mDeviceTool.DeviceTool
                 Else
-                    ' Only the first variant's number is compared, so a tool whose requested
-                    ' number sits at a later index is not returned. Variants must hold at least
-                    ' one entry when a number is given.
-                    If mDeviceTool.Variants(0).VariantNumber = variantNumber Then
-                        Return mDeviceTool.DeviceTool
-                    End If
+                    ' Every variant's number is compared, so a tool is returned whatever index
+                    ' holds the requested number. Variants must not be Nothing when a number is
+                    ' given.
+                    For iVariant As Integer = 0 To mDeviceTool.Variants.Length - 1
+                        If mDeviceTool.Variants(iVariant).VariantNumber = variantNumber Then
+                            Return mDeviceTool.DeviceTool
+                        End If
+                    Next
                 End If
             End If
         Next
