@@ -89,8 +89,7 @@ Public Class clsDataInterfaceChipCom
     Private Const ID_K10_0 As Integer = 10000 'schreiben Länge
     Private Const ID_K10_1 As Integer = 11000 'schreiben Inhalt
     ''' <summary>
-    ''' Replies to IDs from 30000 and 40000 upward match no branch in ServiceResponse; the
-    ''' client receives them only through RX.
+    ''' Replies to IDs from 30000 and 40000 upward reach the client only through RX.
     ''' </summary>
     Private Const ID_K10_0_ext As Integer = 30000 'schreiben Länge
     Private Const ID_K10_1_ext As Integer = 40000 'schreiben Inhalt
@@ -646,9 +645,9 @@ Public Class clsDataInterfaceChipCom
         myClient = client
 
         ' orgText is ByRef, so the caller's string is shortened to nMax characters as well.
-        ' Characters are removed at position nMax - 1.
+        ' Characters are removed from position nMax on.
         While orgText.Length > nMax
-            orgText = orgText.Remove(nMax - 1, 1)
+            orgText = orgText.Remove(nMax, 1)
         End While
 
         MerkerK10.ID = ID
@@ -657,13 +656,13 @@ Public Class clsDataInterfaceChipCom
         MerkerK10.iMax = nMax
         MerkerK10.Text = orgText
 
-        ReDim MerkerK10.TextBytes(nn)
+        ReDim MerkerK10.TextBytes(Offset + nn)
 
-        ' orgText needs at least nn characters, and each character code must be below 256,
-        ' because CByte throws OverflowException otherwise. TextBytes has nn + 1 elements, and
-        ' the last one stays 0.
+        ' orgText needs at least Offset + nn characters, and each character code must be below
+        ' 256, because CByte throws OverflowException otherwise. TextBytes has Offset + nn + 1
+        ' elements, the block sits at index Offset as in orgText, and the last one stays 0.
         For i As Integer = 0 To nn - 1
-            MerkerK10.TextBytes(i) = CByte(AscW(orgText(i)))
+            MerkerK10.TextBytes(Offset + i) = CByte(AscW(orgText(Offset + i)))
         Next
 
         MerkerK10.iState = 1
@@ -1475,15 +1474,15 @@ Public Class clsDataInterfaceChipCom
             ' IDs 20100 to 20104 each carry up to four characters of the device name.
             If (ID >= IdentGeraeteName_Anf) And (ID <= IdentGeraeteName_End) Then
                 '**** Gerätename
-                i = RXDaten(2) + 256 * RXDaten(1)  'SerienNr.
-                lWert = RXDaten(4) + 256 * RXDaten(3)  'SerienNr.
-
                 ' On a 0x82 reply the firmware string becomes the name and the chain ends.
                 If (RXDaten(0) = &H82) Then
                     Identifikation.Geraetename = Identifikation.FWString
                     myClient.IdentResult(ServiceResult, Identifikation)
                     Return
                 End If
+
+                i = RXDaten(2) + 256 * RXDaten(1)  'SerienNr.
+                lWert = RXDaten(4) + 256 * RXDaten(3)  'SerienNr.
 
                 ' Both words 0x8000 with byte 5 equal to 18 switch to reading the name as K9
                 ' text ID 5, handled in the 9000 and 9100 ranges of ServiceResponse.
@@ -1733,10 +1732,15 @@ Public Class clsDataInterfaceChipCom
             End If
 
         Catch ex As Exception
-            ' Any exception in the chain is shown in a message box with the ID and the first
-            ' four reply bytes. No further request is issued, and IdentResult is not called
-            ' from here.
-            MessageBox.Show("Setidentification:" & ID.ToString + "0:" & RXDaten(0).ToString + "1:" & RXDaten(1).ToString + "2:" & RXDaten(2).ToString + "3:" & RXDaten(3).ToString)
+            ' Any exception in the chain is shown in a message box with the ID and, when the
+            ' reply has them, the first four reply bytes. No further request is issued, and
+            ' the client gets IdentResult with the data collected so far.
+            If RXDaten.Length >= 4 Then
+                MessageBox.Show("Setidentification:" & ID.ToString + "0:" & RXDaten(0).ToString + "1:" & RXDaten(1).ToString + "2:" & RXDaten(2).ToString + "3:" & RXDaten(3).ToString)
+            Else
+                MessageBox.Show("Setidentification:" & ID.ToString)
+            End If
+            myClient.IdentResult(Types.e_ErrorType.Rx_to_short, Identifikation)
 
         End Try
 
@@ -1969,6 +1973,9 @@ Public Class clsDataInterfaceChipCom
                 para_adr = RXDaten(0) - 1
                 If Not para_adr + 2 = RXDaten.Length Then
                     reset_K9_0 = True
+                    build_K9_0_telegramm(length_id, Lenstr1)
+                    ServiceResult = myCommInterface.ServiceRequest(Me, Lenstr1, 0, ID_K9_0 + length_id)
+                    Return
                 End If
                 For j = 1 To para_adr
                     If ((Not RXDaten(j) = 0) And length_id = 5) Then Identifikation.Geraetename = Identifikation.Geraetename & ChrW(RXDaten(j))
@@ -2136,7 +2143,7 @@ Public Class clsDataInterfaceChipCom
         End If
 
         If ((ID > ID_K5) And (ID <= 5999)) Then
-            Dim shortID As Byte
+            Dim shortID As UInt16
 
             shortID = ID - ID_K5
 
@@ -2175,7 +2182,7 @@ Public Class clsDataInterfaceChipCom
                 Return
             End If
 
-            Dim shortID As Byte
+            Dim shortID As UInt16
             shortID = ID - ID_K6
 
             If ServiceResult = Types.e_ErrorType.No_Communication Or ServiceResult = Types.e_ErrorType.Rx_to_short Then
@@ -2308,6 +2315,11 @@ Public Class clsDataInterfaceChipCom
             End If
 
             Return
+        End If
+
+        ' A reply to a text content write releases MerkerK10 for the next write.
+        If (ID > ID_K10_1_ext) And (ID <= ID_K10_1_ext + 9999) Then
+            MerkerK10.iState = 0
         End If
 
         If ID = ID_IdleService Then
