@@ -38,7 +38,13 @@ Module modCommon
                 Return True
             Finally
                 If bShowMsg Then MsgBox(msg("ApplicationRunning"), MsgBoxStyle.Critical+ MsgBoxStyle.OkOnly)
-                If bAppActivate Then AppActivate(System.Diagnostics.Process.GetProcessesByName(System.Diagnostics.Process.GetCurrentProcess.ProcessName)(0).Id) 'Nach vorn holen
+                If bAppActivate Then
+                    Try
+                        AppActivate(System.Diagnostics.Process.GetProcessesByName(System.Diagnostics.Process.GetCurrentProcess.ProcessName)(0).Id) 'Nach vorn holen
+                    Catch ex As Exception
+                        GlobalCatch(ex)
+                    End Try
+                End If
             End Try
         End If
         Return (False)
