@@ -155,6 +155,12 @@ Public Class clsDeviceTool
                 nDev.Identification.InternalName = ""
                 nDev.Identification.DefaultName = "FCU505"
                 nDev.Identification.NetzwerkName = ""
+            Case 7 'FCU505-MB
+                nDev.Identification.HWVariante = "505"
+                nDev.Identification.Geraetetyp = 3
+                nDev.Identification.Geraetename = ""
+                nDev.Identification.InternalName = ""
+                nDev.Identification.DefaultName = "FCU505"
         End Select
 
         Return nDev
