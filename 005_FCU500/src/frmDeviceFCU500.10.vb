@@ -189,6 +189,7 @@ Partial Public Class frmDeviceFCU500
 
     Private Sub BtnHBOK_Click(sender As Object, e As EventArgs) Handles BtnHBOK.Click
         IncHBCnt()
+        CurrentHBCmd = 0
         If (GrpBxHBModeSoll.Enabled) Then
             ' Tag 1 marks that an adjust step is running. BtnHBBack uses it to send 8 and to
             ' re-enable the adjust selection.
@@ -210,6 +211,7 @@ Partial Public Class frmDeviceFCU500
         ' CbBxKlappeJust is disabled here, so a second OK sends no adjust command until Back
         ' enables it again.
         If RBtnKlappeJustieren.Checked And CbBxKlappeJust.Enabled Then
+            If GrpBxHBModeSoll.Enabled Then IncHBCnt()
             BtnHBBack.Tag = 1
             CbBxKlappeJust.Enabled = False
             BtnHBDown.Tag = 0
@@ -230,7 +232,6 @@ Partial Public Class frmDeviceFCU500
                     myDevice.myDataInterface.ServiceK8EnhancedRequest(myDevice, 10, &H8002, 3, 1, HBMasterAdr, HBCounter, 9, 0, 0, 0, 0, 0, 0)
             End Select
         End If
-        CurrentHBCmd = 0
     End Sub
 
     Private Sub BtnHBBack_Click(sender As Object, e As EventArgs) Handles BtnHBBack.Click
@@ -596,11 +597,12 @@ Partial Public Class frmDeviceFCU500
             myDevice.LoadContent(path)
             Try
                 ' Hardware parameters are prepared before K5Paras. An exception shows a message
-                ' but does not stop the flow below.
+                ' and ends the load.
                 Me.prepareDatafromFile(myDevice.K5HWParas)
                 Me.prepareDatafromFile(myDevice.K5Paras)
             Catch ex As Exception
                 MessageBox.Show(msg("msgcorParaFile"))
+                Exit Sub
             End Try
         End If
 
