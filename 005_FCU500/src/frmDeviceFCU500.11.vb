@@ -452,7 +452,7 @@ Partial Public Class frmDeviceFCU500
         ofd.Multiselect = False
         If ofd.ShowDialog() = DialogResult.OK Then
             Dim strList As New List(Of String)
-            FileStream = New FileStream(ofd.FileName, FileMode.Open)
+            FileStream = New FileStream(ofd.FileName, FileMode.Open, FileAccess.Read)
             strReader = New StreamReader(FileStream)
             Do Until strReader.Peek() = -1
                 strList.Add(strReader.ReadLine())
@@ -461,7 +461,7 @@ Partial Public Class frmDeviceFCU500
             mystring = ""
             ' Only the first line is checked for the device name. The reader is already closed, so
             ' leaving here opens nothing.
-            If Not strList(0).Contains("FCU 50") Then
+            If strList.Count = 0 OrElse Not strList(0).Contains("FCU 50") Then
                 MessageBox.Show("Different device!")
                 Exit Sub
             End If
