@@ -90,12 +90,12 @@ Partial Public Class frmDeviceFCU500
                 lEdits = lEdits
             End If
 
-            ' When everything fits, the rows become ceil(visible / 3), e.g. 10 items give 4.
+            ' When everything fits, each column takes ceil(visible / 3) rows, e.g. 10 items give 4.
             lEdits = ListEditVisuItems.GetVisibleAnz
 
             lEdits = lEdits \ 3
-            If ListEditVisuItems.GetVisibleAnz Mod 3 > 0 Then
-                lEdits = lEdits + 1
+            If ListEditVisuItems.GetVisibleAnz Mod 3 = 0 And lEdits > 0 Then
+                lEdits = lEdits - 1
             End If
 
             System.Diagnostics.Debug.WriteLine(lEdits.ToString + " " + ListEditVisuItems.GetVisibleAnz.ToString)
@@ -162,11 +162,11 @@ Partial Public Class frmDeviceFCU500
             Case Else  ' °C
                 retval = iTemp
         End Select
-        ' Scaled to tenths and split into high and low byte, e.g. 26.8 gives 268, so 1 and 12. A
-        ' result outside 0..65535 makes CByte throw.
-        retval = 10 * retval
+        ' Scaled to tenths, rounded, kept within 0..65535 and split into high and low byte, e.g.
+        ' 26.8 gives 268, so 1 and 12.
+        Dim iRaw As Integer = Math.Min(Math.Max(CInt(10 * retval), 0), 65535)
 
-        retval = myDevice.clc_temp(CByte(retval \ 256), CByte(retval Mod 256), bDelta)
+        retval = myDevice.clc_temp(CByte(iRaw \ 256), CByte(iRaw Mod 256), bDelta)
         Return retval
     End Function
 
@@ -203,22 +203,21 @@ Partial Public Class frmDeviceFCU500
             Case 8
                 P22_changed()
                 Set_Temperature_Unit()
-                If TxtBxP23.Text <> "" Then
+                If IsNumeric(TxtBxP23.Text) Then
                     ' P23 and P26 are converted as differences, P24 and P25 as absolute
-                    ' temperatures. The text is converted to Double implicitly, so a non-numeric
-                    ' entry throws.
+                    ' temperatures. A non-numeric entry is left as it is.
                     TxtBxP23.Text = ReCalcTemp2KelvinCalcNew(TxtBxP23.Text, True).ToString
                 End If
 
-                If TxtBxP24.Text <> "" Then
+                If IsNumeric(TxtBxP24.Text) Then
                     TxtBxP24.Text = ReCalcTemp2KelvinCalcNew(TxtBxP24.Text, False).ToString
                 End If
 
-                If TxtBxP25.Text <> "" Then
+                If IsNumeric(TxtBxP25.Text) Then
                     TxtBxP25.Text = ReCalcTemp2KelvinCalcNew(TxtBxP25.Text, False).ToString
                 End If
 
-                If TxtBxP26.Text <> "" Then
+                If IsNumeric(TxtBxP26.Text) Then
                     TxtBxP26.Text = ReCalcTemp2KelvinCalcNew(TxtBxP26.Text, True).ToString
                 End If
 
