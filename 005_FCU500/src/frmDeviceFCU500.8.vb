@@ -148,9 +148,8 @@ Partial Public Class frmDeviceFCU500
 
     ''' <summary>
     ''' Empty text returns False with no message. Zero passes. A negative value shows a message,
-    ''' moves focus back to the box and returns False. CInt raises InvalidCastException on
-    ''' non-numeric text, and this function does not catch it. CInt rounds a decimal entry to a
-    ''' whole number.
+    ''' moves focus back to the box and returns False. Non-numeric text returns False with no
+    ''' message. CInt rounds a decimal entry to a whole number.
     ''' </summary>
     Private Function Check_textBox(ByRef aBox As TextBox) As Boolean
         'return true, the contents in textbox can be transfered to integer values
@@ -160,7 +159,11 @@ Partial Public Class frmDeviceFCU500
         If aBox.Text <> "" Then
             btmp = True
             Dim avalue As Integer
-            avalue = CInt(aBox.Text)
+            Try
+                avalue = CInt(aBox.Text)
+            Catch ex As InvalidCastException
+                Return False
+            End Try
             If avalue < 0 Then
                 MessageBox.Show("Parametervalue is missing")
                 aBox.Focus()
