@@ -284,6 +284,7 @@ Partial Public Class frmDeviceFDU500
             myDevice.StartWriteKdName(Me.TxtBxKundenName.Text)
             TimerK5.Enabled = True
         End If
+        myform.Dispose()
     End Sub
     ''' <summary> clear all feature of TabPage
     ''' </summary>
