@@ -301,8 +301,11 @@ Partial Public Class frmDeviceFDU500
 
             If noDialog = False Then
                 Try
-                    myDevice.SaveContent(inp)
-                    MessageBox.Show(msg("msgFileSaved"))
+                    ' SaveContent reports a failed write itself.
+                    If myDevice.SaveContent(inp) = e_ErrorType.SUCCESS Then
+                        MessageBox.Show(msg("msgFileSaved"))
+                        Return True
+                    End If
                 Catch ex As Exception
 
                 End Try
@@ -317,7 +320,7 @@ Partial Public Class frmDeviceFDU500
         Else
             MessageBox.Show(msg("msgParaCont"))
         End If
-        Return True
+        Return False
     End Function
 
     Sub addToTxtFileStr(ByVal fileName As String,
@@ -605,7 +608,7 @@ Partial Public Class frmDeviceFDU500
 
         grpBxPrStatus3.Height = 6 * TxtBxBetriebsStatus.Height + 2 * PanelOffset - 40
         grpBxPrStatus3.Width = CInt(ProcessValues.Width / 2 - PanelOffset - 30)
-        grpBxPrStatus3.Location = New Point(4, grpBxPrStatus2.Location.X + grpBxPrStatus2.Height)
+        grpBxPrStatus3.Location = New Point(4, grpBxPrStatus2.Location.Y + grpBxPrStatus2.Height)
 
         TxtBxFCode.Parent = grpBxPrStatus3
         TxtBxFCode.Location = New Point(PanelOffset, PanelOffset)
@@ -684,6 +687,7 @@ Partial Public Class frmDeviceFDU500
             DataRW(19) = True
             TimerK5.Enabled = True
         End If
+        pwDlg.Dispose()
     End Sub
 
     Private Sub txtBxWritePassphrase_TextChanged(sender As Object, e As EventArgs) Handles txtBxPassphrase.TextChanged
