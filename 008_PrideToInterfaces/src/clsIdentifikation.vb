@@ -113,7 +113,7 @@ Public Class clsIdentifikation
 		Dim sName As String = ""
 		Dim i As Integer
 		' Copies the name only up to its first NUL, unlike Anzeigename.
-		For i = 0 To Geraetename.Length - 1
+		For i = 0 To If(Geraetename, "").Length - 1
 			If Geraetename(i) <> Chr(0) Then
 				sName += Geraetename(i)
 			Else
