@@ -96,6 +96,7 @@ Partial Public Class frmDeviceUVC
       DataRW(1) = True
       TimerK5.Enabled = True
     End If
+    PwDg.Dispose()
   End Sub
     Private Sub BtnResetHistorie_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnResetHistorie.Click
     ' Resetting and reading the history share slot 3, so neither can start while the other runs.
@@ -113,6 +114,7 @@ Partial Public Class frmDeviceUVC
       DataRW(3) = True
       TimerK5.Enabled = True
     End If
+    PwDg.Dispose()
   End Sub
   Private Sub BtnChangePIN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnChangePIN.Click
     Dim PIN As Integer
@@ -154,6 +156,7 @@ Partial Public Class frmDeviceUVC
       DataRW(4) = True
       TimerK5.Enabled = True
     End If
+    PwDg.Dispose()
   End Sub
   Private Sub ClearHWParameter()
     LblHWParasStr.Text = ""
@@ -237,7 +240,7 @@ Partial Public Class frmDeviceUVC
         ' The title must contain "(", otherwise SplitText has no element 1 and the next line
         ' throws.
         SplitText = Split(Me.Text, "(", 2)
-        If SplitText(1).IndexOf("C0") > 0 Then
+        If SplitText(1).IndexOf("C0") >= 0 Then
             Me.TCParameter.TabPages.Remove(TbPgTC)  'Temp Control FY2016.05
         End If
     End Sub
