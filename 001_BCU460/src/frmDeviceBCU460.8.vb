@@ -283,6 +283,7 @@ Partial Public Class frmDeviceBCU460
                     myDevice.StartWriteKdName(TxtBxKundenName.Text)
                     TimerK5.Enabled = True
                 End If
+                pwddialog.Dispose()
             End If
         End If
     End Sub
