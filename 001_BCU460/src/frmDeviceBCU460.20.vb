@@ -661,6 +661,7 @@ Partial Public Class frmDeviceBCU460
             DataRW(RWPIN) = True
             TimerK5.Enabled = True
         End If
+        pwddialog.Dispose()
     End Sub
 
     Private Sub btnchgPinCancel_Click(sender As Object, e As EventArgs) Handles btnchgPinCancel.Click
@@ -709,6 +710,7 @@ Partial Public Class frmDeviceBCU460
             DataRW(RWPassphrase) = True
             TimerK5.Enabled = True
         End If
+        pwDlg.Dispose()
     End Sub
 #End Region
 
