@@ -90,4 +90,49 @@ Public Class RuleTests
             Assert.True(Bench.Until(Function() b.Dev.RalravioCounterEdit.ItemAvail(3456)))
         End Using
     End Sub
+
+    Private Shared Sub ReadParameters(b As Bench)
+        b.Ctl(Of TabControl)("TC").SelectedIndex = 1
+        b.Click("BtnParasRead")
+        Assert.True(Bench.Until(Function() b.Dev.StateParaRW = clsDeviceBCU460.eStatePara.None And b.Dev.StateParaInterfaceRW = clsDeviceBCU460.eStatePara.None))
+    End Sub
+
+    <Fact>
+    Public Sub DependentParameters_KeepAllowedValues_AndCorrectTheOneNamed()
+        Using b As New Bench
+            ReadParameters(b)
+            b.Ctl(Of ComboBox)("CbbxA006").SelectedIndex = 3
+            b.Ctl(Of ComboBox)("CbBxParaIOI004").SelectedIndex = 2
+            Assert.Equal(3, b.Ctl(Of ComboBox)("CbbxA006").SelectedIndex)
+            ' A041 lies on the air tab, which the form takes out of the tab control without an O2 sensor.
+            Dim a041 = CType(b.Frm.GetType.GetProperty("CbbxA041", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(b.Frm), ComboBox)
+            b.Ctl(Of ComboBox)("CbBxParaIOI020").SelectedIndex = 0
+            a041.SelectedIndex = 2
+            Assert.Equal(1, a041.SelectedIndex)
+            b.Ctl(Of ComboBox)("CbBxParaIOI040").SelectedIndex = -1
+            b.Ctl(Of ComboBox)("CbBxParaIOI040_dyn").SelectedIndex = 0
+            Assert.Equal(b.Ctl(Of ComboBox)("CbBxParaIOI040_dyn").Text, b.Ctl(Of ComboBox)("CbBxParaIOI040").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Validation_NamesOnlyTheAreaThatFails()
+        Using b As New Bench(role:=e_UserRole.DeveloperRole)
+            ReadParameters(b)
+            b.Ctl(Of TextBox)("txtBxA002").Text = ""
+            b.Click("BtnValidateParas")
+            Assert.Contains("Parameter not OK! Check application parameter.", b.Messages)
+            Assert.DoesNotContain(b.Messages, Function(m) m.StartsWith("Parameter not OK! Check") And Not m.EndsWith("application parameter."))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StatisticsPage_PlacesTheProgressBarBesideTheResetButton()
+        Using b As New Bench
+            b.Ctl(Of TabControl)("TC").SelectedIndex = 2
+            b.Ctl(Of TabControl)("TCStat").SelectedIndex = 1
+            Bench.Pump(200)
+            Assert.True(b.Ctl(Of ProgressBar)("ProgressBarStat").Left > b.Ctl(Of Button)("btnResetStat").Right)
+        End Using
+    End Sub
 End Class
