@@ -101,6 +101,7 @@ Public Class RuleTests
     Public Sub DependentParameters_KeepAllowedValues_AndCorrectTheOneNamed()
         Using b As New Bench
             ReadParameters(b)
+            b.Ctl(Of TextBox)("txtBxA066").Text = "x"
             b.Ctl(Of ComboBox)("CbbxA006").SelectedIndex = 3
             b.Ctl(Of ComboBox)("CbBxParaIOI004").SelectedIndex = 2
             Assert.Equal(3, b.Ctl(Of ComboBox)("CbbxA006").SelectedIndex)
