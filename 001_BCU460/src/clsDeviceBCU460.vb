@@ -349,7 +349,7 @@ Public Class clsDeviceBCU460
             For i = 0 To K5Data.ViewItemInfonumber.Length - 1
                 If K5Data.ViewItemInfonumber(i).DataValid Then
                     With K5Data.ViewItemInfonumber(i)
-                        strCont(strCont.Length - 1) = If(.Writedata = CType(32768, UInt16), GetContent(K5Data, i), .InfoNumber & ";" & .Writedata)
+                        strCont(strCont.Length - 1) = If(.Writedata = 32768, GetContent(K5Data, i), .InfoNumber & ";" & .Writedata)
                     End With
                     ReDim Preserve strCont(strCont.Length)
                 End If
@@ -485,7 +485,7 @@ Public Class clsDeviceBCU460
     Public Sub ConvertLoadedDataOff(ByRef aList As clsListInfonumbers)
         For i As Integer = 0 To aList.getanz - 1
             With aList.ViewItemInfonumber(i)
-                If .Writedata <> CType(32768, UInt16) Then
+                If .Writedata <> 32768 Then
                     .ProjectData = .Writedata
                     .Busdata = .Writedata
                     .Userdata = aList.ConvertDataType(.Busdata, .DataType) * .Gain + .Offset

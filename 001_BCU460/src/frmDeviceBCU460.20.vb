@@ -598,7 +598,7 @@ Partial Public Class frmDeviceBCU460
         For Each aList As clsDeviceBCU460.clsListInfonumbers In New clsDeviceBCU460.clsListInfonumbers() {myDevice.K5Paras, myDevice.K5InterfaceParas, myDevice.K5FeatureParas, myDevice.K5OutputModulParas, myDevice.K5HWParas}
             aList.ProjectdataLoaded = True
             For i As Integer = 0 To aList.getanz - 1
-                If aList.ViewItemInfonumber(i).Writedata <> CType(32768, UInt16) Then aList.ViewItemInfonumber(i).ProjectData = aList.ViewItemInfonumber(i).Writedata
+                If aList.ViewItemInfonumber(i).Writedata <> 32768 Then aList.ViewItemInfonumber(i).ProjectData = aList.ViewItemInfonumber(i).Writedata
             Next
         Next
         Disable_enable_buttons()
