@@ -36,7 +36,10 @@ Partial Public Class frmDeviceBCU500
                 Next
                 newGraphics.FillEllipse(GetColor("K1Data.BusKlappeAUF"), GetLeftPos(LEDs(0)) + 27.0F, GetTopPos(LEDs(2)) + 76.8F, 16.0F, 16.0F)
                 newGraphics.FillEllipse(GetColor("K1Data.BusKlappeZU"), GetLeftPos(LEDs(0)) + 27.0F, GetTopPos(LEDs(2)) + 97.8F, 16.0F, 16.0F)
+                newGraphics.Dispose()
+                Dim oldImage As Image = PictureBox2.Image
                 PictureBox2.Image = myImage
+                If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBox1.Image Then oldImage.Dispose()
             End If
 
             myDevice.ProcessEdit.SetEdit(1, myDevice.K1Data.Netzspannung)
@@ -443,6 +446,7 @@ Partial Public Class frmDeviceBCU500
             TimerK5.Enabled = True
             myDevice.StartWriteParas()
         End If
+        PasswordDlg.Dispose()
     End Sub
 
     ''' <summary>
@@ -672,6 +676,7 @@ Partial Public Class frmDeviceBCU500
             TimerK5.Enabled = True
             myDevice.StartWritePIN(CUShort(TxtBxNewPIN.Text))
         End If
+        PasswordDlg.Dispose()
     End Sub
 
     Private Sub ClearEdits(ByVal sText As String, ParamArray owners() As Control)
@@ -736,10 +741,11 @@ Partial Public Class frmDeviceBCU500
     ''' </summary>
     Private Function ConfirmReset(ByVal sWhat As String) As Boolean
         If MessageBox.Show(sWhat & "?", sWhat, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Return False
-        Dim PasswordDlg As New frmPasswordDlg
-        PasswordDlg.ShowDialog()
-        If PasswordDlg.Match <= 0 Then Return False
-        myDevice.DevicePin = CUShort(PasswordDlg.Password)
+        Using PasswordDlg As New frmPasswordDlg
+            PasswordDlg.ShowDialog()
+            If PasswordDlg.Match <= 0 Then Return False
+            myDevice.DevicePin = CUShort(PasswordDlg.Password)
+        End Using
         Return True
     End Function
 
