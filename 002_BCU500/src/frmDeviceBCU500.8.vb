@@ -399,6 +399,7 @@ Partial Public Class frmDeviceBCU500
                     Else
                         bEditOK = True
                     End If
+                    frmdlg.Dispose()
                 Else
                     bEditOK = True
                 End If
@@ -500,6 +501,7 @@ Partial Public Class frmDeviceBCU500
                     Else
                         bEditOK = True
                     End If
+                    frmdlg.Dispose()
                 Else
                     bEditOK = True
                 End If
