@@ -4,6 +4,7 @@ Partial Public Class frmDeviceBCU500
 
     Private Sub BtnHBOK_Click(sender As Object, e As EventArgs) Handles BtnHBOK.Click
         IncHBCnt()
+        CurrentHBCmd = 0
         If GrpBxHBModeSoll.Enabled Then
             ' A BtnHBBack Tag of 1 means the damper adjustment sub-step is active. BtnHBBack_Click
             ' uses it to decide whether to re-enable CbBxKlappeJust or GrpBxHBModeSoll.
@@ -47,7 +48,6 @@ Partial Public Class frmDeviceBCU500
                     myDevice.myDataInterface.ServiceK8EnhancedRequest(myDevice, 10, &H8002, 4, 1, HBMasterAdr, HBCounter, 9, 0, 0, 0, 0, 0, 0)
             End Select
         End If
-        CurrentHBCmd = 0
     End Sub
 
     Private Sub BtnHBBack_Click(sender As Object, e As EventArgs) Handles BtnHBBack.Click
@@ -234,18 +234,18 @@ Partial Public Class frmDeviceBCU500
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles BtnLoad.Click
         Dim filename As String = myDevice.Identification.sProjectFolder
+        ' The flag is reset before loading, so a True left over from an earlier load cannot
+        ' count for this file, nor for a missing folder.
+        myDevice.K5Paras.ProjectdataLoaded = False
         If My.Computer.FileSystem.DirectoryExists(filename) Then
             ClearParameter()
             filename = filename & "\" & myDevice.Identification.sDeviceKey & ".dev"
-            ' The flag is reset before loading, so a True left over from an earlier load cannot
-            ' count for this file. If the folder does not exist, this line is skipped and the flag
-            ' keeps its earlier value.
-            myDevice.K5Paras.ProjectdataLoaded = False
             myDevice.LoadContent(filename)
             Try
                 prepareDatafromFile(myDevice.K5Paras)
             Catch ex As Exception
                 MessageBox.Show(msg("msgcorParaFile"))
+                myDevice.K5Paras.ProjectdataLoaded = False
             End Try
 
         End If
