@@ -86,16 +86,16 @@ Partial Public Class frmDeviceBCU500
             H_max = ListEditVisuItems.GetVisibleAnz \ 3 - 1
             If ListEditVisuItems.GetVisibleAnz Mod 3 > 0 Then H_max = H_max + 1
         End If
-        ' When the items fit, H_max becomes ceil(visible / 3). Since row wraps only after it
-        ' passes H_max, each column holds H_max + 1 items. Example: 12 visible gives H_max 4,
-        ' so columns of 5, 5 and 2.
+        ' When the items fit, H_max becomes ceil(visible / 3) - 1. Since row wraps only after it
+        ' passes H_max, each column holds H_max + 1 items. Example: 12 visible gives H_max 3,
+        ' so columns of 4, 4 and 4.
         If ListEditVisuItems.GetVisibleAnz <= H_max * 3 Then
             If ListEditVisuItems.GetVisibleAnz >= 3 Then
                 H_max = H_max
             End If
             H_max = ListEditVisuItems.GetVisibleAnz
             H_max = H_max \ 3
-            If ListEditVisuItems.GetVisibleAnz Mod 3 > 0 Then H_max = H_max + 1
+            If ListEditVisuItems.GetVisibleAnz Mod 3 = 0 And H_max > 0 Then H_max = H_max - 1
             System.Diagnostics.Debug.WriteLine(H_max.ToString & " " & ListEditVisuItems.GetVisibleAnz.ToString)
         End If
 
