@@ -81,6 +81,24 @@ Public Class RuleTests
             b.Dev.K5Paras.ProjectdataLoaded = True
             b.Dev.SendMessage2Device(0, e_MessageId.LOGIN_CHANGED, 0, e_Key_Typ.none)
             b.ClickAndWaitFor("BtnLoad", "Es wurden keine Daten geladen.")
+            ' Nor does a project folder that is gone.
+            b.Messages.Clear()
+            b.Dev.K5Paras.ProjectdataLoaded = True
+            b.Dev.SendMessage2Device(0, e_MessageId.LOGIN_CHANGED, 0, e_Key_Typ.none)
+            IO.Directory.Delete(b.Dev.Identification.sProjectFolder, True)
+            b.ClickAndWaitFor("BtnLoad", "Es wurden keine Daten geladen.")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ManualMode_TheLiveViewRepeatsTheInputSimulationCommand()
+        Using b As New Bench
+            b.Click("BtnActivateHB")
+            b.Link.Frames(1)(17) = 3
+            b.Wait(Function() b.Ctl(Of Button)("BtnHBOK").Enabled)
+            b.Ctl(Of RadioButton)("RBtnEingaengeSimulieren").Checked = True
+            b.Click("BtnHBOK")
+            b.Wait(Function() b.Link.Requests.Where(Function(r) r.StartsWith("K8E &H8002 4 1 3 ") AndAlso r.Split(" "c)(6) = "13").Count > 1)
         End Using
     End Sub
 
