@@ -78,7 +78,7 @@ Partial Public Class frmDeviceBCU500
             TxtBxProcessP73.Text = GetCbbxText(CbbxP73, CbbxP73.SelectedIndex)
 
             myDevice.K1Data.DataValid = False
-            myDevice.myDataInterface.DataExchangeRequest(myDevice, CByte(1), Request)
+            myDevice.myDataInterface.DataExchangeRequest(myDevice, 1, Request)
             iCountTimeout = 0
             VisuHBStatus()
 
@@ -105,14 +105,14 @@ Partial Public Class frmDeviceBCU500
                 infoNumbers(0) = New Types.clsInfoNumberContent
                 infoNumbers(0).Content = &H8000
                 infoNumbers(0).InfoNumber = 3810
-                myDevice.myDataInterface.ReadInfoNumbers_ID(myDevice, CUShort(clsDeviceBCU500.ID_K5_P40), infoNumbers)
+                myDevice.myDataInterface.ReadInfoNumbers_ID(myDevice, clsDeviceBCU500.ID_K5_P40, infoNumbers)
             End If
         End If
 
         If iCountTimeout * TimerProzesswerte.Interval > 2000 Then
             ResetProcessvalues()
             myDevice.K1Data.DataValid = False
-            myDevice.myDataInterface.DataExchangeRequest(myDevice, CByte(1), Request)
+            myDevice.myDataInterface.DataExchangeRequest(myDevice, 1, Request)
             iCountTimeout = 0
         End If
     End Sub
