@@ -92,7 +92,10 @@ Partial Public Class frmDeviceBCU560
                 newGraphics.FillEllipse(GetColor("K1Data.AusgangKlappeZu"), GetLeftPos("K1Data.AusgangKlappeZu"), GetTopPos("K1Data.AusgangKlappeZu"), 14.5F, 14.5F)
                 newGraphics.FillEllipse(GetColor("K1Data.AusgangKlappeAuf"), GetLeftPos("K1Data.AusgangKlappeAuf"), GetTopPos("K1Data.AusgangKlappeAuf"), 14.5F, 14.5F)
 
+                newGraphics.Dispose()
+                Dim oldImage As Image = PictureBox2.Image
                 PictureBox2.Image = myImage
+                If oldImage IsNot Nothing AndAlso oldImage IsNot PictureBox1.Image Then oldImage.Dispose()
             End If
 
             ChckBxStart.Checked = myDevice.K1Data.EingangStart
