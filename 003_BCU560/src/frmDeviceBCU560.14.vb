@@ -48,6 +48,7 @@ Partial Public Class frmDeviceBCU560
                     DataRW(0) = prepareParasToWrite(myDevice.K5Paras)
                     Call myDevice.StartWriteParas()
                 End If
+                PasswordDlg.Dispose()
             End If
         End If
     End Sub
@@ -205,6 +206,7 @@ Partial Public Class frmDeviceBCU560
             DataRW(2) = True
             TimerK5.Enabled = True
         End If
+        PasswordDlg.Dispose()
 
     End Sub
 
@@ -232,6 +234,7 @@ Partial Public Class frmDeviceBCU560
             DataRW(4) = True
             TimerK5.Enabled = True
         End If
+        PasswordDlg.Dispose()
 
     End Sub
     Private Sub BtnChangePIN_Click(sender As Object, e As EventArgs) Handles BtnChangePIN.Click
@@ -274,6 +277,7 @@ Partial Public Class frmDeviceBCU560
             DataRW(6) = True
             TimerK5.Enabled = True
         End If
+        PasswordDlg.Dispose()
 
     End Sub
     Private Sub ClearHWParameter()
@@ -421,8 +425,8 @@ Partial Public Class frmDeviceBCU560
         Dim IdxCbbxP04 As Integer = CbbxP04.SelectedIndex
         Dim iV As Integer
 
-        If TxtBxP01.Text <> "" Then
-            ' Implicit String-to-Integer conversion; non-numeric text throws here.
+        ' Empty or non-numeric text is left for validate_Paras to mark.
+        If IsNumeric(TxtBxP01.Text) Then
             iV = TxtBxP01.Text
             If IdxCbbxP04 = 0 Or IdxCbbxP04 = 3 Or IdxCbbxP04 = 4 Then
                 If iV < 2 Then TxtBxP01.Text = "2"
@@ -437,7 +441,7 @@ Partial Public Class frmDeviceBCU560
         ' A disabled field is reset to "5" so a hidden value is never written.
         If TxtBxP01.Enabled = False Then TxtBxP01.Text = "5" ' Wieder der default-Wert
 
-        If TxtBxP02.Text <> "" Then
+        If IsNumeric(TxtBxP02.Text) Then
             iV = TxtBxP02.Text
             If IdxCbbxP04 = 0 Or IdxCbbxP04 = 5 Or IdxCbbxP04 = 7 Then
                 If iV < 2 Then TxtBxP02.Text = "2"
