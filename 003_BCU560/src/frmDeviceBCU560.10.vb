@@ -93,6 +93,7 @@ Partial Public Class frmDeviceBCU560
                     Else
                         abbruch = True
                     End If
+                    mydlg.Dispose()
 
                 Else
                     abbruch = True
@@ -206,6 +207,7 @@ Partial Public Class frmDeviceBCU560
                     Else
                         abbruch = True
                     End If
+                    mydlg.Dispose()
 
                 Else
                     abbruch = True
@@ -443,6 +445,7 @@ Partial Public Class frmDeviceBCU560
                 myDevice.StartWriteKdName(TxtBxKundenName.Text)
                 TimerK5.Enabled = True
             End If
+            myPassword.Dispose()
         End If
     End Sub
 
