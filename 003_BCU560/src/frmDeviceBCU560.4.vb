@@ -105,13 +105,13 @@ Partial Public Class frmDeviceBCU560
             If ListEditVisuItems.GetVisibleAnz Mod 3 > 0 Then RowCount = RowCount + 1
         End If
 
-        ' If everything fits, RowCount becomes ceil(count / 3). For example, 7 items give 3, so
-        ' the columns take 4 + 3.
+        ' If everything fits, each column takes ceil(count / 3) rows. For example, 7 items give
+        ' RowCount 2, so the columns take 3 + 3 + 1.
         If ListEditVisuItems.GetVisibleAnz <= RowCount * 3 Then
             If ListEditVisuItems.GetVisibleAnz >= 3 Then RowCount = RowCount
             RowCount = CUShort(ListEditVisuItems.GetVisibleAnz)
             RowCount = RowCount \ 3
-            If ListEditVisuItems.GetVisibleAnz Mod 3 > 0 Then RowCount = RowCount + 1
+            If ListEditVisuItems.GetVisibleAnz Mod 3 = 0 And RowCount > 0 Then RowCount = RowCount - 1
             System.Diagnostics.Debug.WriteLine(RowCount.ToString + " " + ListEditVisuItems.GetVisibleAnz.ToString)
         End If
         ' Entries that are Nothing or have empty Text take no slot.
