@@ -734,7 +734,7 @@ Public Class clsDeviceBCU560
         Try
             Dim fStream As FileStream
             Dim reader As StreamReader
-            fStream = New FileStream(Filename, FileMode.Open)
+            fStream = New FileStream(Filename, FileMode.Open, FileAccess.Read)
             reader = New StreamReader(fStream)
             While reader.Peek <> -1
                 lines.Add(reader.ReadLine)
