@@ -64,7 +64,7 @@ Public Class JobTests
         Return list.EditVisuItems(list.GetItemNdx(nr)).Edit.Text
     End Function
 
-    Private Shared Sub ReadParas(b As Bench)
+    Friend Shared Sub ReadParas(b As Bench)
         b.Click("BtnParasRead")
         b.Wait(Function() b.Ctl(Of TextBox)("TxtBxP01").Text = "5" And b.Dev.StateParaRW = clsDeviceBCU560.eStatePara.None)
     End Sub

@@ -1,4 +1,4 @@
-''' <summary>The rules and error paths the jobs rest on: user roles, PIN, identity, programming mode, live frame.</summary>
+''' <summary>The rules and error paths the jobs rest on: user roles, PIN, identity, programming mode, live frame, odd entries, project load, manual mode.</summary>
 Public Class RuleTests
 
     Private Shared Sub ChangeP01AndWrite(b As Bench)
@@ -52,6 +52,64 @@ Public Class RuleTests
             Bench.Pump(500)
             Assert.DoesNotContain("K5W 1", b.Link.Requests)
             Assert.Equal(CUShort(5), b.Link.Info(3110))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ManualMode_InputSimulation_RepeatsItsCommand()
+        Using b As New Bench
+            b.Click("BtnActivateHB")
+            b.Link.Frames(1)(17) = 3
+            b.Ctl(Of RadioButton)("RBtnEingaengeSimulieren").Checked = True
+            b.Click("BtnHBOK")
+            b.Wait(Function() b.Link.Requests.Where(Function(r) r.StartsWith("K8E &H8002 5 1 3 ") AndAlso r.Split(" "c)(6) = "13").Count > 1)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub IdentWithoutHardwareVariant_StillGivesTheDevice()
+        Dim found As iDeviceTool.s_Variant
+        Assert.NotNull(New clsDeviceTool().GetNewDeviceByIdent(New clsIdentifikation With {.FWString = "KS01AA560A"}, found))
+    End Sub
+
+    <Fact>
+    Public Sub LettersInAParameter_OrNoP78Selection_AreHandledWithoutAnError()
+        Using b As New Bench
+            JobTests.ReadParas(b)
+            b.Ctl(Of TextBox)("TxtBxP01").Text = "abc"
+            b.Click("BtnValidateParas")
+            b.Wait(Function() b.Messages.Contains("Ungültige Eingaben sind rot markiert. Bitte korrigieren."))
+            Assert.Equal(Color.Red, b.Ctl(Of TextBox)("TxtBxP01").ForeColor)
+            b.Ctl(Of TextBox)("TxtBxP95").Text = "x"
+            b.Ctl(Of ComboBox)("cbbxP78").SelectedIndex = 1
+            b.Ctl(Of ComboBox)("cbbxP78").SelectedIndex = -1
+            b.Ctl(Of ComboBox)("cbbxP78_dyn").SelectedIndex = 0
+            Assert.Equal(b.Ctl(Of ComboBox)("cbbxP78_dyn").Text, b.Ctl(Of ComboBox)("cbbxP78").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ANegativeParameterValue_DoesNotTakeThePreviousOne()
+        Using b As New Bench("info 3116 0")
+            JobTests.ReadParas(b)
+            Assert.Equal(0, b.Ctl(Of ComboBox)("CbbxP07").SelectedIndex)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LoadWithoutTheProjectFolder_KeepsTheEntries()
+        Using b As New Bench
+            JobTests.ReadParas(b)
+            b.ClickAndWaitFor("BtnSave", "Die Daten wurden im Projekt gespeichert.")
+            b.Ctl(Of TextBox)("TxtBxP01").Text = "9"
+            Dim folder = b.Dev.Identification.sProjectFolder
+            IO.Directory.Delete(folder, True)
+            Try
+                b.ClickAndWaitFor("BtnLoad", "Es wurden keine Daten geladen.")
+            Finally
+                IO.Directory.CreateDirectory(folder)
+            End Try
+            Assert.Equal("9", b.Ctl(Of TextBox)("TxtBxP01").Text)
         End Using
     End Sub
 
