@@ -48,7 +48,7 @@ Partial Public Class frmDeviceBCU560
         ' The list is created only when absent, but the InitViewItem calls run on every load
         ' and re-apply the limits. For combo box parameters the maximum is Items.Count - 1,
         ' the last valid index. For example, 3 entries allow 0 to 2.
-        If (IsNothing(myDevice.K5Paras)) Then myDevice.Init_ListInfonumbers(myDevice.K5Paras, 45, clsDeviceBCU560.Listtag.Paras)
+        If (IsNothing(myDevice.K5Paras)) Then myDevice.Init_ListInfonumbers(myDevice.K5Paras, clsDeviceBCU560.AnzParas, clsDeviceBCU560.Listtag.Paras)
         myDevice.K5Paras.InitViewItem(40, 4249, 2, 1, 0, 0, cbbxP78.Items.Count - 1, 4, 0)
         myDevice.K5Paras.InitViewItem(41, 3122, 2, 1, 0, 0, CbbxP79.Items.Count - 1, 4, 0)
 
@@ -152,7 +152,7 @@ Partial Public Class frmDeviceBCU560
         If (IsNothing(myDevice.K5UserStat)) Then myDevice.Init_ListInfonumbers(myDevice.K5UserStat, 0, clsDeviceBCU560.Listtag.UserStat)
         If (IsNothing(myDevice.K5UserCounter)) Then myDevice.Init_ListInfonumbers(myDevice.K5UserCounter, 0, clsDeviceBCU560.Listtag.UserCounter)
 
-        If (IsNothing(myDevice.K5History)) Then myDevice.Init_ListInfonumbers(myDevice.K5History, 2, clsDeviceBCU560.Listtag.History)
+        If (IsNothing(myDevice.K5History)) Then myDevice.Init_ListInfonumbers(myDevice.K5History, clsDeviceBCU560.AnzHistory, clsDeviceBCU560.Listtag.History)
         myDevice.K5History.InitViewItem(0, 3458, 2, 1, 0, 0, 65535, 5, 0)
         myDevice.K5History.InitViewItem(1, 3459, 2, 1, 0, 0, 65535, 5, 0)
 
@@ -216,8 +216,8 @@ Partial Public Class frmDeviceBCU560
         Next
         ArrangeEdits(myDevice.PowerModulCounterEdit, GrpBxPowerModul)
 
-        If (IsNothing(myDevice.K5KundenName)) Then myDevice.Init_ListInfonumbers(myDevice.K5KundenName, 10, clsDeviceBCU560.Listtag.KdName)
-        For index = 0 To 9
+        If (IsNothing(myDevice.K5KundenName)) Then myDevice.Init_ListInfonumbers(myDevice.K5KundenName, clsDeviceBCU560.AnzKundenName, clsDeviceBCU560.Listtag.KdName)
+        For index = 0 To clsDeviceBCU560.AnzKundenName - 1
             myDevice.K5KundenName.InitViewItem(index, 3886 + index, 2, 1, 0, 0, 65535, 5, 0)
         Next
 
@@ -225,7 +225,7 @@ Partial Public Class frmDeviceBCU560
         ' The PIN is limited to 0 to 9999.
         myDevice.K5PIN.InitViewItem(0, 3154, 2, 1, 0, 0, 9999, 4, 0)
 
-        If (IsNothing(myDevice.K5HWParas)) Then myDevice.Init_ListInfonumbers(myDevice.K5HWParas, 8, clsDeviceBCU560.Listtag.HWParas)
+        If (IsNothing(myDevice.K5HWParas)) Then myDevice.Init_ListInfonumbers(myDevice.K5HWParas, clsDeviceBCU560.AnzHWParas, clsDeviceBCU560.Listtag.HWParas)
         myDevice.K5HWParas.InitViewItem(0, 3167, 2, 1, 0, 0, 1000, 4, 0)
         myDevice.K5HWParas.InitViewItem(1, 3176, 0, 1, 0, 0, CbBxHWPara2.Items.Count - 1, 4, 0)
         myDevice.K5HWParas.InitViewItem(2, 3826, 0, 1, 0, 0, CbBxHWPara3.Items.Count - 1, 4, 0)
