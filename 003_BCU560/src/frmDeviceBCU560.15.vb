@@ -695,7 +695,7 @@ Partial Public Class frmDeviceBCU560
         iArray_HB(0).InfoNumber = 3810
         ' Reads info number 3810 after switching. The entry starts with result OK and content
         ' &H8000.
-        myDevice.myDataInterface.ReadInfoNumbers_ID(myDevice, 50, iArray_HB)
+        myDevice.myDataInterface.ReadInfoNumbers_ID(myDevice, clsDeviceBCU560.ID_K5_P40, iArray_HB)
     End Sub
 
     Private Sub BtnDeactivateHB_Click(sender As Object, e As EventArgs) Handles BtnDeactivateHB.Click

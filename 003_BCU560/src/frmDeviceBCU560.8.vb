@@ -231,7 +231,7 @@ Partial Public Class frmDeviceBCU560
                 infoNumbers(0).Content = &H8000
                 infoNumbers(0).Result = PrideToInterfaces.Types.e_ErrorType.SUCCESS
                 infoNumbers(0).InfoNumber = 3810 'Versionsnummer
-                myDevice.myDataInterface.ReadInfoNumbers_ID(myDevice, CUShort(50), infoNumbers)
+                myDevice.myDataInterface.ReadInfoNumbers_ID(myDevice, clsDeviceBCU560.ID_K5_P40, infoNumbers)
             End If
         End If
 
