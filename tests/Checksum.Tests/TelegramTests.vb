@@ -59,6 +59,12 @@ Public Class TelegramTests
         Public Overrides Sub ReadInfoNumbers_ID_Result(Result As e_ErrorType, ID As UShort, ByRef Contents() As clsInfoNumberContent)
             Add("read " & CInt(Result) & " " & String.Join(",", Contents.Select(Function(c) c.InfoNumber & "=" & c.Content)))
         End Sub
+        Public Overrides Sub WriteInfoNumbers_ID_Result(Result As e_ErrorType, ID As UShort, ByRef Contents() As clsInfoNumberContent)
+            Add("write " & CInt(Result) & " " & ID)
+        End Sub
+        Public Overrides Sub IdentResult(Result As e_ErrorType, IdentData As clsIdentifikation)
+            Add("ident " & CInt(Result) & " " & (IdentData.Geraetename = IdentData.FWString))
+        End Sub
     End Class
 
     Shared Function Link(line As FakeLine, ByRef serializer As clsSerializer) As clsDataInterfaceChipCom
@@ -101,6 +107,37 @@ Public Class TelegramTests
         ' an error reply (last byte 255 - CRC) keeps Response and reads &H8000 for each number
         Dim list() As clsInfoNumberContent = {New clsInfoNumberContent With {.InfoNumber = 3153}}
         Assert.Equal("read 1 3153=32768", Reply(Function(d, r) d.ReadInfoNumbers_ID(r, 20, list), {3, 0, 0, &HFF - &H3A}))
+    End Sub
+
+    <Fact>
+    Sub InfoNumberResults_KeepIdsAbove255()
+        Dim list() As clsInfoNumberContent = {New clsInfoNumberContent With {.InfoNumber = 3153}}
+        Assert.Equal("read 1 3153=32768", Reply(Function(d, r) d.ReadInfoNumbers_ID(r, 300, list), {3, 0, 0, &HFF - &H3A}))
+        Assert.Equal("write 1 300", Reply(Function(d, r) d.WriteInfoNumbers_ID(r, 300, list), {&H81}))
+    End Sub
+
+    <Fact>
+    Sub Ident_RefusedDeviceName_EndsChainWithFirmwareAsName()
+        ' every number is answered with one and the same frame, the device name (&HF2E) is refused
+        Dim line As New FakeLine With {.Answer = Function(t) If(t(2) = &HF And t(3) = &H2E, New Byte() {&H82}, New Byte() {5, 1, 7, 0, &H3C, &H1E})}
+        Dim serializer As clsSerializer = Nothing
+        Dim rec As New Recorder
+        Link(line, serializer).GetIdentData(rec)
+        Assert.True(Rig.WaitFor(Function() rec.Results.Count > 0, 5000))
+        Assert.Equal("ident 1 True", rec.Results(0))
+    End Sub
+
+    <Fact>
+    Sub TextWrite_SendsBlockAtOffsetOfText_NextWriteAfterReply()
+        Dim line As New FakeLine With {.Answer = Function(t) New Byte() {&H81}}
+        Dim serializer As clsSerializer = Nothing
+        Dim di As clsDataInterfaceChipCom = Link(line, serializer)
+        Dim name As String = "ABCDEFGHIJKL"
+        Assert.Equal(e_ErrorType.Response, di.WriteK10_1(New Recorder, 5, 4, 4, name, 10))
+        Assert.Equal("ABCDEFGHIJ", name)
+        Assert.True(Rig.WaitFor(Function() line.Sent.Count = 1, 5000))
+        Assert.Equal("EFGH", Text.Encoding.ASCII.GetString(line.Sent(0), 7, 4))
+        Assert.True(Rig.WaitFor(Function() di.WriteK10_1(New Recorder, 5, 0, 4, name, 10) = e_ErrorType.Response, 5000))
     End Sub
 
 End Class
