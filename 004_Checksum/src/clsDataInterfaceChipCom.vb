@@ -2149,7 +2149,7 @@ Public Class clsDataInterfaceChipCom
 
             If ServiceResult = Types.e_ErrorType.No_Communication Or ServiceResult = Types.e_ErrorType.Rx_to_short Then
 
-                myClient.ReadInfoNumbers_ID_Result(ServiceResult, CType(shortID, UInt16), Nothing)
+                myClient.ReadInfoNumbers_ID_Result(ServiceResult, shortID, Nothing)
                 Return
             End If
 
@@ -2158,7 +2158,7 @@ Public Class clsDataInterfaceChipCom
             ' The reply needs at least 2n + 2 bytes: length byte, 2n data bytes and checksum.
             length = ((TXDaten(0) - 2)) / (2)
             If (RXDaten.Length < (length * 2 + 2)) Or (length <= 0) Then
-                myClient.ReadInfoNumbers_ID_Result(Types.e_ErrorType.Rx_to_short, CType(shortID, UInt16), Nothing)
+                myClient.ReadInfoNumbers_ID_Result(Types.e_ErrorType.Rx_to_short, shortID, Nothing)
                 Return
             End If
 
@@ -2186,7 +2186,7 @@ Public Class clsDataInterfaceChipCom
             shortID = ID - ID_K6
 
             If ServiceResult = Types.e_ErrorType.No_Communication Or ServiceResult = Types.e_ErrorType.Rx_to_short Then
-                myClient.WriteInfoNumbers_ID_Result(ServiceResult, CType(shortID, UInt16), Nothing)
+                myClient.WriteInfoNumbers_ID_Result(ServiceResult, shortID, Nothing)
                 Return
             End If
 
@@ -2210,9 +2210,9 @@ Public Class clsDataInterfaceChipCom
             Next
 
             If ret_ack Then
-                myClient.WriteInfoNumbers_ID_Result(Result, CType(shortID, UInt16), ListOfInfonumbers)
+                myClient.WriteInfoNumbers_ID_Result(Result, shortID, ListOfInfonumbers)
             Else
-                myClient.WriteInfoNumbers_ID_Result(Types.e_ErrorType.Can_Numer_for_K6_is_decreped, CType(shortID, UInt16), ListOfInfonumbers)
+                myClient.WriteInfoNumbers_ID_Result(Types.e_ErrorType.Can_Numer_for_K6_is_decreped, shortID, ListOfInfonumbers)
             End If
             Return
         End If
