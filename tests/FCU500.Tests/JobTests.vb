@@ -11,6 +11,9 @@ Public Class JobTests
         Dim dev = tool.GetNewDeviceByIdent(New clsIdentifikation With {.FWString = "KS03AA500A", .HWVariante = "505", .Geraetetyp = 3}, found)
         Assert.Equal(7, found.VariantNumber)
         Assert.Equal("505", tool.GetNewDevice(5).Identification.HWVariante)
+        ' An offline FCU505-MB maps back to its variant.
+        tool.GetNewDeviceByIdent(tool.GetNewDevice(7).Identification, found)
+        Assert.Equal(7, found.VariantNumber)
         Assert.Null(tool.GetNewDeviceByIdent(New clsIdentifikation With {.FWString = "KS01AA560A"}, found))
     End Sub
 
@@ -254,6 +257,8 @@ Public Class JobTests
             b.Ctl(Of TabControl)("TCStat").SelectedIndex = 3
             Assert.True(Bench.Until(Function() b.Dev.PowerModulCounterEdit.EditVisuItems(0).Edit.Text = (11 + 65536 * 11).ToString))
             Assert.Equal("[n] Gasventil V1", b.Dev.PowerModulCounterEdit.EditVisuItems(0).Label.Text)
+            ' The 14 counters stand in three columns of 5, 5 and 4: the sixth tops the second column.
+            Assert.Equal(14, b.Dev.PowerModulCounterEdit.EditVisuItems(10).Edit.Top)
         End Using
     End Sub
 

@@ -85,6 +85,33 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub UnitChange_BackFromFahrenheit_KeepsDifferences_AndTakesEveryEntry()
+        Using b As New Bench("info 4192 0")
+            JobTests.OpenParameters(b)
+            b.Dev.TempAnz.Unit = e_Temp_Unit.Fahrenheit
+            b.Dev.SendMessage2Device(0, e_MessageId.TEMPERATURE_DISPLAY_CHANGED, 0, 0)
+            ' 554 °F are 5631.5 tenths of a Kelvin; P26 of 0 K shows as 0 and would come back negative.
+            b.Ctl(Of TextBox)("TxtBxP25").Text = "554"
+            b.Ctl(Of TextBox)("TxtBxP24").Text = "x"
+            b.Dev.TempAnz.Unit = e_Temp_Unit.Celsius
+            b.Dev.SendMessage2Device(0, e_MessageId.TEMPERATURE_DISPLAY_CHANGED, 0, 0)
+            Assert.Equal("50", b.Ctl(Of TextBox)("TxtBxP23").Text)
+            Assert.Equal("290", b.Ctl(Of TextBox)("TxtBxP25").Text)
+            Assert.Equal("0", b.Ctl(Of TextBox)("TxtBxP26").Text)
+            Assert.Equal("x", b.Ctl(Of TextBox)("TxtBxP24").Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImportBCS3_RefusesAnEmptyFile()
+        Using b As New Bench
+            b.FileName = IO.Path.Combine(b.Dev.Identification.sProjectFolder, "empty.epk")
+            IO.File.WriteAllText(b.FileName, "")
+            b.ClickAndWaitFor("BtnLoadBCS3", "Different device!")
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LiveView_ResetsAfterTwoSecondsWithoutAFrame_AndRecovers()
         Using b As New Bench
             Assert.True(Bench.Until(Function() b.Ctl(Of TextBox)("TxtBxRestlaufzeit").Text = "12.3"))
