@@ -147,19 +147,19 @@ Partial Public Class frmDeviceFCU500
     Private Function ReCalcTemp2KelvinCalcNew(ByVal iTemp As Double, ByVal bDelta As Boolean) As Double
         Dim retval As Double = 0.0
         Select Case TempAnzMerker
-            Case 1 ' ° Kelvin
+            Case e_Temp_Unit.Celsius
                 If bDelta Then
                     retval = iTemp
                 Else
                     retval = iTemp + 273.2
                 End If
-            Case 2 ' °F
+            Case e_Temp_Unit.Fahrenheit
                 retval = ((iTemp * 100) + 45967) / 18
                 retval = retval / 10
                 If bDelta Then
                     retval = retval - 273.2
                 End If
-            Case Else  ' °C
+            Case Else  ' Kelvin
                 retval = iTemp
         End Select
         ' Scaled to tenths, rounded, kept within 0..65535 and split into high and low byte, e.g.
@@ -172,13 +172,13 @@ Partial Public Class frmDeviceFCU500
 
     Private Sub ReceiveMyMessage(ByVal sender As Object, ByVal e As PrideToInterfaces.Types.messageEventArgs)
         Select Case e.wMessage
-            Case 3
+            Case e_MessageId.NAME_CHANGED
                 SetFrmText()
-            Case 2
+            Case e_MessageId.LOGIN_CHANGED
                 Disable_enable_buttons()
                 myDevice.Key_Type = e.lParam
                 myDevice.Key_UserID = e.wParam
-            Case 1
+            Case e_MessageId.OFFLINE_ONLINE_STATUS
                 Disable_enable_buttons()
 
                 If myDevice.Identification.BeOnline Then
@@ -200,7 +200,7 @@ Partial Public Class frmDeviceFCU500
                         End If
                     End If
                 End If
-            Case 8
+            Case e_MessageId.TEMPERATURE_DISPLAY_CHANGED
                 P22_changed()
                 Set_Temperature_Unit()
                 If IsNumeric(TxtBxP23.Text) Then
@@ -236,7 +236,7 @@ Partial Public Class frmDeviceFCU500
         Dim bOn As Boolean
         ' While TimerServices runs, the window counts as offline for every button.
         bOn = myDevice.Identification.BeOnline And Not TimerServices.Enabled
-        GrpBxHB.Visible = bOn And myDevice.InterfaceTyp = 2 And myDevice.CurrentUserRole > 1
+        GrpBxHB.Visible = bOn And myDevice.InterfaceTyp = e_Interface_Typ.Optisch And myDevice.CurrentUserRole > 1
 
         ' A True entry in DataRW disables the buttons of its group. User statistics check entries
         ' 2 and 9, and statistics check entries 3 and 8.

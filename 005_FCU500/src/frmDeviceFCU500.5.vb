@@ -418,8 +418,8 @@ Partial Public Class frmDeviceFCU500
         If CbBxHBModus.SelectedIndex <= 0 Then
             GrpBxHB.Enabled = True
             BtnDeactivateHB.Enabled = False
-            ' Manual mode can only be started when InterfaceTyp is 2.
-            BtnActivateHB.Enabled = (myDevice.InterfaceTyp = 2)
+            ' Manual mode can only be started over the optical interface.
+            BtnActivateHB.Enabled = (myDevice.InterfaceTyp = e_Interface_Typ.Optisch)
             BtnDeactivateHB.Visible = False
             BtnHBOK.Visible = False
             BtnHBBack.Visible = False
