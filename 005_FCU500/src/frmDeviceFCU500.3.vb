@@ -86,10 +86,6 @@ Partial Public Class frmDeviceFCU500
 
         If ListEditVisuItems.GetVisibleAnz <= lEdits * 3 Then
 
-            If ListEditVisuItems.GetVisibleAnz >= 3 Then
-                lEdits = lEdits
-            End If
-
             ' When everything fits, each column takes ceil(visible / 3) rows, e.g. 10 items give 4.
             lEdits = ListEditVisuItems.GetVisibleAnz
 
