@@ -678,7 +678,7 @@ Public Class clsDeviceUVC
 
             Dim bRead As StreamReader
             Dim bStream As FileStream
-            bStream = New FileStream(Filename, FileMode.Open)
+            bStream = New FileStream(Filename, FileMode.Open, FileAccess.Read)
             bRead = New StreamReader(bStream)
             Dim paraPos, hwParasPos, i1 As Integer
             Dim strCont As String
