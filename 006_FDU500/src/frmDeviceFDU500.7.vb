@@ -134,6 +134,7 @@ Partial Public Class frmDeviceFDU500
                         Else
                             ethWmgr = True
                         End If
+                        dlg.Dispose()
                     Else
                         ethWmgr = True
                     End If
@@ -423,6 +424,7 @@ Partial Public Class frmDeviceFDU500
                     Else
                         ethWmgr = True
                     End If
+                    dlg.Dispose()
                 Else
                     ethWmgr = True
                 End If
@@ -483,6 +485,7 @@ Partial Public Class frmDeviceFDU500
                     Else
                         ethWmgr = True
                     End If
+                    dlg.Dispose()
 
                 Else
                     ethWmgr = True
@@ -541,6 +544,7 @@ Partial Public Class frmDeviceFDU500
                     Else
                         ethWmgr = True
                     End If
+                    dlg.Dispose()
                 Else
                     ethWmgr = True
                 End If
@@ -603,6 +607,7 @@ Partial Public Class frmDeviceFDU500
                     Else
                         ethWmgr = True
                     End If
+                    dlg.Dispose()
                 Else
                     ethWmgr = True
                 End If
@@ -659,6 +664,7 @@ Partial Public Class frmDeviceFDU500
                     Else
                         ethWmgr = True
                     End If
+                    dlg.Dispose()
                 Else
                     ethWmgr = True
                 End If
