@@ -40,6 +40,7 @@ Partial Public Class frmDeviceFDU500
                 Me.Cursor = Cursors.WaitCursor
             End If
         End If
+        thePasswordDlg.Dispose()
     End Sub
 
     ''' <summary>
@@ -159,6 +160,7 @@ Partial Public Class frmDeviceFDU500
             DataRW(RWPIN) = True
             TimerK5.Enabled = True
         End If
+        PasswordDlg.Dispose()
     End Sub
 
     Private Sub BtnReadHWParas_Click(sender As Object, e As EventArgs) Handles BtnReadHWParas.Click
@@ -285,11 +287,12 @@ Partial Public Class frmDeviceFDU500
     ''' change routine waits for.
     ''' </summary>
     Private Function AskPin() As Boolean
-        Dim thePasswordDlg As New frmPasswordDlg
-        thePasswordDlg.Version = myDevice.Identification.FWString
-        thePasswordDlg.ShowDialog()
-        If thePasswordDlg.Match = 0 Then Return False
-        myDevice.DevicePin = CUShort(thePasswordDlg.Password)
+        Using thePasswordDlg As New frmPasswordDlg
+            thePasswordDlg.Version = myDevice.Identification.FWString
+            thePasswordDlg.ShowDialog()
+            If thePasswordDlg.Match = 0 Then Return False
+            myDevice.DevicePin = CUShort(thePasswordDlg.Password)
+        End Using
         myDevice.isWrongPinShowed = False
         myDevice.Need_Accesslevel = 10
         Return True
