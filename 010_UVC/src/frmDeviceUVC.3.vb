@@ -613,6 +613,7 @@ Partial Public Class frmDeviceUVC
             DataRW(0) = prepareParasToWrite(myDevice.K5Paras)
             myDevice.StartWriteParas()
         End If
+        dlg.Dispose()
     End Sub
     ''' <summary>
     ''' retValue is only ever cleared, never set to True, so the caller must initialise it to True.
