@@ -183,10 +183,10 @@ Partial Public Class frmDeviceUVC
         ' PanelOffset is a Byte, so this test is true only when it is nonzero, which means once
         ' the constructor has finished.
         If PanelOffset <> Nothing Then
-            ' A page shorter than 5 * PanelOffset plus the button height gives a negative quotient
-            ' that cannot convert to UInt16, so the page must be at least that tall. Example:
-            ' height 500, offset 15, button 23 gives (500 - 75 - 23) / 3 = 134.
-            newHeight = (TbPgUserStat_.Height - 5 * PanelOffset - BtnReadUserStat.Height) / 3
+            ' A page shorter than 5 * PanelOffset plus the button height, as in a minimized
+            ' window, gives group boxes of height 0. Example: height 500, offset 15, button 23
+            ' gives (500 - 75 - 23) / 3 = 134.
+            newHeight = Math.Max(0, (TbPgUserStat_.Height - 5 * PanelOffset - BtnReadUserStat.Height) / 3)
             GrpBxUserCounter1.Height = newHeight
             GrpBxUserCounter1.Width = TbPgUserStat_.Width - 2 * PanelOffset
             GrpBxUserCounter1.Location = New System.Drawing.Point(PanelOffset, PanelOffset)
@@ -229,7 +229,7 @@ Partial Public Class frmDeviceUVC
         Dim newHeight As UInt16
         If PanelOffset <> Nothing Then
             ' Same three-row grid as the user statistics page.
-            newHeight = (TbPgStat_ges.Height - 5 * PanelOffset - BtnReadStat.Height) / 3
+            newHeight = Math.Max(0, (TbPgStat_ges.Height - 5 * PanelOffset - BtnReadStat.Height) / 3)
             GrpBxCounter1.Height = newHeight
             GrpBxCounter1.Width = TbPgStat_ges.Width - 2 * PanelOffset
             GrpBxCounter1.Location = New System.Drawing.Point(PanelOffset, PanelOffset)
@@ -337,6 +337,7 @@ Partial Public Class frmDeviceUVC
             DataRW(2) = True
             TimerK5.Enabled = True
         End If
+        myDlg.Dispose()
     End Sub
 
 
