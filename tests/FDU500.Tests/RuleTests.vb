@@ -67,6 +67,19 @@ Public Class RuleTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub FailedSave_IsNotReportedAsSaved()
+        Using b As New Bench
+            ReadParas(b)
+            ' A folder in the place of the project file makes the write fail.
+            IO.Directory.CreateDirectory(IO.Path.Combine(b.Dev.Identification.sProjectFolder, "dev1.dev"))
+            b.Click("BtnSave")
+            b.Wait(Function() b.Messages.Any(Function(m) m.StartsWith("Error during savecontent")))
+            Bench.Pump(300)
+            Assert.DoesNotContain("Datei gespeichert.", b.Messages)
+        End Using
+    End Sub
+
     <Theory>
     <InlineData(0, "1", False)>
     <InlineData(0, "20", True)>
