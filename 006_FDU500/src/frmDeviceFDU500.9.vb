@@ -130,7 +130,6 @@ Partial Public Class frmDeviceFDU500
         PanelOnline.Visible = False
 
         SetFrmText()
-        Dim paintDone As Boolean
 
     End Sub
 
@@ -681,7 +680,7 @@ Partial Public Class frmDeviceFDU500
         If pwDlg.Match > 0 Then
             ' CUShort throws if the password is not numeric or lies outside 0 to 65535.
             myDevice.DevicePin = CUShort(pwDlg.Password)
-            myDevice.Startwritepassphrase(txtBxPassphrase.Text.ToString())
+            myDevice.Startwritepassphrase(txtBxPassphrase.Text)
             ' DataRW(19) marks the pending passphrase write. TimerK5 is started after the flag is
             ' set so that its tick sees the flag.
             DataRW(19) = True
