@@ -502,9 +502,6 @@ Partial Public Class frmDeviceUVC
   ''' The parameter content is replaced by the window title alone.
   ''' </summary>
   Private Sub SetParaContent()
-    Dim anz As Integer
-        Dim tmpText As String = ""
-
         If IsNothing(myDevice.Parametercontent) Then
             myDevice.Parametercontent = New List(Of String)
         End If
