@@ -394,14 +394,14 @@ Partial Public Class frmDeviceIC40
     ''' Three rows: two half-width groups in each of the first two rows and a full-width errors
     ''' group at the bottom. gheight = (H - 5 * PanelOffset - button height) / 3; with H = 500 and a
     ''' 23 px button this is (500 - 75 - 23) / 3 = 134. A tab height smaller than 5 * PanelOffset
-    ''' plus the button height gives a negative value, which UShort cannot hold.
+    ''' plus the button height gives group boxes of height 0.
     ''' </summary>
     Private Sub TbPgUserStat__Resize(sender As Object, e As EventArgs) Handles TbPgUserStat_.Resize
-        Dim gheight As UShort = (TbPgUserStat_.Height - 5 * PanelOffset - BtnReadUserStat.Height) / 3,
-       gwidth As UShort = TbPgUserStat_.Width - 2 * PanelOffset
+        Dim gheight As UShort = Math.Max(0, (TbPgUserStat_.Height - 5 * PanelOffset - BtnReadUserStat.Height) / 3),
+       gwidth As UShort = Math.Max(0, TbPgUserStat_.Width - 2 * PanelOffset)
         ' With a width of 800: gwidth = 770, divgwidth = 370, locx = 415. This leaves a 30 px gap
         ' between the columns and a 15 px margin on both sides.
-        Dim divgwidth As UShort = gwidth / 2 - PanelOffset
+        Dim divgwidth As UShort = Math.Max(0, gwidth / 2 - PanelOffset)
         Dim locx As UShort = 3 * PanelOffset + divgwidth
 
         If PanelOffset <> 0 Then
@@ -456,7 +456,7 @@ Partial Public Class frmDeviceIC40
     ''' </summary>
     Private Sub TbPgStat_ges_Resize(sender As Object, e As EventArgs) Handles TbPgStat_ges.Resize
         If PanelOffset <> 0 Then
-            Dim gheight As UShort = (TbPgStat_ges.Height - 5 * PanelOffset - BtnReadStat.Height) / 3
+            Dim gheight As UShort = Math.Max(0, (TbPgStat_ges.Height - 5 * PanelOffset - BtnReadStat.Height) / 3)
             GrpBxCounter1.Height = gheight
             GrpBxCounter1.Width = TbPgStat_ges.Width - 2 * PanelOffset
             GrpBxCounter1.Location = New Point(PanelOffset, PanelOffset)
