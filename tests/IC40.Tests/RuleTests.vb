@@ -123,4 +123,19 @@ Public Class RuleTests
             Assert.True(b.Ctl(Of Button)("BtnSave").Enabled)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub StatisticsPages_TakeAWindowShrunkBelowTheirButtons()
+        Using b As New Bench(online:=False)
+            b.Ctl(Of TabControl)("TC").SelectedIndex = 2
+            For Each page In {0, 1}
+                b.Ctl(Of TabControl)("TCStat").SelectedIndex = page
+                b.Frm.ClientSize = New Size(1000, 760)
+                Application.DoEvents()
+                b.Frm.ClientSize = New Size(1000, 80)
+                Application.DoEvents()
+                Assert.Equal(0, b.Ctl(Of GroupBox)(If(page = 0, "GrpBxUserCounter1", "GrpBxCounter1")).Height)
+            Next
+        End Using
+    End Sub
 End Class
