@@ -313,11 +313,10 @@ Partial Public Class frmDeviceIC40
         Dim sP() As String
 
 
-        ' The title must contain "(". The tab is removed only when "C0" appears after at least one
-        ' character following that "(".
+        ' The title must contain "(". The tab is removed when "C0" appears after that "(".
         sP = Split(Me.Text, "(", 2)
 
-        If sP(1).IndexOf("C0") > 0 Then
+        If sP(1).IndexOf("C0") >= 0 Then
             TCParameter.TabPages.Remove(TbPgTC)
         End If
 
@@ -643,10 +642,10 @@ Partial Public Class frmDeviceIC40
     Private Sub BtnLoad_Click(sender As Object, e As EventArgs) Handles BtnLoad.Click
         Dim pFilePath As String = myDevice.Identification.sProjectFolder
         ' Loads both the parameter and HW data from "<device key>.dev". If the folder is missing,
-        ' nothing is loaded and the flag keeps its earlier value.
+        ' nothing is loaded and the flag stays cleared.
+        myDevice.K5Paras.ProjectdataLoaded = False
         If My.Computer.FileSystem.DirectoryExists(pFilePath) Then
             pFilePath = pFilePath + "\" + myDevice.Identification.sDeviceKey + ".dev"
-            myDevice.K5Paras.ProjectdataLoaded = False
             myDevice.LoadContent(pFilePath)
             Try
                 prepareDatafromFile(myDevice.K5Paras)
