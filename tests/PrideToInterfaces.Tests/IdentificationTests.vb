@@ -22,6 +22,11 @@ Public Class IdentificationTests
     End Sub
 
     <Fact>
+    Public Sub GetData_ListsAnIdentWithoutName()
+        Assert.Contains("Geraetename: ", New clsIdentifikation().GetData())
+    End Sub
+
+    <Fact>
     Public Sub Anzeigename_CutsTo20AndTrims_OrBuildsFromSerial()
         Dim ident = CompleteIdent()
         ident.Geraetename = "123456789012345678 X" & Chr(0) & "tail"
