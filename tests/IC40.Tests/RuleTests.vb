@@ -138,4 +138,17 @@ Public Class RuleTests
             Next
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Load_WithTheProjectFolderGone_ReportsNoData_AndKeepsTheEdits()
+        Using b As New Bench
+            b.Click("BtnParasRead")
+            b.WaitIdle()
+            b.ClickAndWaitFor("BtnSave", "Parameter im Projekt gespeichert")
+            IO.Directory.Delete(b.Dev.Identification.sProjectFolder, True)
+            b.Ctl(Of TextBox)("txtBxMid").Text = "1"
+            b.ClickAndWaitFor("BtnLoad", "Keine Daten geladen")
+            Assert.Equal("1", b.Ctl(Of TextBox)("txtBxMid").Text)
+        End Using
+    End Sub
 End Class
