@@ -22,7 +22,7 @@ Partial Class frmDeviceIC40
         Me.GroupBox11.Controls.Add(Me.Label15)
         Me.GroupBox11.Controls.Add(Me.TextBox6)
         Me.GroupBox11.Controls.Add(Me.TextBox7)
-        Me.GroupBox11.Location = New System.Drawing.Point(StreamMaxValue, 305)
+        Me.GroupBox11.Location = New System.Drawing.Point(10, 305)
         Me.GroupBox11.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.GroupBox11.Name = "GroupBox11"
         Me.GroupBox11.Padding = New System.Windows.Forms.Padding(4, 5, 4, 5)
@@ -53,7 +53,7 @@ Partial Class frmDeviceIC40
         '
         'TextBox6
         '
-        Me.TextBox6.Location = New System.Drawing.Point(StreamMaxValue, 80)
+        Me.TextBox6.Location = New System.Drawing.Point(10, 80)
         Me.TextBox6.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(96, 26)
@@ -61,7 +61,7 @@ Partial Class frmDeviceIC40
         '
         'TextBox7
         '
-        Me.TextBox7.Location = New System.Drawing.Point(StreamMaxValue, 31)
+        Me.TextBox7.Location = New System.Drawing.Point(10, 31)
         Me.TextBox7.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.TextBox7.Name = "TextBox7"
         Me.TextBox7.Size = New System.Drawing.Size(96, 26)
@@ -73,7 +73,7 @@ Partial Class frmDeviceIC40
         Me.GroupBox10.Controls.Add(Me.Label12)
         Me.GroupBox10.Controls.Add(Me.TextBox5)
         Me.GroupBox10.Controls.Add(Me.TextBox4)
-        Me.GroupBox10.Location = New System.Drawing.Point(StreamMaxValue, 165)
+        Me.GroupBox10.Location = New System.Drawing.Point(10, 165)
         Me.GroupBox10.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.GroupBox10.Name = "GroupBox10"
         Me.GroupBox10.Padding = New System.Windows.Forms.Padding(4, 5, 4, 5)
@@ -104,7 +104,7 @@ Partial Class frmDeviceIC40
         '
         'TextBox5
         '
-        Me.TextBox5.Location = New System.Drawing.Point(StreamMaxValue, 80)
+        Me.TextBox5.Location = New System.Drawing.Point(10, 80)
         Me.TextBox5.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.TextBox5.Name = "TextBox5"
         Me.TextBox5.Size = New System.Drawing.Size(96, 26)
@@ -112,7 +112,7 @@ Partial Class frmDeviceIC40
         '
         'TextBox4
         '
-        Me.TextBox4.Location = New System.Drawing.Point(StreamMaxValue, 31)
+        Me.TextBox4.Location = New System.Drawing.Point(10, 31)
         Me.TextBox4.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.TextBox4.Name = "TextBox4"
         Me.TextBox4.Size = New System.Drawing.Size(96, 26)
@@ -120,7 +120,7 @@ Partial Class frmDeviceIC40
         '
         'Button9
         '
-        Me.Button9.Location = New System.Drawing.Point(StreamMaxValue, 120)
+        Me.Button9.Location = New System.Drawing.Point(10, 120)
         Me.Button9.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(165, 35)
@@ -130,7 +130,7 @@ Partial Class frmDeviceIC40
         '
         'Button8
         '
-        Me.Button8.Location = New System.Drawing.Point(StreamMaxValue, 75)
+        Me.Button8.Location = New System.Drawing.Point(10, 75)
         Me.Button8.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(165, 35)
@@ -140,7 +140,7 @@ Partial Class frmDeviceIC40
         '
         'Button7
         '
-        Me.Button7.Location = New System.Drawing.Point(StreamMaxValue, 29)
+        Me.Button7.Location = New System.Drawing.Point(10, 29)
         Me.Button7.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(165, 35)
@@ -195,7 +195,7 @@ Partial Class frmDeviceIC40
         '
         'btnCal4mA
         '
-        Me.btnCal4mA.Location = New System.Drawing.Point(StreamMaxValue, 31)
+        Me.btnCal4mA.Location = New System.Drawing.Point(10, 31)
         Me.btnCal4mA.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.btnCal4mA.Name = "btnCal4mA"
         Me.btnCal4mA.Size = New System.Drawing.Size(165, 35)
@@ -210,7 +210,7 @@ Partial Class frmDeviceIC40
         Me.grpBxCalibNull.Controls.Add(Me.btnCalStop)
         Me.grpBxCalibNull.Controls.Add(Me.btnCalStart)
         Me.grpBxCalibNull.Controls.Add(Me.grpBxCalDrive)
-        Me.grpBxCalibNull.Location = New System.Drawing.Point(StreamMaxValue, 31)
+        Me.grpBxCalibNull.Location = New System.Drawing.Point(10, 31)
         Me.grpBxCalibNull.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.grpBxCalibNull.Name = "grpBxCalibNull"
         Me.grpBxCalibNull.Padding = New System.Windows.Forms.Padding(4, 5, 4, 5)
@@ -234,7 +234,7 @@ Partial Class frmDeviceIC40
         Me.cbBxCalibStatusTmp.DropDownStyle = System.Windows.Forms.ComboBoxStyle.Simple
         Me.cbBxCalibStatusTmp.FormattingEnabled = True
         Me.cbBxCalibStatusTmp.Items.AddRange(New Object() {"(00) Anlaufstellung/ Standby", "(d0) Ruhestellungskontrolle", "(H0) Verzögerung", "(01) Gebläsevorlaufzeit", "(H1) Verzögerung", "(Ao) Maximale Leistung anfahren", "(d1) Abfrage Luftmangelsicherung", "(P1) Vorspülen", "(H2) Verzögerung", "(H7) Verzögerung", "(H8) Verzögerung", "(08) Betrieb/ Regelfreigabe", "(Ai) Zündleistung anfahren", "(d9) Luftüberwachung Nachspülzeit", "(P9) Nachspülen", "(Ac) Minimale Leistung anfahren", "(d0) Gebläse AUS-Kontrolle", "(C1) Ventilieren", "Störverriegelung", "Sicherheitsabschaltung", "(0.0.) Justierung der Klappe", "(tc) Ventilüberwachung", "(--) Gerät aus", "(03) Vorzündzeit", "(04) Sicherheitszeit 1", "(05) Flammenstabilisierungszeit 1", "(06) Sicherheitszeit 2", "(07) Flammenstabilisierungszeit 2", "(H8) Verzögerung", "(0.0.) Justierung der Klappe", "(A0) Kühlung", "(P0) Vorspülen", "(H0) Verzögerung", "(H1) Verzögerung", "(02) Sicherheitszeit 1", "(A2) Sicherheitszeit 1", "(03) Flammenstabilisierungszeit 1", "(A3) Flammenstabilisierungszeit 1", "(H4) Verzögerung", "(04) Betrieb Brenner 1", "(A4) Betrieb Brenner 1", "(A1) Luftvorlauf", "(H2) Verzögerung", "(H4) Verzögerung", "(H5) Verzögerung", "(06) Sicherheitszeit 2", "(A6) Sicherheitszeit 2", "(07) Flammenstabilisierungszeit 2", "(A7) Flammenstabilisierungszeit 2", "(H8) Verzögerung", "(08) Betrieb Brenner 2", "(A8) Betrieb Brenner 2", "(- ) -", "- -", "-", "-", "(A0) Luftnachlauf", "-", "-", "-", "-", "-", "-", "Keine Flamme", "Flamme detektiert", "TC Anlaufstellung / Standby", "Ventilprüfung erfolgreich", "Dichtheitsprüfung V1 aktiv", "Dichtheitsprüfung V2 aktiv", "Dichtheitsprüfung V2 OK, V1 aktiv", "Dichtheitsprüfung V1 OK, V2 aktiv", "Ventilprüfung fehlgeschlagen", "ZU-Position", "Kleinlastposition", "Zwischenposition", "Aufposition", "Öffnen", "Schließen", "Stopposition/Stillstand (3-Pkt-Schritt (BA5/BA10))", "MOTOR Stop durch BC-Soft oder Interner Fehler", "Kalibration aktiv", "Nullabgleich aktiv"})
-        Me.cbBxCalibStatusTmp.Location = New System.Drawing.Point(StreamMaxValue, 172)
+        Me.cbBxCalibStatusTmp.Location = New System.Drawing.Point(10, 172)
         Me.cbBxCalibStatusTmp.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.cbBxCalibStatusTmp.Name = "cbBxCalibStatusTmp"
         Me.cbBxCalibStatusTmp.Size = New System.Drawing.Size(355, 29)
@@ -268,7 +268,7 @@ Partial Class frmDeviceIC40
         '
         Me.grpBxCalDrive.Controls.Add(Me.rbBVA)
         Me.grpBxCalDrive.Controls.Add(Me.rbBVH)
-        Me.grpBxCalDrive.Location = New System.Drawing.Point(StreamMaxValue, 38)
+        Me.grpBxCalDrive.Location = New System.Drawing.Point(10, 38)
         Me.grpBxCalDrive.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.grpBxCalDrive.Name = "grpBxCalDrive"
         Me.grpBxCalDrive.Padding = New System.Windows.Forms.Padding(4, 5, 4, 5)
@@ -918,7 +918,7 @@ Partial Class frmDeviceIC40
         Me.BtnValidateParas.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.BtnValidateParas.Name = "BtnValidateParas"
         Me.BtnValidateParas.Size = New System.Drawing.Size(171, 38)
-        Me.BtnValidateParas.TabIndex = BlockArrangeEdit
+        Me.BtnValidateParas.TabIndex = 13
         Me.BtnValidateParas.Text = "ValidateParas"
         Me.BtnValidateParas.UseVisualStyleBackColor = True
         '
@@ -928,7 +928,7 @@ Partial Class frmDeviceIC40
         Me.BtnSetDefaultParas.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.BtnSetDefaultParas.Name = "BtnSetDefaultParas"
         Me.BtnSetDefaultParas.Size = New System.Drawing.Size(171, 38)
-        Me.BtnSetDefaultParas.TabIndex = RWWarnReset
+        Me.BtnSetDefaultParas.TabIndex = 12
         Me.BtnSetDefaultParas.Text = "SetDefaultParas"
         Me.BtnSetDefaultParas.UseVisualStyleBackColor = True
         '
@@ -1064,7 +1064,7 @@ Partial Class frmDeviceIC40
         'pcBxOpBehave
         '
         Me.pcBxOpBehave.BackColor = System.Drawing.SystemColors.Control
-        Me.pcBxOpBehave.Location = New System.Drawing.Point(StreamMaxValue, 65)
+        Me.pcBxOpBehave.Location = New System.Drawing.Point(10, 65)
         Me.pcBxOpBehave.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.pcBxOpBehave.Name = "pcBxOpBehave"
         Me.pcBxOpBehave.Size = New System.Drawing.Size(639, 311)
@@ -1105,7 +1105,7 @@ Partial Class frmDeviceIC40
         '
         Me.cbBxParaSet.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cbBxParaSet.FormattingEnabled = True
-        Me.cbBxParaSet.Location = New System.Drawing.Point(StreamMaxValue, 529)
+        Me.cbBxParaSet.Location = New System.Drawing.Point(10, 529)
         Me.cbBxParaSet.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.cbBxParaSet.Name = "cbBxParaSet"
         Me.cbBxParaSet.Size = New System.Drawing.Size(284, 28)

@@ -90,10 +90,10 @@ Partial Public Class frmDeviceIC40
                     Select Case iinf
                         Case 4452
                             svalue = cbBxOpBehave.SelectedIndex
-                            ' Combo indexes above RWWarnReset are written 8 higher, so index
-                            ' RWWarnReset+1 goes out as RWWarnReset+9. validate_Paras checks the
+                            ' Combo indexes above 12 are written 8 higher, so index
+                            ' 13 goes out as 21. validate_Paras checks the
                             ' unshifted SelectedIndex, not this written value.
-                            If svalue > RWWarnReset Then
+                            If svalue > 12 Then
                                 svalue += 8
                             End If
                             myDevice.K5Paras.ConvertToWritedata(.InfoNumber, svalue)

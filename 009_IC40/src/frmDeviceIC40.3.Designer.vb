@@ -47,7 +47,7 @@ Partial Class frmDeviceIC40
         lblMidPos.Size = New System.Drawing.Size(223, 20)
         lblMidPos.TabIndex = 17
         lblMidPos.Text = "[%] Zwischen-Position (middle)"
-        txtBxMid.Location = New System.Drawing.Point(StreamMaxValue, 454)
+        txtBxMid.Location = New System.Drawing.Point(10, 454)
         txtBxMid.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         txtBxMid.Name = "txtBxMid"
         txtBxMid.Size = New System.Drawing.Size(67, 26)
@@ -60,7 +60,7 @@ Partial Class frmDeviceIC40
         lblLowPos.Size = New System.Drawing.Size(192, 20)
         lblLowPos.TabIndex = 15
         lblLowPos.Text = "[%] Kleinlast-Position (low)"
-        txtBxLow.Location = New System.Drawing.Point(StreamMaxValue, 488)
+        txtBxLow.Location = New System.Drawing.Point(10, 488)
         txtBxLow.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         txtBxLow.Name = "txtBxLow"
         txtBxLow.Size = New System.Drawing.Size(67, 26)
@@ -71,13 +71,13 @@ Partial Class frmDeviceIC40
         lblHighPos.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         lblHighPos.Name = "lblHighPos"
         lblHighPos.Size = New System.Drawing.Size(165, 20)
-        lblHighPos.TabIndex = BlockArrangeEdit
+        lblHighPos.TabIndex = 13
         lblHighPos.Text = "[%] Auf-Position (high)"
-        txtBxHigh.Location = New System.Drawing.Point(StreamMaxValue, 418)
+        txtBxHigh.Location = New System.Drawing.Point(10, 418)
         txtBxHigh.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         txtBxHigh.Name = "txtBxHigh"
         txtBxHigh.Size = New System.Drawing.Size(67, 26)
-        txtBxHigh.TabIndex = RWWarnReset
+        txtBxHigh.TabIndex = 12
         ToolTipFCU.SetToolTip(txtBxHigh, "Wertebereich 10-100%")
         grpBxCurve2.Controls.Add(btnCurve2)
         grpBxCurve2.Controls.Add(lblCurve2_20mA)
@@ -95,15 +95,15 @@ Partial Class frmDeviceIC40
         grpBxCurve2.Name = "grpBxCurve2"
         grpBxCurve2.Padding = New System.Windows.Forms.Padding(4, 5, 4, 5)
         grpBxCurve2.Size = New System.Drawing.Size(300, 254)
-        grpBxCurve2.TabIndex = StreamTimeCnt
+        grpBxCurve2.TabIndex = 11
         grpBxCurve2.TabStop = False
         grpBxCurve2.Text = "Kennlinie 2"
         grpBxCurve2.Visible = False
-        btnCurve2.Location = New System.Drawing.Point(StreamMaxValue, 205)
+        btnCurve2.Location = New System.Drawing.Point(10, 205)
         btnCurve2.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         btnCurve2.Name = "btnCurve2"
         btnCurve2.Size = New System.Drawing.Size(208, 35)
-        btnCurve2.TabIndex = StreamMaxValue
+        btnCurve2.TabIndex = 10
         btnCurve2.Text = "Linearisieren"
         btnCurve2.UseVisualStyleBackColor = True
         lblCurve2_20mA.AutoSize = True
@@ -113,7 +113,7 @@ Partial Class frmDeviceIC40
         lblCurve2_20mA.Size = New System.Drawing.Size(166, 20)
         lblCurve2_20mA.TabIndex = 9
         lblCurve2_20mA.Text = "[%] Position bei 20 mA"
-        txtBxCurve2_20mA.Location = New System.Drawing.Point(StreamMaxValue, 166)
+        txtBxCurve2_20mA.Location = New System.Drawing.Point(10, 166)
         txtBxCurve2_20mA.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
         txtBxCurve2_20mA.Name = "txtBxCurve2_20mA"
         txtBxCurve2_20mA.Size = New System.Drawing.Size(50, 26)
@@ -125,7 +125,7 @@ Partial Class frmDeviceIC40
         lblCurve2_16mA.Size = New System.Drawing.Size(166, 20)
         lblCurve2_16mA.TabIndex = 7
         lblCurve2_16mA.Text = "[%] Position bei 16 mA"
-        txtBxCurve2_16mA.Location = New System.Drawing.Point(StreamMaxValue, 132)
+        txtBxCurve2_16mA.Location = New System.Drawing.Point(10, 132)
         txtBxCurve2_16mA.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
         txtBxCurve2_16mA.Name = "txtBxCurve2_16mA"
         txtBxCurve2_16mA.Size = New System.Drawing.Size(50, 26)
@@ -137,7 +137,7 @@ Partial Class frmDeviceIC40
         lblCurve2_12mA.Size = New System.Drawing.Size(166, 20)
         lblCurve2_12mA.TabIndex = 5
         lblCurve2_12mA.Text = "[%] Position bei 12 mA"
-        txtBxCurve2_12mA.Location = New System.Drawing.Point(StreamMaxValue, 98)
+        txtBxCurve2_12mA.Location = New System.Drawing.Point(10, 98)
         txtBxCurve2_12mA.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
         txtBxCurve2_12mA.Name = "txtBxCurve2_12mA"
         txtBxCurve2_12mA.Size = New System.Drawing.Size(50, 26)
@@ -149,7 +149,7 @@ Partial Class frmDeviceIC40
         lblCurve2_8mA.Size = New System.Drawing.Size(157, 20)
         lblCurve2_8mA.TabIndex = 3
         lblCurve2_8mA.Text = "[%] Position bei 8 mA"
-        txtBxCurve2_8mA.Location = New System.Drawing.Point(StreamMaxValue, 65)
+        txtBxCurve2_8mA.Location = New System.Drawing.Point(10, 65)
         txtBxCurve2_8mA.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
         txtBxCurve2_8mA.Name = "txtBxCurve2_8mA"
         txtBxCurve2_8mA.Size = New System.Drawing.Size(50, 26)
@@ -161,7 +161,7 @@ Partial Class frmDeviceIC40
         lblCurve2_4mA.Size = New System.Drawing.Size(157, 20)
         lblCurve2_4mA.TabIndex = 1
         lblCurve2_4mA.Text = "[%] Position bei 4 mA"
-        txtBxCurve2_4mA.Location = New System.Drawing.Point(StreamMaxValue, 31)
+        txtBxCurve2_4mA.Location = New System.Drawing.Point(10, 31)
         txtBxCurve2_4mA.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
         txtBxCurve2_4mA.Name = "txtBxCurve2_4mA"
         txtBxCurve2_4mA.Size = New System.Drawing.Size(50, 26)
@@ -195,11 +195,11 @@ Partial Class frmDeviceIC40
         grpBxCurve1.TabStop = False
         grpBxCurve1.Text = "Kennlinie 1"
         grpBxCurve1.Visible = False
-        btnCurve1.Location = New System.Drawing.Point(StreamMaxValue, 205)
+        btnCurve1.Location = New System.Drawing.Point(10, 205)
         btnCurve1.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         btnCurve1.Name = "btnCurve1"
         btnCurve1.Size = New System.Drawing.Size(208, 35)
-        btnCurve1.TabIndex = StreamMaxValue
+        btnCurve1.TabIndex = 10
         btnCurve1.Text = "Linearisieren"
         btnCurve1.UseVisualStyleBackColor = True
         lblCurve1_20mA.AutoSize = True
@@ -209,7 +209,7 @@ Partial Class frmDeviceIC40
         lblCurve1_20mA.Size = New System.Drawing.Size(166, 20)
         lblCurve1_20mA.TabIndex = 9
         lblCurve1_20mA.Text = "[%] Position bei 20 mA"
-        txtBxCurve1_20mA.Location = New System.Drawing.Point(StreamMaxValue, 166)
+        txtBxCurve1_20mA.Location = New System.Drawing.Point(10, 166)
         txtBxCurve1_20mA.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
         txtBxCurve1_20mA.Name = "txtBxCurve1_20mA"
         txtBxCurve1_20mA.Size = New System.Drawing.Size(50, 26)
@@ -221,7 +221,7 @@ Partial Class frmDeviceIC40
         lblCurve1_16mA.Size = New System.Drawing.Size(166, 20)
         lblCurve1_16mA.TabIndex = 7
         lblCurve1_16mA.Text = "[%] Position bei 16 mA"
-        txtBxCurve1_16mA.Location = New System.Drawing.Point(StreamMaxValue, 132)
+        txtBxCurve1_16mA.Location = New System.Drawing.Point(10, 132)
         txtBxCurve1_16mA.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
         txtBxCurve1_16mA.Name = "txtBxCurve1_16mA"
         txtBxCurve1_16mA.Size = New System.Drawing.Size(50, 26)
@@ -233,7 +233,7 @@ Partial Class frmDeviceIC40
         lblCurve1_12mA.Size = New System.Drawing.Size(166, 20)
         lblCurve1_12mA.TabIndex = 5
         lblCurve1_12mA.Text = "[%] Position bei 12 mA"
-        txtBxCurve1_12mA.Location = New System.Drawing.Point(StreamMaxValue, 98)
+        txtBxCurve1_12mA.Location = New System.Drawing.Point(10, 98)
         txtBxCurve1_12mA.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
         txtBxCurve1_12mA.Name = "txtBxCurve1_12mA"
         txtBxCurve1_12mA.Size = New System.Drawing.Size(50, 26)
@@ -245,7 +245,7 @@ Partial Class frmDeviceIC40
         lblCurve1_8mA.Size = New System.Drawing.Size(157, 20)
         lblCurve1_8mA.TabIndex = 3
         lblCurve1_8mA.Text = "[%] Position bei 8 mA"
-        txtBxCurve1_8mA.Location = New System.Drawing.Point(StreamMaxValue, 65)
+        txtBxCurve1_8mA.Location = New System.Drawing.Point(10, 65)
         txtBxCurve1_8mA.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
         txtBxCurve1_8mA.Name = "txtBxCurve1_8mA"
         txtBxCurve1_8mA.Size = New System.Drawing.Size(50, 26)
@@ -257,7 +257,7 @@ Partial Class frmDeviceIC40
         lblCurve1_4mA.Size = New System.Drawing.Size(157, 20)
         lblCurve1_4mA.TabIndex = 1
         lblCurve1_4mA.Text = "[%] Position bei 4 mA"
-        txtBxCurve1_4mA.Location = New System.Drawing.Point(StreamMaxValue, 31)
+        txtBxCurve1_4mA.Location = New System.Drawing.Point(10, 31)
         txtBxCurve1_4mA.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
         txtBxCurve1_4mA.Name = "txtBxCurve1_4mA"
         txtBxCurve1_4mA.Size = New System.Drawing.Size(50, 26)
@@ -281,7 +281,7 @@ Partial Class frmDeviceIC40
         lblClose.Size = New System.Drawing.Size(178, 20)
         lblClose.TabIndex = 3
         lblClose.Text = "[s]   Schließen (20-4mA)"
-        txtBxClose.Location = New System.Drawing.Point(StreamMaxValue, 65)
+        txtBxClose.Location = New System.Drawing.Point(10, 65)
         txtBxClose.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
         txtBxClose.Name = "txtBxClose"
         txtBxClose.Size = New System.Drawing.Size(50, 26)
@@ -293,7 +293,7 @@ Partial Class frmDeviceIC40
         lblOpen.Size = New System.Drawing.Size(156, 20)
         lblOpen.TabIndex = 1
         lblOpen.Text = "[s]   Öffnen (4-20mA)"
-        txtBxOpen.Location = New System.Drawing.Point(StreamMaxValue, 31)
+        txtBxOpen.Location = New System.Drawing.Point(10, 31)
         txtBxOpen.Margin = New System.Windows.Forms.Padding(2, 2, 2, 2)
         txtBxOpen.Name = "txtBxOpen"
         txtBxOpen.Size = New System.Drawing.Size(50, 26)
@@ -336,7 +336,7 @@ Partial Class frmDeviceIC40
         cbBxOpBehave.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         cbBxOpBehave.FormattingEnabled = True
         cbBxOpBehave.Items.AddRange(New Object() {"", "Betriebsart 1", "Betriebsart 2", "Betriebsart 3", "Betriebsart 4", "Betriebsart 5", "Betriebsart 6", "Betriebsart 7", "Betriebsart 8", "Betriebsart 9", "Betriebsart 10", "Betriebsart 11", "Betriebsart 12", "Betriebsart 21", "Betriebsart 22", "Betriebsart 23", "Betriebsart 24", "Betriebsart 25", "Betriebsart 26", "Betriebsart 27"})
-        cbBxOpBehave.Location = New System.Drawing.Point(StreamMaxValue, StreamTimeCnt)
+        cbBxOpBehave.Location = New System.Drawing.Point(10, 11)
         cbBxOpBehave.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         cbBxOpBehave.Name = "cbBxOpBehave"
         cbBxOpBehave.Size = New System.Drawing.Size(180, 28)
@@ -492,7 +492,7 @@ Partial Class frmDeviceIC40
         grpBxIOWarnings.TabStop = False
         grpBxIOWarnings.Text = "Anzeige Warnungen"
         ckBxIOAI.AutoSize = True
-        ckBxIOAI.Location = New System.Drawing.Point(StreamMaxValue, 137)
+        ckBxIOAI.Location = New System.Drawing.Point(10, 137)
         ckBxIOAI.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         ckBxIOAI.Name = "ckBxIOAI"
         ckBxIOAI.Size = New System.Drawing.Size(212, 24)
@@ -500,7 +500,7 @@ Partial Class frmDeviceIC40
         ckBxIOAI.Text = "Analogeingang AI < 3mA"
         ckBxIOAI.UseVisualStyleBackColor = True
         ckBxIOmaintenance.AutoSize = True
-        ckBxIOmaintenance.Location = New System.Drawing.Point(StreamMaxValue, 102)
+        ckBxIOmaintenance.Location = New System.Drawing.Point(10, 102)
         ckBxIOmaintenance.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         ckBxIOmaintenance.Name = "ckBxIOmaintenance"
         ckBxIOmaintenance.Size = New System.Drawing.Size(156, 24)
@@ -508,7 +508,7 @@ Partial Class frmDeviceIC40
         ckBxIOmaintenance.Text = "Wartungshinweis"
         ckBxIOmaintenance.UseVisualStyleBackColor = True
         ckBxIOPosTempErr.AutoSize = True
-        ckBxIOPosTempErr.Location = New System.Drawing.Point(StreamMaxValue, 66)
+        ckBxIOPosTempErr.Location = New System.Drawing.Point(10, 66)
         ckBxIOPosTempErr.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         ckBxIOPosTempErr.Name = "ckBxIOPosTempErr"
         ckBxIOPosTempErr.Size = New System.Drawing.Size(232, 24)
@@ -516,7 +516,7 @@ Partial Class frmDeviceIC40
         ckBxIOPosTempErr.Text = "Interne Temperatur zu hoch"
         ckBxIOPosTempErr.UseVisualStyleBackColor = True
         ckBxIOPosErr.AutoSize = True
-        ckBxIOPosErr.Location = New System.Drawing.Point(StreamMaxValue, 31)
+        ckBxIOPosErr.Location = New System.Drawing.Point(10, 31)
         ckBxIOPosErr.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         ckBxIOPosErr.Name = "ckBxIOPosErr"
         ckBxIOPosErr.Size = New System.Drawing.Size(148, 24)
@@ -570,13 +570,13 @@ Partial Class frmDeviceIC40
         cbBxIORO1Comp.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         cbBxIORO1Comp.Name = "cbBxIORO1Comp"
         cbBxIORO1Comp.Size = New System.Drawing.Size(259, 28)
-        cbBxIORO1Comp.TabIndex = BlockArrangeEdit
+        cbBxIORO1Comp.TabIndex = 13
         lblIORO1Comp.AutoSize = True
         lblIORO1Comp.Location = New System.Drawing.Point(286, 82)
         lblIORO1Comp.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         lblIORO1Comp.Name = "lblIORO1Comp"
         lblIORO1Comp.Size = New System.Drawing.Size(143, 20)
-        lblIORO1Comp.TabIndex = RWWarnReset
+        lblIORO1Comp.TabIndex = 12
         lblIORO1Comp.Text = "Vergleichsoperator"
         cbBxIORO1SwitchingPoint.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         cbBxIORO1SwitchingPoint.FormattingEnabled = True
@@ -585,13 +585,13 @@ Partial Class frmDeviceIC40
         cbBxIORO1SwitchingPoint.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         cbBxIORO1SwitchingPoint.Name = "cbBxIORO1SwitchingPoint"
         cbBxIORO1SwitchingPoint.Size = New System.Drawing.Size(259, 28)
-        cbBxIORO1SwitchingPoint.TabIndex = StreamTimeCnt
+        cbBxIORO1SwitchingPoint.TabIndex = 11
         lblIORO1schwitchPoint.AutoSize = True
         lblIORO1schwitchPoint.Location = New System.Drawing.Point(286, 40)
         lblIORO1schwitchPoint.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         lblIORO1schwitchPoint.Name = "lblIORO1schwitchPoint"
         lblIORO1schwitchPoint.Size = New System.Drawing.Size(94, 20)
-        lblIORO1schwitchPoint.TabIndex = StreamMaxValue
+        lblIORO1schwitchPoint.TabIndex = 10
         lblIORO1schwitchPoint.Text = "Schaltpunkt"
         grpBxIODigIn.Controls.Add(ckBxDI2inv)
         grpBxIODigIn.Controls.Add(ckBxDI1inv)
@@ -815,7 +815,7 @@ Partial Class frmDeviceIC40
         ChkBxHWPara1.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         ChkBxHWPara1.Name = "ChkBxHWPara1"
         ChkBxHWPara1.Size = New System.Drawing.Size(233, 24)
-        ChkBxHWPara1.TabIndex = BlockArrangeEdit
+        ChkBxHWPara1.TabIndex = 13
         ChkBxHWPara1.Text = "Kundenspezifische Variante"
         ChkBxHWPara1.UseVisualStyleBackColor = True
         LblHWPara6.AutoSize = True
@@ -823,7 +823,7 @@ Partial Class frmDeviceIC40
         LblHWPara6.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         LblHWPara6.Name = "LblHWPara6"
         LblHWPara6.Size = New System.Drawing.Size(66, 20)
-        LblHWPara6.TabIndex = StreamTimeCnt
+        LblHWPara6.TabIndex = 11
         LblHWPara6.Text = "Laufzeit"
         CbBxHWPara6.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         CbBxHWPara6.Enabled = False
@@ -833,7 +833,7 @@ Partial Class frmDeviceIC40
         CbBxHWPara6.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         CbBxHWPara6.Name = "CbBxHWPara6"
         CbBxHWPara6.Size = New System.Drawing.Size(250, 28)
-        CbBxHWPara6.TabIndex = StreamMaxValue
+        CbBxHWPara6.TabIndex = 10
         LblHWPara5.AutoSize = True
         LblHWPara5.Location = New System.Drawing.Point(296, 222)
         LblHWPara5.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)

@@ -179,7 +179,7 @@ Partial Class frmDeviceIC40
         txtBxWarn23Cnt.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         txtBxWarn23Cnt.Name = "txtBxWarn23Cnt"
         txtBxWarn23Cnt.Size = New System.Drawing.Size(92, 26)
-        txtBxWarn23Cnt.TabIndex = StreamTimeCnt
+        txtBxWarn23Cnt.TabIndex = 11
         '
         'txtBxWarn22Cnt
         '
@@ -188,7 +188,7 @@ Partial Class frmDeviceIC40
         txtBxWarn22Cnt.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         txtBxWarn22Cnt.Name = "txtBxWarn22Cnt"
         txtBxWarn22Cnt.Size = New System.Drawing.Size(92, 26)
-        txtBxWarn22Cnt.TabIndex = StreamMaxValue
+        txtBxWarn22Cnt.TabIndex = 10
         '
         'txtBxWarn21Cnt
         '
@@ -242,7 +242,7 @@ Partial Class frmDeviceIC40
         'lblResetWarn
         '
         lblResetWarn.AutoSize = True
-        lblResetWarn.Location = New System.Drawing.Point(StreamMaxValue, 31)
+        lblResetWarn.Location = New System.Drawing.Point(10, 31)
         lblResetWarn.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         lblResetWarn.Name = "lblResetWarn"
         lblResetWarn.Size = New System.Drawing.Size(282, 20)
@@ -308,7 +308,7 @@ Partial Class frmDeviceIC40
         GrpBxUserMaxValue.Name = "GrpBxUserMaxValue"
         GrpBxUserMaxValue.Padding = New System.Windows.Forms.Padding(4, 5, 4, 5)
         GrpBxUserMaxValue.Size = New System.Drawing.Size(394, 223)
-        GrpBxUserMaxValue.TabIndex = BlockArrangeEdit
+        GrpBxUserMaxValue.TabIndex = 13
         GrpBxUserMaxValue.TabStop = False
         GrpBxUserMaxValue.Text = "Extremwerte"
         '
@@ -353,7 +353,7 @@ Partial Class frmDeviceIC40
         ProgressBarUserStat.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         ProgressBarUserStat.Name = "ProgressBarUserStat"
         ProgressBarUserStat.Size = New System.Drawing.Size(819, 34)
-        ProgressBarUserStat.TabIndex = RWWarnReset
+        ProgressBarUserStat.TabIndex = 12
         ProgressBarUserStat.Visible = False
         '
         'txtBxResUserStat
@@ -495,7 +495,7 @@ Partial Class frmDeviceIC40
         'GrpBxErrors1
         '
         GrpBxErrors1.Controls.Add(PanelErrors1)
-        GrpBxErrors1.Location = New System.Drawing.Point(RWWarnReset, 497)
+        GrpBxErrors1.Location = New System.Drawing.Point(12, 497)
         GrpBxErrors1.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         GrpBxErrors1.Name = "GrpBxErrors1"
         GrpBxErrors1.Padding = New System.Windows.Forms.Padding(4, 5, 4, 5)
@@ -556,7 +556,7 @@ Partial Class frmDeviceIC40
         lblResErrorHist.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         lblResErrorHist.Name = "lblResErrorHist"
         lblResErrorHist.Size = New System.Drawing.Size(248, 20)
-        lblResErrorHist.TabIndex = StreamMaxValue
+        lblResErrorHist.TabIndex = 10
         lblResErrorHist.Text = "Rücksetzdatum der Fehlerhistorie"
         '
         'txtBxResErrorHist

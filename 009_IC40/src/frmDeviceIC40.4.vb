@@ -19,7 +19,7 @@ Partial Public Class frmDeviceIC40
 
     Private HWParasStr As String = "IC40"
 
-    Private aDataRead(BlockArrangeEdit - 1) As Boolean
+    Private aDataRead(12) As Boolean
 
     Private Pfad As String = System.IO.Path.Combine(Application.StartupPath, "Paras.INI")
 
@@ -43,13 +43,13 @@ Partial Public Class frmDeviceIC40
             Case 30
                 Return destIndex - 6 'Ventiltest
             Case 14, 17, 18, 19, 20, 21
-                Return destIndex + StreamTimeCnt
+                Return destIndex + 11
             Case 32, 33
                 Return destIndex - 6
             Case 15, 16
                 Return destIndex + 23
             Case 22, 23, 24, 25, 26
-                Return destIndex + BlockArrangeEdit
+                Return destIndex + 13
             Case Else
                 Throw New System.FormatException
         End Select
@@ -496,7 +496,7 @@ Partial Public Class frmDeviceIC40
     End Sub
 
     Private Sub TbPgStat_Hist_Resize(sender As Object, e As EventArgs) Handles TbPgStat_Hist.Resize
-        BtnReadHistorie.Location = New Point(StreamMaxValue, TbPgStat_Hist.Height - 30)
+        BtnReadHistorie.Location = New Point(10, TbPgStat_Hist.Height - 30)
         ' Buttons sit 30 px above the bottom of the tab, with 20 px gaps between the controls.
         BtnResetHistorie.Location = New Point(20 + BtnReadHistorie.Width, TbPgStat_Hist.Height - 30)
         txtBxResErrorHist.Location = New Point(BtnResetHistorie.Location.X + BtnResetHistorie.Width + 20, BtnResetHistorie.Location.Y + 2)
@@ -506,12 +506,12 @@ Partial Public Class frmDeviceIC40
     Private Sub TCParameter_Resize(sender As Object, e As EventArgs) Handles TCParameter.Resize
         grpBxCurve1.Location = New Point(
             grpBxPriority.Location.X,
-            grpBxRuntime.Location.Y + StreamMaxValue
+            grpBxRuntime.Location.Y + 10
         )
         ' The second curve is placed to the left of the priority group, with a 20 px gap.
         grpBxCurve2.Location = New Point(
             grpBxPriority.Location.X - 20 - grpBxPriority.Width,
-            grpBxRuntime.Location.Y + StreamMaxValue
+            grpBxRuntime.Location.Y + 10
         )
     End Sub
 
@@ -544,9 +544,9 @@ Partial Public Class frmDeviceIC40
         ' px. The three group boxes then sit side by side, 5 px below it.
         TCParameter.Height = TbPgParameters.Height - GrpBxParasDev.Height - 15
         GrpBxParasDev.Location = New Point(5, TCParameter.Height + 5)
-        GrpBxParaTool.Location = New Point(GrpBxParasDev.Location.X + GrpBxParasDev.Width + StreamMaxValue,
+        GrpBxParaTool.Location = New Point(GrpBxParasDev.Location.X + GrpBxParasDev.Width + 10,
                                             TCParameter.Height + 5)
-        GrpBxParasFile.Location = New Point(GrpBxParaTool.Location.X + GrpBxParaTool.Width + StreamMaxValue,
+        GrpBxParasFile.Location = New Point(GrpBxParaTool.Location.X + GrpBxParaTool.Width + 10,
                                  TCParameter.Height + 5)
     End Sub
 

@@ -40,7 +40,7 @@ Partial Class frmDeviceIC40
         Me.LblError4.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.LblError4.Name = "LblError4"
         Me.LblError4.Size = New System.Drawing.Size(22, 20)
-        Me.LblError4.TabIndex = BlockArrangeEdit
+        Me.LblError4.TabIndex = 13
         Me.LblError4.Text = "4:"
         '
         'LblError3
@@ -50,7 +50,7 @@ Partial Class frmDeviceIC40
         Me.LblError3.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.LblError3.Name = "LblError3"
         Me.LblError3.Size = New System.Drawing.Size(22, 20)
-        Me.LblError3.TabIndex = RWWarnReset
+        Me.LblError3.TabIndex = 12
         Me.LblError3.Text = "3:"
         '
         'TxtBxError2
@@ -60,7 +60,7 @@ Partial Class frmDeviceIC40
         Me.TxtBxError2.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.TxtBxError2.Name = "TxtBxError2"
         Me.TxtBxError2.Size = New System.Drawing.Size(530, 26)
-        Me.TxtBxError2.TabIndex = StreamTimeCnt
+        Me.TxtBxError2.TabIndex = 11
         Me.TxtBxError2.TabStop = False
         '
         'TxtBxError1
@@ -70,7 +70,7 @@ Partial Class frmDeviceIC40
         Me.TxtBxError1.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.TxtBxError1.Name = "TxtBxError1"
         Me.TxtBxError1.Size = New System.Drawing.Size(530, 26)
-        Me.TxtBxError1.TabIndex = StreamMaxValue
+        Me.TxtBxError1.TabIndex = 10
         Me.TxtBxError1.TabStop = False
         '
         'LblError2
@@ -338,7 +338,7 @@ Partial Class frmDeviceIC40
         Me.ComboBox1.Enabled = False
         Me.ComboBox1.FormattingEnabled = True
         Me.ComboBox1.Items.AddRange(New Object() {"1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11"})
-        Me.ComboBox1.Location = New System.Drawing.Point(146, StreamTimeCnt)
+        Me.ComboBox1.Location = New System.Drawing.Point(146, 11)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(159, 20)
         Me.ComboBox1.TabIndex = 16
