@@ -178,7 +178,7 @@ Public Class clsDeviceIC40
     ''' </summary>
     Public Function StartWriteHWParas() As Boolean
         Need_ProgMode_ON = True
-        Need_Accesslevel = ID_K5_UserCounter
+        Need_Accesslevel = e_Device_Access.customer
         StateHWParaRW = eStatePara.Writing
         Dim Content(K5Identdata.getanz - 1) As clsInfoNumberContent
         For j As Integer = 0 To Content.Length - 1
@@ -195,7 +195,7 @@ Public Class clsDeviceIC40
     Public Function StartServiceCommand(cmd As UInt16, Optional para1 As Byte = 0, Optional para2 As Byte = 0) As Boolean
         ServiceCmd = {cmd, para1, para2}
         Need_ProgMode_ON = False
-        Need_Accesslevel = ID_K5_UserCounter
+        Need_Accesslevel = e_Device_Access.customer
         StateServiceRW = eStatePara.Writing
         Return myDataInterface.GetMode(Me) = e_ErrorType.SUCCESS
     End Function
