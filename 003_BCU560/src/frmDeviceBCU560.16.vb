@@ -697,15 +697,14 @@ Partial Public Class frmDeviceBCU560
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnLoad.Click
         Dim akt_ProjPath As String = myDevice.Identification.sProjectFolder
 
+        ' Cleared before the folder check and the load, so the check below reflects only this
+        ' load, and a missing folder leaves it unset.
         myDevice.K5Paras.ProjectdataLoaded = False
         If My.Computer.FileSystem.DirectoryExists(akt_ProjPath) Then
             ClearParameter()
             ' The file is <project folder>\<device key>.dev.
             akt_ProjPath = akt_ProjPath & "\" & myDevice.Identification.sDeviceKey & ".dev"
 
-            ' Cleared before loading so the check below reflects only this load. It is also
-            ' cleared before the folder check, so a missing folder leaves it unset.
-            myDevice.K5Paras.ProjectdataLoaded = False
             myDevice.LoadContent(akt_ProjPath)
 
             ' Hardware parameters are prepared before K5Paras. A parse error shows a message and
