@@ -502,6 +502,7 @@ Public Class classDevice
             ' 0 with at least 20 bytes fills the two counter items.
             laufnummer = CType(offset \ ID_K5_Paras_CRC, UShort)
             If Data.Length >= ID_K5_Paras_CRC And laufnummer = 0 Then
+                Init_ListInfonumbers(K5OldiParas, 0, Listtag.Paras)
                 K5OldiParas.AddViewItem(4246, 2, 1, 0, 0, 8, 4, 0)
                 K5OldiParas.AddViewItem(5144, 2, 1, 0, 0, 1, 4, 0)
 
@@ -525,6 +526,7 @@ Public Class classDevice
             Dim laufnummer As UShort
             laufnummer = CType(offset \ ID_K5_Paras_CRC, UShort)
             If Data.Length >= ID_K5_Paras_CRC And laufnummer = 0 Then
+                Init_ListInfonumbers(K5NewiParas, 0, Listtag.Paras)
                 K5NewiParas.AddViewItem(4246, 2, 1, 0, 0, 8, 4, 0)
                 K5NewiParas.AddViewItem(5144, 2, 1, 0, 0, 1, 4, 0)
 
@@ -543,6 +545,7 @@ Public Class classDevice
             Dim laufnummer As UShort
             laufnummer = CType(offset \ ID_K5_Paras_CRC, UShort)
             If Data.Length >= ID_K5_Paras_CRC And laufnummer = 0 Then
+                Init_ListInfonumbers(K5OldfsParas, 0, Listtag.Paras)
                 K5OldfsParas.AddViewItem(3110, 2, 1, 0, 2, 20, 4, 0)
                 K5OldfsParas.AddViewItem(5143, 2, 1, 0, 0, 4, 4, 0)
 
@@ -560,6 +563,7 @@ Public Class classDevice
             Dim laufnummer As UShort
             laufnummer = CType(offset \ ID_K5_Paras_CRC, UShort)
             If Data.Length >= ID_K5_Paras_CRC And laufnummer = 0 Then
+                Init_ListInfonumbers(K5NewfsParas, 0, Listtag.Paras)
                 K5NewfsParas.AddViewItem(3110, 2, 1, 0, 2, 20, 4, 0)
                 K5NewfsParas.AddViewItem(5143, 2, 1, 0, 0, 4, 4, 0)
                 K5NewfsParas.ViewItemInfonumber(0).Userdata = Data(0) + 256 * Data(1)
