@@ -60,14 +60,22 @@ Public Class LoginTests
     End Sub
 
     <Fact>
-    Sub StreamRead_AsksChunksOfAnnouncedSize_NoneForRefusedStream()
-        Dim line As New FakeLine With {.Answer = Function(t) If(t(1) = &H90, New Byte() {5, 0, 40, 20, 0, &H30}, New Byte() {&H82})}
+    Sub StreamRead_AsksChunksOfAnnouncedSize_RereadKeepsItsTwoItems_NoneForRefusedStream()
+        ' each chunk answers 20 zero bytes
+        Dim chunk(21) As Byte
+        chunk(0) = 21 : chunk(21) = &H75
+        Dim line As New FakeLine With {.Answer = Function(t) If(t(1) = &H90, New Byte() {5, 0, 40, 20, 0, &H30}, chunk)}
         Dim dev As classDevice = NewDevice(line)
         dev.Init_ListInfonumbers(dev.K5OldiParas, 0, classDevice.Listtag.Paras)
         dev.StartStreamCounter(39)
         Assert.True(Rig.WaitFor(Function() line.Count(&H91) = 2, 5000))
         Assert.Equal({0, 20}, line.Sent.Where(Function(t) t(1) = &H91).Select(Function(t) t(4) * 256 + t(5)))
         Assert.True(line.Sent.Where(Function(t) t(1) = &H91).All(Function(t) t(6) = 20))
+        dev.StartStreamCounter(39)
+        Assert.True(Rig.WaitFor(Function() line.Count(&H91) = 4, 5000))
+        Threading.Thread.Sleep(500)
+        Assert.Equal(2, dev.K5OldiParas.ViewItemInfonumber.Length)
+        Assert.True(dev.TransferReady(dev.K5OldiParas, False))
 
         Dim refused As New FakeLine With {.Answer = Function(t) New Byte() {&H82}}
         NewDevice(refused).StartStreamCounter(39)
