@@ -1213,7 +1213,7 @@ Public Class clsDataInterfaceChipCom
 
         state = True
 
-        For i = 0 To TXDaten.Length - 1
+        For i = 0 To Math.Min(TXDaten.Length, RXDaten.Length) - 1
             state = (TXDaten(i) = RXDaten(i))
             If Not state Then
                 Exit For
