@@ -644,7 +644,7 @@ Partial Public Class frmDeviceFCU500
                 Me.ProgressBarUserStat.Visible = Not (bStatResult)
 
                 If ProgressBarUserStat.Value < ProgressBarUserStat.Maximum Then
-                    ProgressBarUserStat.Value = ProgressBarUserStat.Value + 10
+                    ProgressBarUserStat.Value = Math.Min(ProgressBarUserStat.Value + 10, ProgressBarUserStat.Maximum)
                 End If
 
                 If bStatResult = True Then
