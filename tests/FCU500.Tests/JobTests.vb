@@ -215,7 +215,10 @@ Public Class JobTests
     Public Sub J12_UserStatistics_CountersAndFaults()
         Using b As New Bench
             OpenStatistics(b)
+            ' The bar where the counter read left it (19 of 20 counters); the stream tick's 10 must stop at its end.
+            b.Ctl(Of ProgressBar)("ProgressBarUserStat").Value = 95
             b.Click("BtnReadUserStat")
+            b.Frm.GetType.GetMethod("TimerK5_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b.Frm, {Nothing, EventArgs.Empty})
             Assert.True(Bench.Until(Function() b.Dev.UserStatEdit.ItemAvail(3501) AndAlso b.Dev.UserStatEdit.EditVisuItems(b.Dev.UserStatEdit.GetItemNdx(3501)).Edit.Text = "4"))
             Assert.True(Bench.Until(Function() b.Dev.UserCounterEdit.EditVisuItems(b.Dev.UserCounterEdit.GetItemNdx(3758)).Edit.Text = (5 + 65536 * 5).ToString))
             b.ClickAndWaitFor("BtnResetUserStat", "Soll die Statistik wirklich zurückgesetzt werden?")
