@@ -62,6 +62,9 @@ Public Class TelegramTests
         Public Overrides Sub WriteInfoNumbers_ID_Result(Result As e_ErrorType, ID As UShort, ByRef Contents() As clsInfoNumberContent)
             Add("write " & CInt(Result) & " " & ID)
         End Sub
+        Public Overrides Sub GetIdleServiceResult(Result As e_ErrorType, Progmode As Boolean, AccessLevel As Byte, Testmode As Byte, Timeout As Byte)
+            Add("idle " & CInt(Result) & " " & Progmode & " " & AccessLevel)
+        End Sub
         Public Overrides Sub IdentResult(Result As e_ErrorType, IdentData As clsIdentifikation)
             Add("ident " & CInt(Result) & " " & (IdentData.Geraetename = IdentData.FWString))
         End Sub
@@ -107,6 +110,21 @@ Public Class TelegramTests
         ' an error reply (last byte 255 - CRC) keeps Response and reads &H8000 for each number
         Dim list() As clsInfoNumberContent = {New clsInfoNumberContent With {.InfoNumber = 3153}}
         Assert.Equal("read 1 3153=32768", Reply(Function(d, r) d.ReadInfoNumbers_ID(r, 20, list), {3, 0, 0, &HFF - &H3A}))
+    End Sub
+
+    <Fact>
+    Sub IdleReply_CutsEchoOfTelegram_ReplyBrokenOffInEchoIsTooShort()
+        Dim line As New FakeLine With {.Answer = Function(t) New Byte() {&H82}}
+        Dim serializer As clsSerializer = Nothing
+        Dim rec As New Recorder
+        Dim di As clsDataInterfaceChipCom = Link(line, serializer)
+        di.StartIdleService(rec)
+        Assert.True(Rig.WaitFor(Function() rec.Results.Count = 1, 5000))
+        Dim tx() As Byte = line.Sent(0)
+        di.IdleServiceResponse(4, tx, tx.Concat({5, 1, 7, 0, &H3C, &H1E}).ToArray, e_ErrorType.Response)
+        Assert.Equal("idle 1 True 7", rec.Results(1))
+        di.IdleServiceResponse(4, tx, {2, &H11}, e_ErrorType.Response)
+        Assert.Equal("idle 4 False 0", rec.Results(2))
     End Sub
 
     <Fact>
