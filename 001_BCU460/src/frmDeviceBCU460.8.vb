@@ -225,10 +225,10 @@ Partial Public Class frmDeviceBCU460
     End Sub
     Private Sub sendParaWriteFinDialog()
         If cs = False Then
-            cs = True
-            ' The message is shown unless all four parameter flags are still set. It appears at
-            ' most once while cs stays True, because only the False to True step is made here.
-            If Not (DataRW(RWParas) And DataRW(RWInterfaceParas) And DataRW(RWOutputModulParas) And DataRW(RWFeatureParas)) Then
+            ' The message is shown once none of the four parameter flags is set any more. It
+            ' appears at most once while cs stays True, because only the False to True step is made here.
+            If Not (DataRW(RWParas) Or DataRW(RWInterfaceParas) Or DataRW(RWOutputModulParas) Or DataRW(RWFeatureParas)) Then
+                cs = True
                 Me.Cursor = Cursors.Default
                 Call MessageBox.Show(msg("msgDataTransmit"))
             End If
