@@ -59,6 +59,19 @@ Public Class RuleTests
             Assert.Equal(1, b.Link.Requests.Where(Function(r) r = "PROG True").Count)
             Assert.Equal(2, b.Link.Requests.Where(Function(r) r = "K8 &H8006 3 0").Count)
         End Using
+        ' The device refuses the interface area: the written application area alone is no finished transfer.
+        Using b As New Bench
+            b.Ctl(Of TabControl)("TC").SelectedIndex = 1
+            b.Click("BtnParasRead")
+            Assert.True(Bench.Until(Function() b.Ctl(Of TextBox)("txtBxA001").Text = "50" And b.Dev.StateParaInterfaceRW = clsDeviceBCU460.eStatePara.None))
+            b.Link.Info.Remove(4246)
+            b.Ctl(Of TextBox)("txtBxA001").Text = "55"
+            b.Ctl(Of ComboBox)("CbBxParaIOI004").SelectedIndex = 1
+            b.ClickAndWaitFor("BtnParasWrite", "Error Tel: PARAMFAULT")
+            Bench.Pump(500)
+            Assert.Equal(CUShort(55), b.Link.Info(3110))
+            Assert.DoesNotContain("Daten übertragen.", b.Messages)
+        End Using
     End Sub
 
     <Fact>
