@@ -691,7 +691,7 @@ Public Class clsDeviceBCU460
         MyBase.DataExchangeResult(Result, Data)
         If Not K1Data.DataValid Then Exit Sub
         ' The device temperature follows as a signed 16-bit value, high byte first.
-        If Data.Length >= 36 Then K1Data.Temperatur = CType((Data(34) * 256 + Data(35)) And &HFFFF, UInt16)
+        If Data.Length >= 36 Then K1Data.Temperatur = BitConverter.ToInt16(New Byte() {Data(35), Data(34)}, 0)
 
         If baseWrites Or areaWrites Then
             If Not COM_access(myDataInterface.GetInterfaceType, K1Data.StatusCom) Then
@@ -1030,7 +1030,7 @@ Public Class clsDeviceBCU460
                 K9_Hist_Stream(i).ECode_s = CType(Data(18), Byte)
                 K9_Hist_Stream(i).uStep = CType(Data(19), Byte)
                 K9_Hist_Stream(i).MainVoltage = CType(Data(20) + (256 * Data(21)), UInt16)
-                K9_Hist_Stream(i).Temperatur = CType(Data(22) + (256 * Data(23)), UInt16)
+                K9_Hist_Stream(i).Temperatur = BitConverter.ToInt16(Data, 22)
                 K9_Hist_Stream(i).valid = True
             End If
             If GetK9_Hist_Stream_Status() Then StateHistRW = eStatePara.ReadingReady
