@@ -321,9 +321,8 @@ Public Class clsDeviceBCU460
 
             strCont(strCont.Length - 1) = "[END]"
             tmpCont = System.IO.File.ReadAllLines(Filename)
-            ' An existing file is overwritten only when it has no more lines than the new content.
-            ' A longer file is left as it is, and 1 is still returned.
-            If (tmpCont.Length = strCont.Length) Or (tmpCont.Length < strCont.Length) Then
+            ' An existing file is overwritten whenever its lines differ from the new content.
+            If Not tmpCont.SequenceEqual(strCont) Then
                 System.IO.File.WriteAllLines(Filename, strCont)
             End If
         Catch Except As Exception
