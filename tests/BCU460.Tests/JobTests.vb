@@ -28,6 +28,10 @@ Public Class JobTests
             Assert.True(Bench.Until(Function() b.Ctl(Of TextBox)("txtBxPrMainVoltage").Text = "230"))
             Assert.Equal("25", b.Ctl(Of TextBox)("txtBxPrTemp").Text)
             Assert.Equal("1.5", b.Ctl(Of TextBox)("TxtBxFlammenstrom").Text.Replace(",", "."))
+            ' A temperature below zero (-5, signed 16 bit).
+            b.Link.Frames(1)(34) = &HFF
+            b.Link.Frames(1)(35) = &HFB
+            b.Wait(Function() b.Ctl(Of TextBox)("txtBxPrTemp").Text = "-5")
         End Using
     End Sub
 
@@ -109,13 +113,15 @@ Public Class JobTests
     <Fact>
     Public Sub J11_FaultHistory_ReadDetailAndReset()
         Using b As New Bench(role:=e_UserRole.DeveloperRole)
+            b.Link.Streams(4)(22) = &HFB
+            b.Link.Streams(4)(23) = &HFF
             b.Click("BtnReadHistorie")
             Assert.True(Bench.Until(Function() b.Ctl(Of TextBox)("TxtBxError1").Text = "13"))
             Assert.Equal("100", b.Ctl(Of TextBox)("TxtBxErrorHour1").Text)
             Assert.Equal("120", b.Ctl(Of TextBox)("TxtBxHistAktBetriebstd").Text)
             b.Click("BtnDiag1")
             Assert.Equal("230", b.Ctl(Of TextBox)("txtBxMainVolt").Text)
-            Assert.Equal("25", b.Ctl(Of TextBox)("txtBxTemperatur").Text)
+            Assert.Equal("-5", b.Ctl(Of TextBox)("txtBxTemperatur").Text)
             b.Click("BtnResetHistorie")
             Assert.True(Bench.Until(Function() b.Ctl(Of TextBox)("TxtBxError1").Text = "--"))
             Assert.Equal(CByte(0), b.Link.Streams(4)(18))
