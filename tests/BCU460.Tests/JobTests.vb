@@ -194,6 +194,8 @@ Public Class JobTests
             End If
             b.Ctl(Of TextBox)("txtBxA001").Text = "42"
             b.Ctl(Of ComboBox)("CbBxParaIOI004").SelectedIndex = 1
+            ' An older, longer file of the same name is overwritten.
+            IO.File.WriteAllLines(IO.Path.Combine(b.Dev.Identification.sProjectFolder, "dev1.dev"), Enumerable.Repeat("3110;7", 300))
             b.Click("BtnSave")
             Dim file = IO.File.ReadAllLines(IO.Path.Combine(b.Dev.Identification.sProjectFolder, "dev1.dev"))
             Assert.Contains("3110;42", file)
