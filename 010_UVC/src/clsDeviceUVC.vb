@@ -26,7 +26,7 @@ Public Class clsDeviceUVC
         Public Netzspannung As UShort
         Public StatusGeraet As Byte
         Public StatusBetrieb As Byte
-        Public Temperature As UShort
+        Public Temperature As Short
         Public FCode As UShort
         Public Inputs As Byte
         Public Outputs As Byte
@@ -2334,7 +2334,7 @@ Public Class clsDeviceUVC
     Public Function clc_temp(HighByte As Byte, Lowbyte As Byte, bDelta As Boolean) As Int16
 
         Dim temperature As Integer
-        Dim result_temperature As UInt16
+        Dim result_temperature As Int16
         Dim result As Int16
         Dim result_neg As Int16
 
@@ -2361,8 +2361,8 @@ Public Class clsDeviceUVC
                         result_temperature = 0
                     End If
 
-                    ' Negative results are returned through result_neg because result_temperature
-                    ' is unsigned. For example, 2632 gives -100, which becomes -10.
+                    ' Negative results are returned through result_neg. For example, 2632 gives
+                    ' -100, which becomes -10.
                     If temperature < 0 Then
                         temperature = Math.Abs(temperature)
                         result_neg = (temperature \ 10) + result_temperature
@@ -2380,11 +2380,13 @@ Public Class clsDeviceUVC
                     ' The result is in hundredths: 2982 * 18 - 45967 = 7709, which rounds to 77.
                     temperature = (temperature * 18) - (45967)
 
-                    ' The remainder of 50 or more rounds up.
+                    ' A remainder of 50 or more rounds away from zero: -967 gives -10.
                     result_temperature = temperature Mod 100
 
                     If result_temperature >= 50 Then
                         result_temperature = 1
+                    ElseIf result_temperature <= -50 Then
+                        result_temperature = -1
                     Else
                         result_temperature = 0
                     End If

@@ -239,10 +239,9 @@ Public Class frmK1Logger : Implements iSetLanguage
 
                         For index As UInteger = 1 To 12
 
-                            ' A field that is not an integer, or is negative (it is stored as
-                            ' UInteger), throws. The Catch below then restores the live-mode
-                            ' buttons.
-                            Dim output As UInteger = CInt(separator(i + index).ToString())
+                            ' A field that is not an integer throws. The Catch below then
+                            ' restores the live-mode buttons.
+                            Dim output As Integer = CInt(separator(i + index).ToString())
                             dataBind(i / 13 - 1, index - 1) = CInt(output)
                         Next
                         i += 12
