@@ -323,11 +323,13 @@ Public Class clsDeviceUVC
                     aContent = aContent And 255
                     aData = aContent
                 Case 1
-                    aData = CSByte(aContent)
+                    aData = aContent And 255
+                    If aData > 127 Then aData -= 256
                 Case 2
                     aData = aContent
                 Case 3
-                    aData = CShort(aContent)
+                    aData = aContent
+                    If aData > 32767 Then aData -= 65536
                 Case Else
                     aData = aContent
             End Select
