@@ -745,8 +745,7 @@ Public Class clsDeviceUVC
     End Function
 
     ''' <summary>
-    ''' The file is created if missing so that ReadAllLines can run. A file with more lines than the
-    ''' new content is left as it is, and OK is still returned.
+    ''' The file is created if missing and then overwritten with the new content.
     ''' </summary>
     Public Overrides Function SaveContent(Filename As String) As e_ErrorType
         Try
@@ -763,11 +762,7 @@ Public Class clsDeviceUVC
             WriteDEVvalue(K5Paras, strCont, "[Parameter]")
             WriteDEVvalue(K5HWParas, strCont, "[HWParas]")
             strCont(strCont.Length - 1) = "[END]"
-            Dim Strings() As String
-            Strings = System.IO.File.ReadAllLines(Filename)
-            If Strings.Length = strCont.Length Or (Strings.Length < strCont.Length) Then
-                System.IO.File.WriteAllLines(Filename, strCont)
-            End If
+            System.IO.File.WriteAllLines(Filename, strCont)
 
         Catch ex As Exception
             MessageBox.Show("Error during savecontent " & ex.Message)
