@@ -791,10 +791,11 @@ Public Class clsDeviceUVC
     End Sub
     ''' <summary>
     ''' Only ever sets Ok to False, so several lists can be checked with one flag. Entries never
-    ''' read (32768) and lists that are Nothing are skipped.
+    ''' read (32768), lists that are Nothing and lists without loaded or saved project data are
+    ''' skipped.
     ''' </summary>
     Private Sub CompareMyContent(myList As clsListInfonumbers, ByRef Ok As Boolean)
-        If Not IsNothing(myList) Then
+        If Not IsNothing(myList) AndAlso myList.ProjectdataLoaded Then
             For i As Integer = 0 To myList.getanz() - 1
                 If myList.ViewItemInfonumber(i).Busdata <> 32768D Then
                     If myList.ViewItemInfonumber(i).Busdata <> myList.ViewItemInfonumber(i).ProjectData Then
