@@ -1816,24 +1816,24 @@ Public Class clsDeviceUVC
                 End If
             Case ID_K5_UserMaxValue
                 SetInfoNumberToList(K5UserMaxValue, Content)
-                If StateUserMaxValue = eStateStat.ReadingErrors Then
+                If StateUserMaxValue = eStateStat.ReadingCounter Then
                     If TransferReady(K5UserMaxValue, False) Then StateUserMaxValue = eStateStat.ReadingErrorsReady
                 End If
             Case ID_K5_MaxValue
                 SetInfoNumberToList(K5MaxValue, Content)
-                If StateMaxValue = eStateStat.ReadingErrors Then
-                    If TransferReady(K5MaxValue, False) Then StateMaxValue = eStateStat.ReadingErrors
+                If StateMaxValue = eStateStat.ReadingCounter Then
+                    If TransferReady(K5MaxValue, False) Then StateMaxValue = eStateStat.ReadingErrorsReady
                 End If
             Case ID_K5_UserTimeCnt
                 SetInfoNumberToList(K5UserTimeCnt, Content)
-                If StateUserTimeCnt = eStateStat.ReadingErrors Then
-                    If TransferReady(K5UserTimeCnt, False) Then StateUserTimeCnt = eStateStat.ReadingErrors
+                If StateUserTimeCnt = eStateStat.ReadingCounter Then
+                    If TransferReady(K5UserTimeCnt, False) Then StateUserTimeCnt = eStateStat.ReadingErrorsReady
                 End If
 
             Case ID_K5_TimeCnt
                 SetInfoNumberToList(K5TimeCnt, Content)
-                If StateTimeCnt = eStateStat.ReadingErrors Then
-                    If TransferReady(K5TimeCnt, False) Then StateTimeCnt = eStateStat.ReadingErrors
+                If StateTimeCnt = eStateStat.ReadingCounter Then
+                    If TransferReady(K5TimeCnt, False) Then StateTimeCnt = eStateStat.ReadingErrorsReady
                 End If
 
             Case ID_K5_History
