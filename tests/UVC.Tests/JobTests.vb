@@ -59,15 +59,21 @@ Public Class JobTests
         Using b As New Bench
             b.ShowTab("TbPgParameters")
             Assert.True(Bench.Until(Function() b.Ctl(Of ComboBox)("cbbxP4366").Text = "30"))
+            Dim file = IO.Path.Combine(b.Dev.Identification.sProjectFolder, "uvc1.dev")
+            ' An older project file, longer than what is saved now, is overwritten.
+            IO.File.WriteAllLines(file, Enumerable.Repeat("[Parameter]", 20))
             b.Ctl(Of ComboBox)("cbbxP4366").SelectedIndex = 5
             b.ClickAndWaitFor("BtnSave", "Die Daten wurden im Projekt gespeichert.")
             b.Ctl(Of ComboBox)("cbbxP4366").SelectedIndex = 0
             b.Click("BtnLoad")
             Assert.Equal("70", b.Ctl(Of ComboBox)("cbbxP4366").Text)
-            Dim file = IO.Path.Combine(b.Dev.Identification.sProjectFolder, "uvc1.dev")
             Dim other As iDevice = b.Tool.GetNewDevice(0)
             Assert.Equal(e_ErrorType.SUCCESS, other.LoadContent(file))
             Assert.Equal(CUShort(5), CType(other, clsDeviceUVC).K5Paras.ViewItemInfonumber(0).ProjectData)
+            ' Statistics are in no project file, so reading them makes no difference to it.
+            b.Click("BtnReadUserStat")
+            Assert.True(Bench.Until(Function() Edit(b.Dev.UserStatEdit, 3501) = "4"))
+            Assert.True(b.Dev.CompareContent)
         End Using
     End Sub
 
@@ -99,6 +105,7 @@ Public Class JobTests
             Assert.True(Bench.Until(Function() Edit(b.Dev.UserStatEdit, 3501) = "4" And Edit(b.Dev.UserTimeCntEdit, 4372) = "5"))
             Assert.Equal("12", Edit(b.Dev.UserCounterEdit, 3756))
             Assert.Equal("40", Edit(b.Dev.UserMaxValueEdit, 4393))
+            Assert.Equal({clsDeviceUVC.eStateStat.ReadingErrorsReady, clsDeviceUVC.eStateStat.ReadingErrorsReady}, {b.Dev.StateUserMaxValue, b.Dev.StateUserTimeCnt})
             Assert.Equal("01;Fremdlicht", b.Dev.UserStatEdit.EditVisuItems(b.Dev.UserStatEdit.GetItemNdx(3501)).Label.Text)
             Assert.Contains("01;Fremdlicht;4", b.Dev.StatisticsContent)
         End Using
@@ -111,6 +118,7 @@ Public Class JobTests
             Assert.True(Bench.Until(Function() Edit(b.Dev.RalravioStatEdit, 3201) = "7" And Edit(b.Dev.TimeCntEdit, 4370) = "28"))
             Assert.Equal("120", Edit(b.Dev.RalravioCounterEdit, 3456))
             Assert.Equal("45", Edit(b.Dev.MaxValueEdit, 4390))
+            Assert.Equal({clsDeviceUVC.eStateStat.ReadingErrorsReady, clsDeviceUVC.eStateStat.ReadingErrorsReady}, {b.Dev.StateMaxValue, b.Dev.StateTimeCnt})
         End Using
     End Sub
 
@@ -170,6 +178,8 @@ Public Class JobTests
     <Fact>
     Public Sub J3_K1LoggerRecordsSavesAndReloadsTheLiveValues()
         Using b As New Bench
+            ' -10 °C (raw 2632 tenths of kelvin)
+            b.Link.Frames(1)(5) = &H48 : b.Link.Frames(1)(6) = &HA
             b.Click("btnK1Logger")
             Dim logger = Application.OpenForms.OfType(Of frmK1Logger).Single
             Dim curves = CType(logger.Controls.Find("CheckedListBox1", True)(0), CheckedListBox)
@@ -185,11 +195,12 @@ Public Class JobTests
             b.FileName = IO.Path.Combine(b.Dev.Identification.sProjectFolder, "log.csv")
             btn("btnSave").PerformClick()
             Assert.True(Bench.Until(Function() IO.File.Exists(b.FileName) AndAlso IO.File.ReadAllLines(b.FileName).Length > 2))
-            Assert.EndsWith(";230;3;11;23;0;1;1;75;70;1;1;0;", IO.File.ReadAllLines(b.FileName)(1))
+            Assert.EndsWith(";230;3;11;-10;0;1;1;75;70;1;1;0;", IO.File.ReadAllLines(b.FileName)(1))
             btn("btnLoad").PerformClick()
             Assert.True(Bench.Until(Function() live.Series("UV-Signal (Sensor)").Points.Count > 0))
             Assert.Equal(75.0, live.Series("Stromsignal (out)").Points(0).YValues(0))
             Assert.Equal(70.0, live.Series("UV-Signal (Sensor)").Points(0).YValues(0))
+            Assert.Equal(-10.0, live.Series("Temperatur").Points(0).YValues(0))
         End Using
     End Sub
 

@@ -157,6 +157,8 @@ Public Class RuleTests
             Dim label = Function(nr As UShort) b.Dev.UserMaxValueEdit.EditVisuItems(b.Dev.UserMaxValueEdit.GetItemNdx(nr)).Label.Text
             Assert.True(Bench.Until(Function() b.Dev.UserMaxValueEdit.GetItemNdx(4395) >= 0 AndAlso label(4393) = "[°C] Maximale Temperatur"))
             b.Dev.TempAnz.Unit = e_Temp_Unit.Fahrenheit
+            ' Below 0 °F: 2500 tenths of kelvin are -9.67 °F.
+            Assert.Equal(-10S, b.Dev.clc_temp(&H9, &HC4, False))
             b.Dev.SendMessage2Device(0, e_MessageId.TEMPERATURE_DISPLAY_CHANGED, 0, 0)
             Assert.Equal("[°F] Maximale Temperatur", label(4393))
             Assert.Equal("[V] Maximale Spannung", label(4395))
