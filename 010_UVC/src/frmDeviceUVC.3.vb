@@ -199,7 +199,7 @@ Partial Public Class frmDeviceUVC
                 ' StreamMaxValue serves as the per-tick step as well as a slot index. The bar
                 ' grows by 10 on each tick up to its Maximum, e.g. ten ticks to fill a bar with
                 ' Maximum 100, regardless of how much data has actually arrived.
-                ProgressBarStat.Value = Math.Min(ProgressBarStat.Value + StreamMaxValue, ProgressBarStat.Maximum)
+                If ProgressBarStat.Value < ProgressBarStat.Maximum Then ProgressBarStat.Value = Math.Min(ProgressBarStat.Value + StreamMaxValue, ProgressBarStat.Maximum)
                 If bReady Then
                     TimerK5.Enabled = False
                     ProgressBarStat.Value = 0
@@ -225,7 +225,7 @@ Partial Public Class frmDeviceUVC
                 bReady = myDevice.TransferReady(myDevice.K5UserCounter, False)
                 DataRW(7) = Not bReady
                 ProgressBarUserStat.Visible = Not bReady
-                ProgressBarUserStat.Value = Math.Min(ProgressBarUserStat.Value + StreamMaxValue, ProgressBarUserStat.Maximum)
+                If ProgressBarUserStat.Value < ProgressBarUserStat.Maximum Then ProgressBarUserStat.Value = Math.Min(ProgressBarUserStat.Value + StreamMaxValue, ProgressBarUserStat.Maximum)
                 If bReady Then
                     TCStat.Enabled = True
                     TimerK5.Enabled = False
@@ -249,7 +249,7 @@ Partial Public Class frmDeviceUVC
                 DataRW(8) = Not bReady
                 ProgressBarUserStat.Visible = Not bReady
 
-                ProgressBarUserStat.Value = Math.Min(ProgressBarUserStat.Value + StreamMaxValue, ProgressBarUserStat.Maximum)
+                If ProgressBarUserStat.Value < ProgressBarUserStat.Maximum Then ProgressBarUserStat.Value = Math.Min(ProgressBarUserStat.Value + StreamMaxValue, ProgressBarUserStat.Maximum)
                 If bReady Then
                     ' Re-arms slot 9, so the time-counter check further down runs in this same
                     ' tick.
@@ -275,7 +275,7 @@ Partial Public Class frmDeviceUVC
                 DataRW(9) = Not bReady
                 ProgressBarUserStat.Visible = Not bReady
 
-                ProgressBarUserStat.Value = Math.Min(ProgressBarUserStat.Value + StreamMaxValue, ProgressBarUserStat.Maximum)
+                If ProgressBarUserStat.Value < ProgressBarUserStat.Maximum Then ProgressBarUserStat.Value = Math.Min(ProgressBarUserStat.Value + StreamMaxValue, ProgressBarUserStat.Maximum)
                 If bReady Then
                     ' Re-arms slot 1, so the user statistics are evaluated again on the next tick
                     ' after the time counters are in.
@@ -301,7 +301,7 @@ Partial Public Class frmDeviceUVC
                 DataRW(StreamMaxValue) = Not bReady
                 ProgressBarStat.Visible = Not bReady
 
-                ProgressBarStat.Value = Math.Min(ProgressBarStat.Value + StreamMaxValue, ProgressBarStat.Maximum)
+                If ProgressBarStat.Value < ProgressBarStat.Maximum Then ProgressBarStat.Value = Math.Min(ProgressBarStat.Value + StreamMaxValue, ProgressBarStat.Maximum)
                 If bReady Then
                     TCStat.Enabled = True
                     TimerK5.Enabled = False
@@ -325,7 +325,7 @@ Partial Public Class frmDeviceUVC
                 bReady = myDevice.TransferReady(myDevice.K5TimeCnt, False)
                 DataRW(StreamTimeCnt) = Not bReady
                 ProgressBarStat.Visible = Not bReady
-                ProgressBarStat.Value = Math.Min(ProgressBarStat.Value + StreamMaxValue, ProgressBarStat.Maximum)
+                If ProgressBarStat.Value < ProgressBarStat.Maximum Then ProgressBarStat.Value = Math.Min(ProgressBarStat.Value + StreamMaxValue, ProgressBarStat.Maximum)
                 If bReady Then
                     TCStat.Enabled = True
                     TimerK5.Enabled = False
