@@ -174,7 +174,7 @@ Partial Public Class frmDeviceFDU500
     ''' <summary>
     ''' Rewrites the temperature unit prefix of every label in grpBx to match TempAnz.Unit (0 = K, 1
     ''' = °C, 2 = °F). Then it converts the first two text boxes from the unit the labels showed
-    ''' before. Pass unit = 0 to change the labels only.
+    ''' before, when that differs. Pass unit = 0 to change the labels only.
     ''' </summary>
     Private Sub changeLabel(ByRef grpBx As Control, Optional ByVal unit As Integer = 255)
         Dim mystring As String
@@ -231,19 +231,19 @@ Partial Public Class frmDeviceFDU500
                                 ' Results are rounded to whole degrees. For example 25 °C becomes
                                 ' 77 °F, and 298.15 K becomes 25 °C.
                                 ctrl.Text = Math.Round((myDevice.Identification.changeComDotLang(ctrl.Text, 1) * 1.8) + 32).ToString
-                            Else
+                            ElseIf myDevice.TempAnz.Unit = 0 Then
                                 ctrl.Text = Math.Round(myDevice.Identification.changeComDotLang(ctrl.Text, 1) + 273.15).ToString
                             End If
                         Case "F"
                             If myDevice.TempAnz.Unit = 1 Then
                                 ctrl.Text = Math.Round((myDevice.Identification.changeComDotLang(ctrl.Text, 1) - 32) / 1.8).ToString
-                            Else
+                            ElseIf myDevice.TempAnz.Unit = 0 Then
                                 ctrl.Text = Math.Round((myDevice.Identification.changeComDotLang(ctrl.Text, 1) + 459.67) / 1.8).ToString
                             End If
                         Case "K"
                             If myDevice.TempAnz.Unit = 1 Then
                                 ctrl.Text = Math.Round(myDevice.Identification.changeComDotLang(ctrl.Text, 1) - 273.15).ToString
-                            Else
+                            ElseIf myDevice.TempAnz.Unit = 2 Then
                                 ctrl.Text = Math.Round((myDevice.Identification.changeComDotLang(ctrl.Text, 1) * 1.8) - 459.67).ToString
                             End If
                         Case Else
