@@ -448,7 +448,10 @@ Partial Public Class frmDeviceFDU500
                     setInterface(1)
                     TimerProzesswerte.Enabled = True
                 Catch Ex As Exception
-
+                    MessageBox.Show("Error starting checksum.exe " & Ex.Message)
+                    myDevice.LogData.K1Data(0) = 1
+                    setInterface(1)
+                    TimerProzesswerte.Enabled = True
                 End Try
             End If
         End If
