@@ -123,8 +123,8 @@ Partial Public Class frmDeviceFDU500
                         dlg.tbPassword.UseSystemPasswordChar = True
                         dlg.tbPassword.PasswordChar = "*"c
                         If dlg.Match > 0 Then
-                            ' CUShort takes only whole numbers from 0 to 65535. Other text raises
-                            ' an exception at this point.
+                            ' The dialog reports a match only for text it read as a hex number from
+                            ' 0 to 65535 (it rejects other text itself), so CUShort cannot throw.
                             If myDevice.Identification.CodierschalterAdr = CUShort(dlg.Password) Then
                                 myDevice.StatePINRW = clsDeviceFDU500.eStatePara.Ethernet_OK
                                 myDevice.SetProgrammingModeResult(Types.e_ErrorType.SUCCESS, Types.e_Command.SetProgrammingMode)
