@@ -124,6 +124,9 @@ Public Class JobTests
         Using b As New Bench(role:=e_UserRole.DeveloperRole)
             b.Click("BtnReadStat")
             Assert.True(Bench.Until(Function() b.Dev.RalravioCounterEdit.ItemAvail(3470) And b.Dev.RalravioStatEdit.ItemAvail(3201) And b.Dev.MaxValueEdit.ItemAvail(4394)))
+            ' The supply-voltage hours (3458 low, 3459 high word) are shown under the low word with its text.
+            Assert.True(Bench.Until(Function() b.Dev.TimeCntEdit.ItemAvail(3459)))
+            Assert.StartsWith("[h] Betriebsstunden Spannungsversorgung", b.Dev.TimeCntEdit.EditVisuItems.First(Function(x) x IsNot Nothing AndAlso x.Infonumber = 3458).Text)
             Bench.Until(Function() b.Ctl(Of Button)("btnResetStat").Enabled)
             b.Click("btnResetStat")
             Assert.True(Bench.Until(Function() b.Link.Info(3456) = 0 And b.Link.Info(3201) = 0))
@@ -272,6 +275,8 @@ Public Class JobTests
             b.Click("BtnValidateParas")
             CType(b.Frm, iSetLanguage).SetLanguage(clsDLLMLSupport.eLanguage.Deutsch)
             b.WaitForMessage("Parameter combination not allowed.")
+            ' The labels showed °C already: the language change converts no value.
+            Assert.Equal("", b.Ctl(Of TextBox)("TxtBxOutputVol").Text)
             b.Dev.TempAnz.Unit = e_Temp_Unit.Fahrenheit
             b.Dev.SendMessage2Device(0, e_MessageId.TEMPERATURE_DISPLAY_CHANGED, 0, 0)
             Assert.StartsWith("[°F", b.Ctl(Of Panel)("pnlUserMaxValue").Controls.OfType(Of Label).Concat(b.Ctl(Of Control)("grpBxPrStatus2").Controls.OfType(Of Label)).First(Function(l) l.Text.Contains("Temperatur")).Text)

@@ -99,6 +99,20 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub ChecksumExeThatCannotStart_IsReported_AndTheInterfaceRestarts()
+        Dim exe = IO.Path.Combine(IO.Path.GetDirectoryName(If(Reflection.Assembly.GetEntryAssembly, GetType(frmDeviceFDU500).Assembly).Location), "checksum.exe")
+        IO.File.WriteAllText(exe, "not a program")
+        Try
+            Using b As New Bench("frame 1 01 00 00 00 00 00 00 00 00 E6 00 19 00 00 00 00 00 00 00 00 00 00 00 0C 00 0B 00 2E E0")
+                b.Wait(Function() b.Messages.Any(Function(m) m.StartsWith("Error starting checksum.exe")))
+                Assert.Contains("SendRestartInterface 1", b.HostCalls)
+            End Using
+        Finally
+            IO.File.Delete(exe)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OlderFirmwareImage_IsNotSent_AndProgrammingModeGoesOff()
         Using b As New Bench
             Dim image = IO.Path.GetTempFileName
