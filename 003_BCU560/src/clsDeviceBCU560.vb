@@ -230,7 +230,7 @@ Public Class clsDeviceBCU560
         End Function
         ''' <summary>
         ''' Type 0 keeps only the low byte, so &amp;H1234 gives 52. Types 2 and unknown types are
-        ''' taken as unsigned 16-bit.
+        ''' taken as unsigned 16-bit. Types 1 and 3 are sign-extended, so &amp;HFF and &amp;HFFFF give -1.
         ''' </summary>
         Public Function ConvertDataType(ByVal aContent As UInt16, ByVal aDataType As Byte) As Integer
             Dim ValueInt As Integer
@@ -239,11 +239,11 @@ Public Class clsDeviceBCU560
                     aContent = aContent And &HFF
                     ValueInt = CType(aContent, Byte)
                 Case 1  '-----8 bit signed
-                    ValueInt = CType(aContent, SByte)
+                    ValueInt = ((aContent And &HFF) Xor &H80) - &H80
                 Case 2  '-----16 bit unsigned
                     ValueInt = aContent
                 Case 3  '----16 bit signed
-                    ValueInt = CType(aContent, Int16)
+                    ValueInt = (aContent Xor &H8000) - &H8000
                 Case Else
                     ValueInt = aContent
             End Select
@@ -912,11 +912,8 @@ Public Class clsDeviceBCU560
 
             strCont(strCont.Length - 1) = "[END]"
             tmpCont = System.IO.File.ReadAllLines(Filename)
-            ' An existing file is overwritten only when it has no more lines than the new content.
-            ' A longer file is left as it is, and 1 is still returned.
-            If (tmpCont.Length = strCont.Length) Or (tmpCont.Length < strCont.Length) Then
-                System.IO.File.WriteAllLines(Filename, strCont)
-            End If
+            ' An existing file is overwritten whatever its length.
+            System.IO.File.WriteAllLines(Filename, strCont)
         Catch Except As Exception
             MessageBox.Show("Error during savecontent " & Except.Message)
             Return 0
