@@ -115,6 +115,12 @@ Public Class JobTests
             b.Ctl(Of TextBox)("TxtBxP01").Text = "9"
             b.Click("BtnLoad")
             Assert.Equal("8", b.Ctl(Of TextBox)("TxtBxP01").Text)
+            ' A file longer than the new content is overwritten too.
+            IO.File.AppendAllLines(IO.Path.Combine(b.Dev.Identification.sProjectFolder, "dev1.dev"), {"[END]", "[END]"})
+            b.Ctl(Of TextBox)("TxtBxP01").Text = "7"
+            b.Click("BtnSave")
+            b.Click("BtnLoad")
+            Assert.Equal("7", b.Ctl(Of TextBox)("TxtBxP01").Text)
         End Using
     End Sub
 

@@ -125,4 +125,12 @@ Public Class RuleTests
             Assert.Empty(b.Messages)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub SignedInfoNumbers_AreSignExtended()
+        Dim l As New clsDeviceBCU560.clsListInfonumbers
+        Assert.Equal(-1, l.ConvertDataType(&HFF, 1))
+        Assert.Equal(-2, l.ConvertDataType(&HFFFE, 3))
+        Assert.Equal(127, l.ConvertDataType(&H7F, 1))
+    End Sub
 End Class
