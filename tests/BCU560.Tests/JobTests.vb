@@ -176,6 +176,9 @@ Public Class JobTests
     Public Sub J14_UserStatistics_AreReadWithTheLastStreamByte_AndReset()
         Using b As New Bench
             b.Click("BtnReadUserStat")
+            ' The bar near its end, as a list 19 of 20 read leaves it: the stream tick's 10 must stop at Maximum.
+            b.Ctl(Of ProgressBar)("ProgressBarUserStat").Value = 95
+            b.Frm.GetType.GetMethod("TimerK5_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(b.Frm, {Nothing, EventArgs.Empty})
             b.Wait(Function() b.Dev.UserStatEdit.ItemAvail(3756) AndAlso EditText(b.Dev.UserStatEdit, 3756) = "1")
             Assert.Equal("4", EditText(b.Dev.UserStatEdit, 3501))
             b.Wait(Function() b.Dev.UserCounterEdit.ItemAvail(3762) AndAlso EditText(b.Dev.UserCounterEdit, 3762) = CStr(7 + 65536 * 7))
