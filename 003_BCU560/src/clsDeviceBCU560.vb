@@ -943,13 +943,14 @@ Public Class clsDeviceBCU560
     End Sub
 
     ''' <summary>
-    ''' Items never read from the device (Busdata 32768) are skipped. Any other item must equal the
-    ''' file value, and the first difference stops the check.
+    ''' Items never read from the device (Busdata 32768) and lists without loaded or saved project
+    ''' data are skipped. Any other item must equal the file value, and the first difference stops
+    ''' the check.
     ''' </summary>
     Protected Sub CompareMyContent(ByVal myList As clsListInfonumbers, ByRef Ok As Boolean)
         Dim i As Integer
 
-        If Not IsNothing(myList) Then
+        If Not IsNothing(myList) AndAlso myList.ProjectdataLoaded Then
             For i = 0 To myList.getanz - 1
                 If myList.ViewItemInfonumber(i).Busdata = CType(32768, UInt16) Then
                 Else

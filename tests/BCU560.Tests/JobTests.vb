@@ -192,9 +192,14 @@ Public Class JobTests
     <Fact>
     Public Sub J15_TotalStatistics_AreRead()
         Using b As New Bench
+            ReadParas(b)
+            b.ClickAndWaitFor("BtnSave", "Die Daten wurden im Projekt gespeichert.")
+            Assert.Equal(e_ErrorType.SUCCESS, b.Dev.LoadContent(IO.Path.Combine(b.Dev.Identification.sProjectFolder, "dev1.dev")))
             b.Click("BtnReadStat")
             b.Wait(Function() b.Dev.RalravioStatEdit.ItemAvail(3456) AndAlso EditText(b.Dev.RalravioStatEdit, 3201) = "9")
             b.Wait(Function() b.Dev.RalravioCounterEdit.ItemAvail(3470) And b.Dev.K5StatCounter.GetValue(3471) = 7)
+            ' Statistics are in no project file, so reading them makes no difference to it.
+            Assert.True(b.Dev.CompareContent)
         End Using
     End Sub
 
