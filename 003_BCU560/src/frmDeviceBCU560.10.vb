@@ -321,7 +321,7 @@ Partial Public Class frmDeviceBCU560
             DataRW(8) = Not ready
 
             ' The stream gives only a ready flag here, so the bar moves 10 per tick.
-            If ProgressBarStat.Value + 10 <= ProgressBarStat.Maximum Then ProgressBarStat.Value = ProgressBarStat.Value + 10
+            If ProgressBarStat.Value < ProgressBarStat.Maximum Then ProgressBarStat.Value = Math.Min(ProgressBarStat.Value + 10, ProgressBarStat.Maximum)
             If ready Then
 
                 TimerK5.Enabled = False
@@ -352,7 +352,7 @@ Partial Public Class frmDeviceBCU560
             ready = myDevice.GetK9_Counter_Stream_Status(e_StreamingIds.Kundenstat)
             DataRW(9) = Not ready
 
-            If ProgressBarUserStat.Value + 10 <= ProgressBarUserStat.Maximum Then ProgressBarUserStat.Value = ProgressBarUserStat.Value + 10
+            If ProgressBarUserStat.Value < ProgressBarUserStat.Maximum Then ProgressBarUserStat.Value = Math.Min(ProgressBarUserStat.Value + 10, ProgressBarUserStat.Maximum)
             If ready Then
 
                 ' The statistics tabs are enabled once the user counters have arrived.
