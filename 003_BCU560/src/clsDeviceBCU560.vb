@@ -912,8 +912,10 @@ Public Class clsDeviceBCU560
 
             strCont(strCont.Length - 1) = "[END]"
             tmpCont = System.IO.File.ReadAllLines(Filename)
-            ' An existing file is overwritten whatever its length.
-            System.IO.File.WriteAllLines(Filename, strCont)
+            ' An existing file is overwritten whenever its lines differ from the new content.
+            If Not tmpCont.SequenceEqual(strCont) Then
+                System.IO.File.WriteAllLines(Filename, strCont)
+            End If
         Catch Except As Exception
             MessageBox.Show("Error during savecontent " & Except.Message)
             Return 0
