@@ -403,9 +403,10 @@ Public Class clsDeviceBCU560
 
                     If ViewItemInfonumber(i).VisuPara2 > 0 Then
                         ' Fraction digits are cut, not rounded. 12.345 with VisuPara2 2 shows as
-                        ' "12,34".
-                        value = (value - Math.Truncate(value)) * (Math.Pow(10, ViewItemInfonumber(i).VisuPara2))
-                        RetStr = RetStr & "," & Math.Truncate(value).ToString
+                        ' "12,34", 1.05 as "1,05" and -0.5 as "-0,5".
+                        If value < 0 Then RetStr = "-" & Math.Truncate(-value).ToString
+                        value = Math.Round((Math.Abs(value) - Math.Truncate(Math.Abs(value))) * (Math.Pow(10, ViewItemInfonumber(i).VisuPara2)), 6)
+                        RetStr = RetStr & "," & Math.Truncate(value).ToString.PadLeft(ViewItemInfonumber(i).VisuPara2, "0"c)
                     End If
                     Exit For
                 End If

@@ -471,7 +471,8 @@ Public Class clsDeviceUVC
         End Sub
         ''' <summary>
         ''' Whole part, then VisuPara2 decimal places after a comma, regardless of culture. For
-        ''' example, 12.5 with VisuPara2 1 gives "12,5". An unknown number gives "--".
+        ''' example, 12.5 with VisuPara2 1 gives "12,5", 1.05 with VisuPara2 2 gives "1,05" and -0.5
+        ''' with VisuPara2 1 gives "-0,5". An unknown number gives "--".
         ''' </summary>
         Public Function ShowAsStr(aInfoNr As UShort) As String
             Dim i As Integer
@@ -482,8 +483,9 @@ Public Class clsDeviceUVC
                     aTemp = ViewItemInfonumber(i).Userdata
                     aStr = Math.Truncate(aTemp).ToString()
                     If ViewItemInfonumber(i).VisuPara2 > 0 Then
-                        aTemp = (aTemp - Math.Truncate(aTemp)) * 10 ^ (ViewItemInfonumber(i).VisuPara2)
-                        aStr &= "," & Math.Truncate(aTemp).ToString()
+                        If aTemp < 0 Then aStr = "-" & Math.Truncate(-aTemp).ToString()
+                        aTemp = Math.Round((Math.Abs(aTemp) - Math.Truncate(Math.Abs(aTemp))) * 10 ^ (ViewItemInfonumber(i).VisuPara2), 6)
+                        aStr &= "," & Math.Truncate(aTemp).ToString().PadLeft(ViewItemInfonumber(i).VisuPara2, "0"c)
                     End If
                     Exit For
                 End If

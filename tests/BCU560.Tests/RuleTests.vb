@@ -133,4 +133,19 @@ Public Class RuleTests
         Assert.Equal(-2, l.ConvertDataType(&HFFFE, 3))
         Assert.Equal(127, l.ConvertDataType(&H7F, 1))
     End Sub
+
+    <Fact>
+    Public Sub ShownValues_KeepTheFractionsLeadingZeros_AndOneSign()
+        Dim dev = CType(New clsDeviceTool().GetNewDevice(0), clsDeviceBCU560)
+        Dim l As clsDeviceBCU560.clsListInfonumbers = Nothing
+        dev.Init_ListInfonumbers(l, 0, clsDeviceBCU560.Listtag.Paras)
+        Dim raw = New Integer() {105, 116, -50, -125}
+        For n = 0 To raw.Length - 1
+            l.AddViewItem(n, 3, 0.01, 0, -100, 100, 0, 2)
+            l.ViewItemInfonumber(n).Busdata = CUShort(raw(n) And &HFFFF)
+            l.ViewItemInfonumber(n).DataValid = True
+            l.AddViewItem(n, 3, 0.01, 0, -100, 100, 0, 2)
+        Next
+        Assert.Equal({"1,05", "1,16", "-0,50", "-1,25"}, Enumerable.Range(0, raw.Length).Select(Function(n) l.ShowAsStr(n)))
+    End Sub
 End Class

@@ -171,4 +171,19 @@ Public Class RuleTests
             Assert.Equal("[K] Maximale Temperatur", label(4393))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ShownValues_KeepTheFractionsLeadingZeros_AndOneSign()
+        Dim dev = CType(New clsDeviceTool().GetNewDevice(0), clsDeviceUVC)
+        Dim l As clsDeviceUVC.clsListInfonumbers = Nothing
+        dev.Init_ListInfonumbers(l, 0)
+        Dim raw = New Integer() {105, 116, -50, -125}
+        For n = 0 To raw.Length - 1
+            l.AddViewItem(n, 3, 0.01, 0, -100, 100, 0, 2)
+            l.ViewItemInfonumber(n).Busdata = CUShort(raw(n) And &HFFFF)
+            l.ViewItemInfonumber(n).DataValid = True
+            l.AddViewItem(n, 3, 0.01, 0, -100, 100, 0, 2)
+        Next
+        Assert.Equal({"1,05", "1,16", "-0,50", "-1,25"}, Enumerable.Range(0, raw.Length).Select(Function(n) l.ShowAsStr(n)))
+    End Sub
 End Class
